@@ -1,0 +1,22 @@
+namespace MivaVio
+{
+    using System;
+    using System.Runtime.CompilerServices;
+    using System.Runtime.InteropServices;
+
+    /// <summary>
+    /// Coclass for a series; its members are dispatched by DispId into the COM object.
+    /// </summary>
+    [ComImport, Guid("0AA0FE21-912A-11CE-86B3-444553540000"), ClassInterface((short) 0), TypeLibType((short) 2)]
+    public class SeriesClass : IVcSeries, Series
+    {
+        [MethodImpl(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime), DispId(0x10)]
+        public virtual extern void Select();
+        /// <summary>
+        /// Property getter exposed as a method via SpecialName; it takes a chart type as a short
+        /// and returns a short series type.
+        /// </summary>
+        [MethodImpl(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime), SpecialName, DispId(0x12)]
+        public virtual extern short get_TypeByChartType(short ChartType);
+    }
+}

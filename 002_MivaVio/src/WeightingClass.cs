@@ -1,0 +1,16 @@
+namespace MivaVio
+{
+    using System;
+    using System.Runtime.CompilerServices;
+    using System.Runtime.InteropServices;
+
+    [ComImport, TypeLibType((short) 2), Guid("508D02E7-90FC-11CE-86B3-444553540000"), ClassInterface((short) 0)]
+    public class WeightingClass : IVcWeighting, Weighting
+    {
+        /// <summary>
+        /// Sets basis and style together in a single call.
+        /// </summary>
+        [DispId(3), MethodImpl(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime)]
+        public virtual extern void Set(short Basis, short Style);
+    }
+}

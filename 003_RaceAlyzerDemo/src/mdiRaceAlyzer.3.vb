@@ -1,0 +1,698 @@
+Imports System.IO
+Partial Public Class mdiRaceAlyzer
+    Inherits System.Windows.Forms.Form
+
+#Region "Timer"
+
+    Private Sub tmrCaptureTask_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tmrCaptureTask.Tick
+        Test_Time = DateAndTime.Timer - Test_Time  ' calculate overall time
+        Test_Time = 0                  ' reset 
+
+        FileID = FileID + 1
+        sbrStatusbar2.Text = "Capture " & Trim(Format(FileID, "00000"))
+
+        Do
+            TextFile = CaptureDirectory & "\Capture" & Trim(Format(FileID, "00000")) & ".txt"
+
+            If Dir(CaptureDirectory & "\Capture" & Trim(Format(FileID, "00000")) & ".txt") <> "" Then
+
+                ' Set lap count and display
+                FourtyTimesTryingIfNewCaptureFile = 0
+
+                oldFileID = FileID
+
+                Save_Ini()
+
+                ' Read in input file
+                TexReader(TextFile)   ' Read in text file
+
+                If Running = True Then
+                    sbrStatusBar1.Text = "Running"
+                Else
+                    sbrStatusBar1.Text = "Stopped"
+                End If
+
+                Test_Time = DateAndTime.Timer
+                Exit Sub
+            End If
+
+            If LoadWholeRaceToolStripMenuItem.Checked = True Then
+                frmLoadHoleRace.btnOK.Enabled = True
+                frmLoadHoleRace.btnCancel.Enabled = False
+                frmLoadHoleRace.lblLapBack.Text = "Done"
+            End If
+
+            If frmCircuitMap.Enabled = True And LapNo <> Val(txtRaceLaps.Text) Then   'IF you want to capture more than the charted laps, set the value in the text bix higher
+                FourtyTimesTryingIfNewCaptureFile += 1
+                If FourtyTimesTryingIfNewCaptureFile > 40 Then
+                    frmCircuitMap.tmr_Cars.Enabled = False
+                    tmrCaptureTask.Enabled = False
+                    frmCircuitMap.tmr_Cars.Enabled = False
+                    CapturingToolStripMenuItem.Checked = False
+                    Running = False
+                    sbrStatusBar1.Text = "Stopped"
+                    MsgBox("Can't find right capture file!" & vbCrLf & "Check capture rate and path!", MsgBoxStyle.Exclamation)
+                    Exit Do
+                End If
+                Threading.Thread.Sleep(CaptureRate)
+            Else
+                Exit Do
+            End If
+        Loop
+
+        tmrCaptureTask.Enabled = False
+        frmCircuitMap.tmr_Cars.Enabled = False
+        CapturingToolStripMenuItem.Checked = False
+        Running = False
+        sbrStatusBar1.Text = "Stopped"
+
+        If LapNo >= Val(txtRaceLaps.Text) And frmCircuitMap.Enabled = True Then   'IF you want to capture more than the charted laps, set the value in the text bix higher
+            'Retrieve generated forms
+            For i As Integer = 1 To MdiChildren.Length
+                If MdiChildren(i - 1).Name = "Time Hist Abs" Then
+                    CType(MdiChildren(i - 1), frmTimeHistAbs).Fill_TimeHistAbs()
+                End If
+
+                If MdiChildren(i - 1).Name = "Gap Hist" Then
+                    CType(MdiChildren(i - 1), frmGapHist).Fill_GapHist()
+                End If
+
+                If MdiChildren(i - 1).Name = "Interval" Then
+                    CType(MdiChildren(i - 1), frmInterval).Fill_Interval()
+                End If
+
+                If MdiChildren(i - 1).Name = "Position" Then
+                    CType(MdiChildren(i - 1), frmPosition).Fill_Position()
+                End If
+            Next i
+
+            MsgBox("The Race is over!", MsgBoxStyle.Information)
+        End If
+        FourtyTimesTryingIfNewCaptureFile = 0
+    End Sub
+
+#End Region
+
+#Region "Settings"
+
+    Private Sub SettingsToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    End Sub
+
+    Private Sub HelpToolStripButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles HelpToolStripButton.Click
+        If Dir(MainDirectory & "\SetupDemo\help\RACEALYZER.HLP") <> "" Then Help.ShowHelpIndex(txtHelp, "file://" & MainDirectory & "\SetupDemo\help\RACEALYZER.HLP")
+    End Sub
+
+    Private Sub sbrStatusbar2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles sbrStatusbar2.Click
+    End Sub
+#End Region
+
+    Private Sub ToolStrip_ItemClicked(ByVal sender As Object, ByVal e As System.Windows.Forms.ToolStripItemClickedEventArgs) Handles ToolStrip.ItemClicked
+    End Sub
+
+#Region "Toolstrip"
+    'Line1
+#Region "LapTime"
+    Private Sub LapTimeGraphToolStripButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LapTimeGraphToolStripButton.Click
+        Dim l_count As Int32
+        Dim SearchDone As Boolean
+        Dim SearchIndex As Int32
+
+        SearchDone = False
+        SearchIndex = 0
+
+        For l_count = 1 To MdiChildren.Length
+            If MdiChildren(l_count - 1).Name = "Lap Time Graph" Then
+                SearchDone = True
+                SearchIndex = l_count - 1
+            End If
+        Next l_count
+
+        If MdiChildren.Length = 0 Or SearchDone = False Then
+
+            Dim NewMDIchildWinsow6 As New frmLapTimeGraph
+            NewMDIchildWinsow6.MdiParent = Me
+            NewMDIchildWinsow6.Text = "Lap Time Graph"
+            NewMDIchildWinsow6.Name = "Lap Time Graph"
+
+            SearchIndex = MdiChildren.Length - 1
+
+        End If
+
+        MdiChildren(SearchIndex).Show()
+        MdiChildren(SearchIndex).BringToFront()
+
+        If MdiChildren.Length = 0 Or SearchDone = False Then
+        End If
+
+    End Sub
+
+#End Region
+
+#Region "Update"
+
+    Private Sub UpdateToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles UpdateToolStripMenuItem.Click
+        Dim l_count As Int32
+        Dim Temp As Int32
+
+        For l_count = 1 To MdiChildren.Length
+
+            If MdiChildren(l_count - 1).Name = "Lap Time Graph" Then
+                Temp = l_count - 1
+                CType(MdiChildren(Temp), frmLapTimeGraph).WindowUpdate.PerformClick()
+            End If
+
+            If MdiChildren(l_count - 1).Name = "Gap Graph" Then
+                Temp = l_count - 1
+                CType(MdiChildren(Temp), frmGapGraph).WindowUpdate.PerformClick()
+            End If
+
+            If MdiChildren(l_count - 1).Name = "Future Lap Time Graph" Then
+                Temp = l_count - 1
+                CType(MdiChildren(Temp), frmFLapTimeGraph).WindowUpdate.PerformClick()
+            End If
+
+            If MdiChildren(l_count - 1).Name = "Pitstops" Then
+                Temp = l_count - 1
+                CType(MdiChildren(Temp), frmPitstops).WindowUpdate.PerformClick()
+            End If
+
+            If MdiChildren(l_count - 1).Name = "Calibrate" Then
+                Temp = l_count - 1
+                CType(MdiChildren(Temp), frmCalibrate).WindowUpdate.PerformClick()
+            End If
+
+            If MdiChildren(l_count - 1).Name = "Future Gap Graph" Then
+                Temp = l_count - 1
+                CType(MdiChildren(Temp), frmFGapGraph).WindowUpdate.PerformClick()
+            End If
+
+            If MdiChildren(l_count - 1).Name = "Virtual Result" Then
+                Temp = l_count - 1
+                CType(MdiChildren(Temp), frmVirtualResult).WindowUpdate.PerformClick()
+            End If
+
+            If MdiChildren(l_count - 1).Name = "Future Lap Time Table" Then
+                Temp = l_count - 1
+                CType(MdiChildren(Temp), frmFLapTimeTable).WindowUpdate.PerformClick()
+            End If
+
+            If MdiChildren(l_count - 1).Name = "Future Gap Table" Then
+                Temp = l_count - 1
+                CType(MdiChildren(Temp), frmFGapTable).WindowUpdate.PerformClick()
+            End If
+
+            If MdiChildren(l_count - 1).Name = "Interval Graph" Then
+                Temp = l_count - 1
+                CType(MdiChildren(Temp), frmIntervalGraph).WindowUpdate.PerformClick()
+            End If
+
+            If MdiChildren(l_count - 1).Name = "Referenced Gap Graph" Then
+                Temp = l_count - 1
+                CType(MdiChildren(Temp), frmReferencedGapGraph).WindowUpdate.PerformClick()
+            End If
+
+            If MdiChildren(l_count - 1).Name = "Future Interval Graph" Then
+                Temp = l_count - 1
+                CType(MdiChildren(Temp), frmFIntervalGraph).WindowUpdate.PerformClick()
+            End If
+
+            If MdiChildren(l_count - 1).Name = "Future Referenced Gap Graph" Then
+                Temp = l_count - 1
+                CType(MdiChildren(Temp), frmFReferencedGapGraph).WindowUpdate.PerformClick()
+            End If
+
+            If MdiChildren(l_count - 1).Name = "Two Future Referenced Gap Graph" Then
+                Temp = l_count - 1
+                CType(MdiChildren(Temp), frm2FIntervalgraph).WindowUpdate.PerformClick()
+            End If
+        Next l_count
+    End Sub
+#End Region
+
+    'Line2
+#Region "TimeHistAbs"
+
+    Private Sub TimeHistAbsToolStripButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TimeHistAbsToolStripButton.Click
+        Dim l_count As Int32
+        Dim SearchDone As Boolean
+        Dim SearchIndex As Int32
+        SearchDone = False
+        SearchIndex = 0
+
+        For l_count = 1 To MdiChildren.Length
+            If MdiChildren(l_count - 1).Name = "Time Hist Abs" Then
+                SearchDone = True
+                SearchIndex = l_count - 1
+            End If
+        Next l_count
+
+        If MdiChildren.Length = 0 Or SearchDone = False Then
+
+            Dim NewMDIchildWinsow6 As New frmTimeHistAbs
+            NewMDIchildWinsow6.MdiParent = Me
+            NewMDIchildWinsow6.Text = "Time Hist Abs"
+            NewMDIchildWinsow6.Name = "Time Hist Abs"
+
+            SearchIndex = MdiChildren.Length - 1
+
+        End If
+
+        MdiChildren(SearchIndex).Show()
+        MdiChildren(SearchIndex).BringToFront()
+    End Sub
+#End Region
+
+#Region "Analysis"
+    Private Sub AnalysisToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AnalysisToolStripMenuItem.Click
+        If AnalysisToolStripMenuItem.Checked = True Then
+            AnalysisToolStripMenuItem.Checked = False
+            DoAnalysis = 0
+            Save_Ini()
+
+        Else
+            AnalysisToolStripMenuItem.Checked = True
+            DoAnalysis = 1
+            Save_Ini()
+
+        End If
+    End Sub
+#End Region
+
+    'Line3
+#Region "InitialDriver"
+    Private Sub InitialDriverToolStripButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles InitialDriverToolStripButton.Click
+        Dim l_count As Int32
+        Dim SearchDone As Boolean
+        Dim SearchIndex As Int32
+        SearchDone = False
+        SearchIndex = 0
+
+        For l_count = 1 To MdiChildren.Length
+            If MdiChildren(l_count - 1).Name = "Initial Driver" Then
+                SearchDone = True
+                SearchIndex = l_count - 1
+            End If
+        Next l_count
+
+        If MdiChildren.Length = 0 Or SearchDone = False Then
+
+            Dim NewMDIchildWinsow6 As New frmInitialDriver
+            NewMDIchildWinsow6.MdiParent = Me
+            NewMDIchildWinsow6.Text = "Initial Driver"
+            NewMDIchildWinsow6.Name = "Initial Driver"
+
+            SearchIndex = MdiChildren.Length - 1
+
+        End If
+
+        MdiChildren(SearchIndex).Show()
+        MdiChildren(SearchIndex).BringToFront()
+    End Sub
+
+#End Region
+
+    Private Sub DefineTeamLogoToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DefineTeamLogoToolStripMenuItem.Click
+        Dim of1Dlg As New OpenFileDialog
+        Dim temp As Integer
+        of1Dlg.InitialDirectory = MainDirectory
+        of1Dlg.Filter = "Pictures (*.jpg, *.bmp, *.png, *.tif)|*.jpg; *.bmp; *.png; *.tif|All files (*.*)|*.*"
+        If of1Dlg.ShowDialog(Me) = DialogResult.OK Then LogoFileName = of1Dlg.FileName
+
+        If Dir(LogoFileName) <> "" Then
+            'Get the file
+            CircuitMiddleImage = Bitmap.FromFile(LogoFileName)
+
+            'Resize the file
+            If CircuitMiddleImage.Height > 135 Then
+                frmCircuitMap.pbxTeamLogo.Height = 135
+                temp = CircuitMiddleImage.Width / CircuitMiddleImage.Height * 135
+                frmCircuitMap.pbxTeamLogo.Width = temp
+            Else
+                frmCircuitMap.pbxTeamLogo.Height = CircuitMiddleImage.Height
+                frmCircuitMap.pbxTeamLogo.Width = CircuitMiddleImage.Width
+            End If
+
+            If frmCircuitMap.pbxTeamLogo.Width > 135 Then
+                frmCircuitMap.pbxTeamLogo.Width = 135
+                temp = CircuitMiddleImage.Height / CircuitMiddleImage.Width * 135
+                frmCircuitMap.pbxTeamLogo.Height = temp
+            End If
+
+            'Fit the file
+            frmCircuitMap.pbxTeamLogo.Top = frmCircuitMap.pnlCircuit.Top + frmCircuitMap.pnlCircuit.Height / 2 - frmCircuitMap.pbxTeamLogo.Height / 2
+            frmCircuitMap.pbxTeamLogo.Left = frmCircuitMap.pnlCircuit.Left + frmCircuitMap.pnlCircuit.Width / 2 - frmCircuitMap.pbxTeamLogo.Width / 2
+
+            'Put the file in place
+            frmCircuitMap.pbxTeamLogo.Image = CircuitMiddleImage
+            frmCircuitMap.pbxTeamLogo.SizeMode = PictureBoxSizeMode.Zoom
+        End If
+    End Sub
+
+#Region "Save"
+    Private Sub SaveToolStripButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SaveToolStripButton.Click
+        Dim SaveFile1 As New SaveFileDialog
+        Dim PrntScreenFilePath As String
+        Dim l_count As Int32
+        SaveFile1.InitialDirectory = MainDirectory
+        SaveFile1.Filter = "View Setting files (*.set)|*.set|all files (*.*)|*.*"
+        SaveFile1.FileName = "ViewSettings"
+
+        'DISPLAY DIALOG
+        If SaveFile1.ShowDialog(Me) = DialogResult.OK Then
+
+            PrntScreenFilePath = SaveFile1.FileName
+
+            'VIEW SETTINGS
+            FileClose(1)
+            FileOpen(1, PrntScreenFilePath, OpenMode.Output)
+
+            PrintLine(1, "[mdiChildren settings]")
+
+            For l_count = 1 To MdiChildren.Length
+                PrintLine(1, MdiChildren(l_count - 1).Name & ": " & MdiChildren(l_count - 1).Top & " !" & MdiChildren(l_count - 1).Left & " §" & MdiChildren(l_count - 1).Height & " $" & MdiChildren(l_count - 1).Width & ";")
+            Next l_count
+
+            FileClose(1)
+        End If
+
+
+    End Sub
+    Private Sub SaveToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SaveToolStripMenuItem.Click
+        On Error GoTo ViewSetHandler
+        Dim SaveFile1 As New SaveFileDialog
+        Dim PrntScreenFilePath As String
+        Dim l_count As Int32
+        SaveFile1.InitialDirectory = MainDirectory
+        SaveFile1.Filter = "View Setting files (*.set)|*.set|all files (*.*)|*.*"
+        SaveFile1.FileName = "ViewSettings"
+
+        'DISPLAY DIALOG
+        If SaveFile1.ShowDialog(Me) = DialogResult.OK Then
+
+            PrntScreenFilePath = SaveFile1.FileName
+
+            'VIEW SETTINGS
+            FileClose(1)
+            FileOpen(1, PrntScreenFilePath, OpenMode.Output)
+
+            PrintLine(1, "[mdiChildren settings]")
+
+            For l_count = 1 To MdiChildren.Length
+                PrintLine(1, MdiChildren(l_count - 1).Name & ": " & MdiChildren(l_count - 1).Top & " !" & MdiChildren(l_count - 1).Left & " §" & MdiChildren(l_count - 1).Height & " $" & MdiChildren(l_count - 1).Width & ";")
+            Next l_count
+
+            FileClose(1)
+        End If
+
+        Exit Sub
+ViewSetHandler:
+        FileClose(1)
+    End Sub
+    Private Sub mdiRaceAlyzer_Activate(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated
+
+        Dim hndl1, hndl2 As Integer
+
+        hndl1 = WindowFromPoint(&H12C000001B9L)                              'TopLeft
+        hndl2 = WindowFromPoint((&H12C00000000L + Screen.PrimaryScreen.Bounds.Width) - 1)  'TopRight
+
+        If hndl1 <> frmCircuitMap.Handle Or hndl2 <> frmCircuitMap.Handle Then frmCircuitMap.Activate()
+    End Sub
+#End Region
+
+#Region "fileID"
+    Private Sub DefineFileIDToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DefineFileIDToolStripMenuItem.Click
+        Dim customString As String
+        Dim FileStartID As Long
+
+        FileStartID = FileID
+
+        customString = InputBox("Define Start File ID", "Start ID", Trim(Str(FileStartID)))
+        If customString = "" Then
+            FileID = FileStartID
+        Else
+            FileID = Format(Val(customString), "0")
+        End If
+        Save_Ini()
+    End Sub
+#End Region
+
+#Region "GapHist"
+
+    Private Sub GapHistToolStripButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles GapHistToolStripButton.Click
+        Dim l_count As Int32
+        Dim SearchDone As Boolean
+        Dim SearchIndex As Int32
+
+        SearchDone = False
+        SearchIndex = 0
+
+        For l_count = 1 To MdiChildren.Length
+            If MdiChildren(l_count - 1).Name = "Gap Hist" Then
+                SearchDone = True
+                SearchIndex = l_count - 1
+            End If
+        Next l_count
+
+        If MdiChildren.Length = 0 Or SearchDone = False Then
+
+            Dim NewMDIchildWinsow6 As New frmGapHist
+            NewMDIchildWinsow6.MdiParent = Me
+            NewMDIchildWinsow6.Text = "Gap Hist"
+            NewMDIchildWinsow6.Name = "Gap Hist"
+
+            SearchIndex = MdiChildren.Length - 1
+
+        End If
+
+        MdiChildren(SearchIndex).Show()
+        MdiChildren(SearchIndex).BringToFront()
+    End Sub
+#End Region
+
+#Region "Interval"
+
+    Private Sub IntervalToolStripButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles IntervalToolStripButton.Click
+        Dim l_count As Int32
+        Dim SearchDone As Boolean
+        Dim SearchIndex As Int32
+
+        SearchDone = False
+        SearchIndex = 0
+
+        For l_count = 1 To MdiChildren.Length
+            If MdiChildren(l_count - 1).Name = "Interval" Then
+                SearchDone = True
+                SearchIndex = l_count - 1
+            End If
+        Next l_count
+
+        If MdiChildren.Length = 0 Or SearchDone = False Then
+
+            Dim NewMDIchildWinsow6 As New frmInterval
+            NewMDIchildWinsow6.MdiParent = Me
+            NewMDIchildWinsow6.Text = "Interval"
+            NewMDIchildWinsow6.Name = "Interval"
+
+            SearchIndex = MdiChildren.Length - 1
+
+        End If
+
+        MdiChildren(SearchIndex).Show()
+        MdiChildren(SearchIndex).BringToFront()
+    End Sub
+#End Region
+
+#Region "Position"
+
+    Private Sub PositionToolStripButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PositionToolStripButton.Click
+        Dim l_count As Int32
+        Dim SearchDone As Boolean
+        Dim SearchIndex As Int32
+
+        SearchDone = False
+        SearchIndex = 0
+
+        For l_count = 1 To MdiChildren.Length
+            If MdiChildren(l_count - 1).Name = "Position" Then
+                SearchDone = True
+                SearchIndex = l_count - 1
+            End If
+        Next l_count
+
+        If MdiChildren.Length = 0 Or SearchDone = False Then
+
+            Dim NewMDIchildWinsow6 As New frmPosition
+            NewMDIchildWinsow6.MdiParent = Me
+            NewMDIchildWinsow6.Text = "Position"
+            NewMDIchildWinsow6.Name = "Position"
+
+            SearchIndex = MdiChildren.Length - 1
+
+        End If
+
+        MdiChildren(SearchIndex).Show()
+        MdiChildren(SearchIndex).BringToFront()
+    End Sub
+#End Region
+
+#Region "GapGraph"
+    Private Sub GapGraphToolStripButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles GapGraphToolStripButton.Click
+        Dim l_count As Int32
+        Dim SearchDone As Boolean
+        Dim SearchIndex As Int32
+
+        SearchDone = False
+        SearchIndex = 0
+
+        For l_count = 1 To MdiChildren.Length
+            If MdiChildren(l_count - 1).Name = "Gap Graph" Then
+                SearchDone = True
+                SearchIndex = l_count - 1
+            End If
+        Next l_count
+
+        If MdiChildren.Length = 0 Or SearchDone = False Then
+
+            Dim NewMDIchildWinsow6 As New frmGapGraph
+            NewMDIchildWinsow6.MdiParent = Me
+            NewMDIchildWinsow6.Text = "Gap Graph"
+            NewMDIchildWinsow6.Name = "Gap Graph"
+
+            SearchIndex = MdiChildren.Length - 1
+
+        End If
+
+        MdiChildren(SearchIndex).Show()
+        MdiChildren(SearchIndex).BringToFront()
+
+        If MdiChildren.Length = 0 Or SearchDone = False Then
+        End If
+
+
+    End Sub
+#End Region
+
+#Region "F Lap Time"
+
+    Private Sub FLapTimeGraphToolStripButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles FLapTimeGraphToolStripButton.Click
+        Dim l_count As Int32
+        Dim SearchDone As Boolean
+        Dim SearchIndex As Int32
+
+        SearchDone = False
+        SearchIndex = 0
+
+        For l_count = 1 To MdiChildren.Length
+            If MdiChildren(l_count - 1).Name = "Future Lap Time Graph" Then
+                SearchDone = True
+                SearchIndex = l_count - 1
+            End If
+        Next l_count
+
+        If MdiChildren.Length = 0 Or SearchDone = False Then
+
+            Dim NewMDIchildWinsow6 As New frmFLapTimeGraph
+            NewMDIchildWinsow6.MdiParent = Me
+            NewMDIchildWinsow6.Text = "Future Lap Time Graph"
+            NewMDIchildWinsow6.Name = "Future Lap Time Graph"
+
+            SearchIndex = MdiChildren.Length - 1
+
+        End If
+
+        MdiChildren(SearchIndex).Show()
+        MdiChildren(SearchIndex).BringToFront()
+    End Sub
+#End Region
+
+#Region "Nostradamus"
+    Private Sub NostradamusToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles NostradamusToolStripMenuItem.Click
+        If NostradamusToolStripMenuItem.Checked = True Then
+            NostradamusToolStripMenuItem.Checked = False
+            DoNostradamus = 0
+            Save_Ini()
+
+        Else
+            NostradamusToolStripMenuItem.Checked = True
+
+            DoNostradamus = 1
+            CalcRemainingLaps()
+            Save_Ini()
+        End If
+    End Sub
+#End Region
+
+#Region "Pitstop"
+    Private Sub PitstopsToolStripButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PitstopsToolStripButton.Click
+        Dim l_count As Int32
+        Dim SearchDone As Boolean
+        Dim SearchIndex As Int32
+
+        SearchDone = False
+        SearchIndex = 0
+
+        For l_count = 1 To MdiChildren.Length
+            If MdiChildren(l_count - 1).Name = "Pitstops" Then
+                SearchDone = True
+                SearchIndex = l_count - 1
+            End If
+        Next l_count
+
+        If MdiChildren.Length = 0 Or SearchDone = False Then
+
+
+            Dim NewMDIchildWinsow6 As New frmPitstops
+            NewMDIchildWinsow6.MdiParent = Me
+            NewMDIchildWinsow6.Text = "Pitstops"
+            NewMDIchildWinsow6.Name = "Pitstops"
+
+            SearchIndex = MdiChildren.Length - 1
+
+        End If
+
+        MdiChildren(SearchIndex).Show()
+        MdiChildren(SearchIndex).BringToFront()
+
+        If MdiChildren.Length = 0 Or SearchDone = False Then
+        End If
+
+
+    End Sub
+#End Region
+
+#Region "VirtualResult"
+    Private Sub VirtualResultToolStripButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles VirtualResultToolStripButton.Click
+        Dim l_count As Int32
+        Dim SearchDone As Boolean
+        Dim SearchIndex As Int32
+
+        SearchDone = False
+        SearchIndex = 0
+
+        For l_count = 1 To MdiChildren.Length
+            If MdiChildren(l_count - 1).Name = "Virtual Result" Then
+                SearchDone = True
+                SearchIndex = l_count - 1
+            End If
+        Next l_count
+
+        If MdiChildren.Length = 0 Or SearchDone = False Then
+
+
+            Dim NewMDIchildWinsow6 As New frmVirtualResult
+            NewMDIchildWinsow6.MdiParent = Me
+            NewMDIchildWinsow6.Text = "Virtual Result"
+            NewMDIchildWinsow6.Name = "Virtual Result"
+
+            SearchIndex = MdiChildren.Length - 1
+
+        End If
+
+        MdiChildren(SearchIndex).Show()
+        MdiChildren(SearchIndex).BringToFront()
+    End Sub
+#End Region
+
+#End Region
+
+End Class

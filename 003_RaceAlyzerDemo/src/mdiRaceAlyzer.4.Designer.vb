@@ -1,0 +1,4 @@
+Partial Class mdiRaceAlyzer
+    Inherits System.Windows.Forms.Form
+
+End Class

@@ -1,0 +1,31 @@
+Imports System.IO.File
+Imports System.IO.Directory
+
+
+Partial Public Class mdiRaceAlyzer
+
+#Region " DECLARATIONS: WINDOW AND GLOBAL VARIABLE "
+
+#Region " Window variables "
+
+    Dim Test_Time As Double
+    ''' <summary>
+    ''' The Long packs the screen point: X in the low 32 bits, Y in the high 32 bits.
+    ''' </summary>
+    Private Declare Function WindowFromPoint Lib "user32" (ByVal Point As Long) As Int32
+
+#End Region
+
+#Region " Initialize the MDI Parent form, show the dockpanel"
+
+    'Create a new instance of the MDI Parent form itself
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Public Sub New()
+        InitializeComponent()
+    End Sub
+
+#End Region
+
+#End Region
+
+End Class
