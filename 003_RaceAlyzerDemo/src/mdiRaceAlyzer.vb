@@ -9,10 +9,6 @@ Partial Public Class mdiRaceAlyzer
 #Region " Window variables "
 
     Dim Test_Time As Double
-    ''' <summary>
-    ''' The Long packs the screen point: X in the low 32 bits, Y in the high 32 bits.
-    ''' </summary>
-    Private Declare Function WindowFromPoint Lib "user32" (ByVal Point As Long) As Int32
 
 #End Region
 
