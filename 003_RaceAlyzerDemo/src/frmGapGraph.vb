@@ -41,7 +41,7 @@ Public Class frmGapGraph
             Dim G As System.Drawing.Graphics = _chtP.CreateGraphics()
             ' Spans the plot width without the margins. For example, a width of 800 gives x from
             ' 95 to 720.
-            G.DrawLine(Pens.Black, chtGapGraph.Width / 10 + 15, globPoint.Y, chtGapGraph.Width - chtGapGraph.Width / 10, _
+            G.DrawLine(Pens.Black, CSng(chtGapGraph.Width / 10 + 15), globPoint.Y, CSng(chtGapGraph.Width - chtGapGraph.Width / 10), _
             globPoint.Y)
         End If
         Clicked = True					'set variable to click
@@ -112,9 +112,9 @@ Public Class frmGapGraph
                 ' erase the previous pair of lines before both are drawn again.
                 chtGapGraph.RefreshChart()		'Refresh the chart so that no markings get drawn several times
                 Dim G As System.Drawing.Graphics = chtC.CreateGraphics()
-                G.DrawLine(Pens.Black, chtGapGraph.Width / 10 + 15, globPoint.Y, chtGapGraph.Width - chtGapGraph.Width / 10, _
+                G.DrawLine(Pens.Black, CSng(chtGapGraph.Width / 10 + 15), globPoint.Y, CSng(chtGapGraph.Width - chtGapGraph.Width / 10), _
                 globPoint.Y)	'draw the first marking line
-                G.DrawLine(Pens.Black, chtGapGraph.Width / 10 + 15, _point.Y, chtGapGraph.Width - chtGapGraph.Width / 10, _
+                G.DrawLine(Pens.Black, CSng(chtGapGraph.Width / 10 + 15), _point.Y, CSng(chtGapGraph.Width - chtGapGraph.Width / 10), _
                 _point.Y)	'draw the second, moving marking line
             End If
         End If

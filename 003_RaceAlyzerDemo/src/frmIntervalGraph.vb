@@ -44,7 +44,7 @@ Partial Public Class frmIntervalGraph
             ' This line is painted straight onto the control and is not kept, so the next chart
             ' repaint removes it. It spans from Width/10+15 to Width*9/10. For example, a width of
             ' 877 gives x from 102.7 to 789.3.
-            lGraphics.DrawLine(System.Drawing.Pens.Black, chtIntervalGraph.Width / 10 + 15, globPoint.Y, chtIntervalGraph.Width - chtIntervalGraph.Width / 10, globPoint.Y)
+            lGraphics.DrawLine(System.Drawing.Pens.Black, CSng(chtIntervalGraph.Width / 10 + 15), globPoint.Y, CSng(chtIntervalGraph.Width - chtIntervalGraph.Width / 10), globPoint.Y)
         End If
 
         ' While Clicked is True, the number box handlers skip their redraw and MouseMove draws the
@@ -119,8 +119,8 @@ Partial Public Class frmIntervalGraph
                 ' both the start line and the current line are painted again.
                 chtIntervalGraph.RefreshChart()
                 lGraphics = lGraph.CreateGraphics
-                lGraphics.DrawLine(System.Drawing.Pens.Black, chtIntervalGraph.Width / 10 + 15, globPoint.Y, chtIntervalGraph.Width - chtIntervalGraph.Width / 10, globPoint.Y)
-                lGraphics.DrawLine(System.Drawing.Pens.Black, chtIntervalGraph.Width / 10 + 15, lPoint.Y, chtIntervalGraph.Width - chtIntervalGraph.Width / 10, lPoint.Y)
+                lGraphics.DrawLine(System.Drawing.Pens.Black, CSng(chtIntervalGraph.Width / 10 + 15), globPoint.Y, CSng(chtIntervalGraph.Width - chtIntervalGraph.Width / 10), globPoint.Y)
+                lGraphics.DrawLine(System.Drawing.Pens.Black, CSng(chtIntervalGraph.Width / 10 + 15), lPoint.Y, CSng(chtIntervalGraph.Width - chtIntervalGraph.Width / 10), lPoint.Y)
             End If
         End If
     End Sub

@@ -20,7 +20,7 @@ Public Class frmLoadHoleRace
 
     End Sub
     Private Sub btnOK_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnOK.Click
-        StartDrawingAfterLoadHoleRace = Timer
+        StartDrawingAfterLoadHoleRace = DateAndTime.Timer
         mdiRaceAlyzer.LoadWholeRaceToolStripMenuItem.Checked = False
         CaptureRate = oldCaptureRate
         frmCircuitMap.tmr_Cars.Enabled = True

@@ -163,7 +163,7 @@ Module modGeneral
 		Dim TmpNo As Object
 		Dim HelpPos2 As Integer
 		Dim HelpEnd As Long
-		Dim Start As Long
+		Dim Start As Integer
 		Dim HelpStart As Integer
 		Dim L As Long
 		Dim Sec1 As String
