@@ -112,7 +112,7 @@ Partial Public Class mdiRaceAlyzer
 #Region "Toolstrip"
     'Line1
 #Region "LapTime"
-    Private Sub LapTimeGraphToolStripButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LapTimeGraphToolStripButton.Click
+    Private Sub LapTimeGraphToolStripButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LapTimeGraphToolStripButton.Click, LapTimeGraphToolStripMenuItem.Click
         Dim l_count As Int32
         Dim SearchDone As Boolean
         Dim SearchIndex As Int32
@@ -232,7 +232,7 @@ Partial Public Class mdiRaceAlyzer
     'Line2
 #Region "TimeHistAbs"
 
-    Private Sub TimeHistAbsToolStripButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TimeHistAbsToolStripButton.Click
+    Private Sub TimeHistAbsToolStripButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TimeHistAbsToolStripButton.Click, LaptimeTableToolStripMenuItem.Click
         Dim l_count As Int32
         Dim SearchDone As Boolean
         Dim SearchIndex As Int32
@@ -280,7 +280,7 @@ Partial Public Class mdiRaceAlyzer
 
     'Line3
 #Region "InitialDriver"
-    Private Sub InitialDriverToolStripButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles InitialDriverToolStripButton.Click
+    Private Sub InitialDriverToolStripButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles InitialDriverToolStripButton.Click, InitialDriverTableToolStripMenuItem.Click
         Dim l_count As Int32
         Dim SearchDone As Boolean
         Dim SearchIndex As Int32
@@ -438,7 +438,7 @@ ViewSetHandler:
 
 #Region "GapHist"
 
-    Private Sub GapHistToolStripButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles GapHistToolStripButton.Click
+    Private Sub GapHistToolStripButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles GapHistToolStripButton.Click, GapTableToolStripMenuItem.Click
         Dim l_count As Int32
         Dim SearchDone As Boolean
         Dim SearchIndex As Int32
@@ -471,7 +471,7 @@ ViewSetHandler:
 
 #Region "Interval"
 
-    Private Sub IntervalToolStripButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles IntervalToolStripButton.Click
+    Private Sub IntervalToolStripButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles IntervalToolStripButton.Click, IntervalToolStripMenuItem.Click, LaptimeIntervalToolStripStatusLabel.Click
         Dim l_count As Int32
         Dim SearchDone As Boolean
         Dim SearchIndex As Int32
@@ -504,7 +504,7 @@ ViewSetHandler:
 
 #Region "Position"
 
-    Private Sub PositionToolStripButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PositionToolStripButton.Click
+    Private Sub PositionToolStripButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PositionToolStripButton.Click, PositionTableToolStripMenuItem.Click
         Dim l_count As Int32
         Dim SearchDone As Boolean
         Dim SearchIndex As Int32
@@ -536,7 +536,7 @@ ViewSetHandler:
 #End Region
 
 #Region "GapGraph"
-    Private Sub GapGraphToolStripButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles GapGraphToolStripButton.Click
+    Private Sub GapGraphToolStripButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles GapGraphToolStripButton.Click, GapGraphToolStripMenuItem.Click
         Dim l_count As Int32
         Dim SearchDone As Boolean
         Dim SearchIndex As Int32
@@ -574,7 +574,7 @@ ViewSetHandler:
 
 #Region "F Lap Time"
 
-    Private Sub FLapTimeGraphToolStripButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles FLapTimeGraphToolStripButton.Click
+    Private Sub FLapTimeGraphToolStripButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles FLapTimeGraphToolStripButton.Click, FLapTimeGraphToolStripMenuItem.Click
         Dim l_count As Int32
         Dim SearchDone As Boolean
         Dim SearchIndex As Int32
@@ -623,7 +623,7 @@ ViewSetHandler:
 #End Region
 
 #Region "Pitstop"
-    Private Sub PitstopsToolStripButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PitstopsToolStripButton.Click
+    Private Sub PitstopsToolStripButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PitstopsToolStripButton.Click, PitstopTableToolStripMenuItem.Click
         Dim l_count As Int32
         Dim SearchDone As Boolean
         Dim SearchIndex As Int32
@@ -661,7 +661,7 @@ ViewSetHandler:
 #End Region
 
 #Region "VirtualResult"
-    Private Sub VirtualResultToolStripButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles VirtualResultToolStripButton.Click
+    Private Sub VirtualResultToolStripButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles VirtualResultToolStripButton.Click, VirtualResultToolStripMenuItem.Click
         Dim l_count As Int32
         Dim SearchDone As Boolean
         Dim SearchIndex As Int32
@@ -693,6 +693,367 @@ ViewSetHandler:
     End Sub
 #End Region
 
+#End Region
+
+#Region "Toolstrip 2"
+#Region "IntervalGraph"
+    Private Sub IntervalGraphToolStripButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles IntervalGraphToolStripButton.Click, IntervalGraphToolStripMenuItem.Click
+        Dim l_count As Int32
+        Dim SearchDone As Boolean
+        Dim SearchIndex As Int32
+
+        SearchDone = False
+        SearchIndex = 0
+
+        For l_count = 1 To MdiChildren.Length
+            If MdiChildren(l_count - 1).Name = "Interval Graph" Then
+                SearchDone = True
+                SearchIndex = l_count - 1
+            End If
+        Next l_count
+
+        If MdiChildren.Length = 0 Or SearchDone = False Then
+
+            Dim NewMDIchildWinsow6 As New frmIntervalGraph
+            NewMDIchildWinsow6.MdiParent = Me
+            NewMDIchildWinsow6.Text = "Interval Graph"
+            NewMDIchildWinsow6.Name = "Interval Graph"
+
+            SearchIndex = MdiChildren.Length - 1
+
+        End If
+
+        MdiChildren(SearchIndex).Show()
+        MdiChildren(SearchIndex).BringToFront()
+    End Sub
+#End Region
+
+#Region "ReferencedGapGraph"
+    Private Sub ReferencedGapGraphToolStripButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ReferencedGapGraphToolStripButton.Click, ReferencedGapGraphToolStripMenuItem.Click
+        Dim l_count As Int32
+        Dim SearchDone As Boolean
+        Dim SearchIndex As Int32
+
+        SearchDone = False
+        SearchIndex = 0
+
+        For l_count = 1 To MdiChildren.Length
+            If MdiChildren(l_count - 1).Name = "Referenced Gap Graph" Then
+                SearchDone = True
+                SearchIndex = l_count - 1
+            End If
+        Next l_count
+
+        If MdiChildren.Length = 0 Or SearchDone = False Then
+
+            Dim NewMDIchildWinsow6 As New frmReferencedGapGraph
+            NewMDIchildWinsow6.MdiParent = Me
+            NewMDIchildWinsow6.Text = "Referenced Gap Graph"
+            NewMDIchildWinsow6.Name = "Referenced Gap Graph"
+
+            SearchIndex = MdiChildren.Length - 1
+
+        End If
+
+        MdiChildren(SearchIndex).Show()
+        MdiChildren(SearchIndex).BringToFront()
+    End Sub
+#End Region
+
+#Region "F Interval Graph"
+    Private Sub FIntervalGraphToolStripButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles FIntervalGraphToolStripButton.Click, FutureIntervalGraphToolStripMenuItem.Click
+        Dim l_count As Int32
+        Dim SearchDone As Boolean
+        Dim SearchIndex As Int32
+
+        SearchDone = False
+        SearchIndex = 0
+
+        For l_count = 1 To MdiChildren.Length
+            If MdiChildren(l_count - 1).Name = "Future Interval Graph" Then
+                SearchDone = True
+                SearchIndex = l_count - 1
+            End If
+        Next l_count
+
+        If MdiChildren.Length = 0 Or SearchDone = False Then
+
+            Dim NewMDIchildWinsow6 As New frmFIntervalGraph
+            NewMDIchildWinsow6.MdiParent = Me
+            NewMDIchildWinsow6.Text = "Future Interval Graph"
+            NewMDIchildWinsow6.Name = "Future Interval Graph"
+
+            SearchIndex = MdiChildren.Length - 1
+
+        End If
+
+        MdiChildren(SearchIndex).Show()
+        MdiChildren(SearchIndex).BringToFront()
+    End Sub
+#End Region
+
+#Region "F Referenced Gap Graph"
+    Private Sub FReferencedGapGraphToolStripButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles FReferencedGapGraphToolStripButton.Click, FutureReferencedGapGraphToolStripMenuItem.Click
+        Dim l_count As Int32
+        Dim SearchDone As Boolean
+        Dim SearchIndex As Int32
+
+        SearchDone = False
+        SearchIndex = 0
+
+        For l_count = 1 To MdiChildren.Length
+            If MdiChildren(l_count - 1).Name = "Future Referenced Gap Graph" Then
+                SearchDone = True
+                SearchIndex = l_count - 1
+            End If
+        Next l_count
+
+        If MdiChildren.Length = 0 Or SearchDone = False Then
+
+            Dim NewMDIchildWinsow6 As New frmFReferencedGapGraph
+            NewMDIchildWinsow6.MdiParent = Me
+            NewMDIchildWinsow6.Text = "Future Referenced Gap Graph"
+            NewMDIchildWinsow6.Name = "Future Referenced Gap Graph"
+
+            SearchIndex = MdiChildren.Length - 1
+
+        End If
+
+        MdiChildren(SearchIndex).Show()
+        MdiChildren(SearchIndex).BringToFront()
+    End Sub
+#End Region
+
+#Region "Two F Interval Graph"
+    Private Sub TwoFIntervalGraphToolStripButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TwoFIntervalGraphToolStripButton.Click, TwoFutureIntervalGraphToolStripMenuItem.Click
+        Dim l_count As Int32
+        Dim SearchDone As Boolean
+        Dim SearchIndex As Int32
+
+        SearchDone = False
+        SearchIndex = 0
+
+        For l_count = 1 To MdiChildren.Length
+            If MdiChildren(l_count - 1).Name = "Two Future Referenced Gap Graph" Then
+                SearchDone = True
+                SearchIndex = l_count - 1
+            End If
+        Next l_count
+
+        If MdiChildren.Length = 0 Or SearchDone = False Then
+
+            Dim NewMDIchildWinsow6 As New frm2FIntervalgraph
+            NewMDIchildWinsow6.MdiParent = Me
+            NewMDIchildWinsow6.Text = "Two Future Referenced Gap Graph"
+            NewMDIchildWinsow6.Name = "Two Future Referenced Gap Graph"
+
+            SearchIndex = MdiChildren.Length - 1
+
+        End If
+
+        MdiChildren(SearchIndex).Show()
+        MdiChildren(SearchIndex).BringToFront()
+    End Sub
+#End Region
+
+#Region "F Lap Time Table"
+    Private Sub FLapTimeTableToolStripButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles FLapTimeTableToolStripButton.Click, FLapTimeTableToolStripMenuItem.Click, FLaptimeResultToolStripStatusLabel.Click
+        Dim l_count As Int32
+        Dim SearchDone As Boolean
+        Dim SearchIndex As Int32
+
+        SearchDone = False
+        SearchIndex = 0
+
+        For l_count = 1 To MdiChildren.Length
+            If MdiChildren(l_count - 1).Name = "Future Lap Time Table" Then
+                SearchDone = True
+                SearchIndex = l_count - 1
+            End If
+        Next l_count
+
+        If MdiChildren.Length = 0 Or SearchDone = False Then
+
+            Dim NewMDIchildWinsow6 As New frmFLapTimeTable
+            NewMDIchildWinsow6.MdiParent = Me
+            NewMDIchildWinsow6.Text = "Future Lap Time Table"
+            NewMDIchildWinsow6.Name = "Future Lap Time Table"
+
+            SearchIndex = MdiChildren.Length - 1
+
+        End If
+
+        MdiChildren(SearchIndex).Show()
+        MdiChildren(SearchIndex).BringToFront()
+    End Sub
+#End Region
+
+#Region "F Gap Table"
+    Private Sub FGapTableToolStripButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles FGapTableToolStripButton.Click, FGapTableToolStripMenuItem.Click
+        Dim l_count As Int32
+        Dim SearchDone As Boolean
+        Dim SearchIndex As Int32
+
+        SearchDone = False
+        SearchIndex = 0
+
+        For l_count = 1 To MdiChildren.Length
+            If MdiChildren(l_count - 1).Name = "Future Gap Table" Then
+                SearchDone = True
+                SearchIndex = l_count - 1
+            End If
+        Next l_count
+
+        If MdiChildren.Length = 0 Or SearchDone = False Then
+
+            Dim NewMDIchildWinsow6 As New frmFGapTable
+            NewMDIchildWinsow6.MdiParent = Me
+            NewMDIchildWinsow6.Text = "Future Gap Table"
+            NewMDIchildWinsow6.Name = "Future Gap Table"
+
+            SearchIndex = MdiChildren.Length - 1
+
+        End If
+
+        MdiChildren(SearchIndex).Show()
+        MdiChildren(SearchIndex).BringToFront()
+    End Sub
+#End Region
+
+#Region "F Gap Graph"
+    Private Sub FGapGraphToolStripButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles FGapGraphToolStripButton.Click, FGapGraphToolStripMenuItem.Click
+        Dim l_count As Int32
+        Dim SearchDone As Boolean
+        Dim SearchIndex As Int32
+
+        SearchDone = False
+        SearchIndex = 0
+
+        For l_count = 1 To MdiChildren.Length
+            If MdiChildren(l_count - 1).Name = "Future Gap Graph" Then
+                SearchDone = True
+                SearchIndex = l_count - 1
+            End If
+        Next l_count
+
+        If MdiChildren.Length = 0 Or SearchDone = False Then
+
+            Dim NewMDIchildWinsow6 As New frmFGapGraph
+            NewMDIchildWinsow6.MdiParent = Me
+            NewMDIchildWinsow6.Text = "Future Gap Graph"
+            NewMDIchildWinsow6.Name = "Future Gap Graph"
+
+            SearchIndex = MdiChildren.Length - 1
+
+        End If
+
+        MdiChildren(SearchIndex).Show()
+        MdiChildren(SearchIndex).BringToFront()
+    End Sub
+#End Region
+
+#Region "Calibrate"
+    Private Sub CalibrateToolStripButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CalibrateToolStripButton.Click
+        Dim l_count As Int32
+        Dim SearchDone As Boolean
+        Dim SearchIndex As Int32
+
+        SearchDone = False
+        SearchIndex = 0
+
+        For l_count = 1 To MdiChildren.Length
+            If MdiChildren(l_count - 1).Name = "Calibrate" Then
+                SearchDone = True
+                SearchIndex = l_count - 1
+            End If
+        Next l_count
+
+        If MdiChildren.Length = 0 Or SearchDone = False Then
+
+            Dim NewMDIchildWinsow6 As New frmCalibrate
+            NewMDIchildWinsow6.MdiParent = Me
+            NewMDIchildWinsow6.Text = "Calibrate"
+            NewMDIchildWinsow6.Name = "Calibrate"
+
+            SearchIndex = MdiChildren.Length - 1
+
+        End If
+
+        MdiChildren(SearchIndex).Show()
+        MdiChildren(SearchIndex).BringToFront()
+    End Sub
+#End Region
+#End Region
+
+#Region "View"
+    Private Sub CaptureStripToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CaptureStripToolStripMenuItem.Click
+        ' The item has no CheckOnClick, so the click switches its check itself.
+        CaptureStripToolStripMenuItem.Checked = Not CaptureStripToolStripMenuItem.Checked
+        CaptureStrip.Visible = CaptureStripToolStripMenuItem.Checked
+    End Sub
+#End Region
+
+#Region "Paths"
+    Private Sub DefineMainPathToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DefineMainPathToolStripMenuItem.Click
+        FolderBrowserDialogMain.Description = "Select main folder containing a 'SetupDemo' folder."
+        FolderBrowserDialogMain.SelectedPath = MainDirectory
+        If FolderBrowserDialogMain.ShowDialog() = DialogResult.OK Then
+            MainDirectory = FolderBrowserDialogMain.SelectedPath
+            Save_Ini()
+        End If
+    End Sub
+
+    Private Sub SavingArrayPathToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SavingArrayPathToolStripMenuItem.Click
+        FolderBrowserDialogDataArray.Description = "Select folder for saving the data arrays."
+        FolderBrowserDialogDataArray.SelectedPath = DataArrayDirectory
+        If FolderBrowserDialogDataArray.ShowDialog() = DialogResult.OK Then
+            DataArrayDirectory = FolderBrowserDialogDataArray.SelectedPath
+            Save_Ini()
+        End If
+    End Sub
+#End Region
+
+#Region "Units"
+    Private Sub cmbUnits_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmbUnits.SelectedIndexChanged
+        Dim OldUnitLiter As Double = multiplicateUnitLiter
+        Dim OldUnitKilogramm As Double = multiplicateUnitKilogramm
+        Dim Temp As String
+
+        ' Factors from the shown unit to litres and kilograms: imperial gallon and pound.
+        If cmbUnits.SelectedItem = "imperial" Then
+            multiplicateUnitLiter = 4.54609
+            multiplicateUnitKilogramm = 0.45359237
+            FuelPerLapUnitToolStripLabel.Text = "gal"
+            FlowRateUnitToolStripLabel.Text = "gal/s"
+            WeightEffectToolStripLabel.Text = "s/lb"
+        Else
+            multiplicateUnitLiter = 1
+            multiplicateUnitKilogramm = 1
+            FuelPerLapUnitToolStripLabel.Text = "l"
+            FlowRateUnitToolStripLabel.Text = "l/s"
+            WeightEffectToolStripLabel.Text = "s/kg"
+        End If
+
+        ' While Load_Event sets the unit, the values read with it are already in that unit.
+        If IsThisFirstEventLoad Then Exit Sub
+
+        Temp = Format(Val(txtFuelPerLap.Text) * OldUnitLiter / multiplicateUnitLiter, "0.0###")
+        PointToComma(Temp)
+        txtFuelPerLap.Text = Temp
+        Temp = Format(Val(txtFlowRate.Text) * OldUnitLiter / multiplicateUnitLiter, "0.0###")
+        PointToComma(Temp)
+        txtFlowRate.Text = Temp
+        ' Seconds per weight unit: a heavier unit costs more time.
+        Temp = Format(Val(txtWeightEffect.Text) * multiplicateUnitKilogramm / OldUnitKilogramm, "0.0###")
+        PointToComma(Temp)
+        txtWeightEffect.Text = Temp
+    End Sub
+#End Region
+
+#Region "About"
+    Private Sub AboutToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AboutToolStripMenuItem.Click
+        frmAbout.ShowDialog(Me)
+    End Sub
 #End Region
 
 End Class
