@@ -64,6 +64,33 @@ Public Class MainWindowTests
     End Sub
 
     <Fact>
+    Public Sub SaveAndOpenRestoreTheWindowsTheButtonsOpened()
+        Dim viewSettings As String = Path.Combine(Temp, "ViewSettings.set")
+        Dim answer As Action(Of Form) = Sub(dialog)
+                                            ' The file dialog's name box is the combo box that shows no filter.
+                                            For Each box As Control In dialog.Controls
+                                                If box.GetType() Is GetType(ComboBox) AndAlso Not box.Text.Contains("(*.") Then box.Text = viewSettings
+                                            Next
+                                            dialog.AcceptButton.PerformClick()
+                                        End Sub
+        Directory.CreateDirectory(Temp)
+        MainDirectory = Temp
+        Dim opened As New List(Of String)
+        For Each row As Object() In Windows
+            If Not opened.Contains(row(2)) Then
+                Item(row(0)).PerformClick()
+                opened.Add(row(2))
+            End If
+        Next
+
+        WhileModal(Main.SaveToolStripMenuItem, answer)
+        Main.CloseAllToolStripMenuItem.PerformClick()
+        Assert.Empty(Main.MdiChildren)
+        WhileModal(Main.OpenToolStripMenuItem, answer)
+        Assert.Equal(opened, Array.ConvertAll(Main.MdiChildren, Function(child) child.Name))
+    End Sub
+
+    <Fact>
     Public Sub CaptureStripItemHidesAndShowsTheStrip()
         ' Visible reads False while the main window is hidden, so the strip's changes are counted.
         Dim changes As Integer
