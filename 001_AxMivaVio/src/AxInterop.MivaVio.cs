@@ -8,6 +8,469 @@ namespace AxMivaVio
     
     
     /// <summary>
+    /// Windows Forms host of the chart control (VtChartClass). The chart raises its events into
+    /// an AxVtChartEventMulticaster, which calls the RaiseOnX methods below; each raises the event
+    /// of the same name to the handlers attached to this control.
+    /// </summary>
+    public class AxVtChart : System.Windows.Forms.AxHost
+    {
+        
+        private MivaVio._DVtChart ocx;
+        
+        private AxVtChartEventMulticaster eventMulticaster;
+        
+        private System.Windows.Forms.AxHost.ConnectionPointCookie cookie;
+        
+        public AxVtChart() : 
+                base("5a721580-5af0-11ce-8384-0020af2337f2")
+        {
+        }
+        
+        public event _DVtChartEvents_ChartSelectedEventHandler ChartSelected;
+        public event _DVtChartEvents_TitleSelectedEventHandler TitleSelected;
+        public event _DVtChartEvents_FootnoteSelectedEventHandler FootnoteSelected;
+        public event _DVtChartEvents_LegendSelectedEventHandler LegendSelected;
+        public event _DVtChartEvents_PlotSelectedEventHandler PlotSelected;
+        public event _DVtChartEvents_AxisSelectedEventHandler AxisSelected;
+        public event _DVtChartEvents_AxisLabelSelectedEventHandler AxisLabelSelected;
+        public event _DVtChartEvents_AxisTitleSelectedEventHandler AxisTitleSelected;
+        public event _DVtChartEvents_PointSelectedEventHandler PointSelected;
+        public event _DVtChartEvents_PointLabelSelectedEventHandler PointLabelSelected;
+        public event _DVtChartEvents_SeriesSelectedEventHandler SeriesSelected;
+        public event _DVtChartEvents_SeriesLabelSelectedEventHandler SeriesLabelSelected;
+        public event _DVtChartEvents_ChartActivatedEventHandler ChartActivated;
+        public event _DVtChartEvents_TitleActivatedEventHandler TitleActivated;
+        public event _DVtChartEvents_FootnoteActivatedEventHandler FootnoteActivated;
+        public event _DVtChartEvents_LegendActivatedEventHandler LegendActivated;
+        public event _DVtChartEvents_PlotActivatedEventHandler PlotActivated;
+        public event _DVtChartEvents_AxisActivatedEventHandler AxisActivated;
+        public event _DVtChartEvents_AxisLabelActivatedEventHandler AxisLabelActivated;
+        public event _DVtChartEvents_AxisTitleActivatedEventHandler AxisTitleActivated;
+        public event _DVtChartEvents_PointActivatedEventHandler PointActivated;
+        public event _DVtChartEvents_PointLabelActivatedEventHandler PointLabelActivated;
+        public event _DVtChartEvents_SeriesActivatedEventHandler SeriesActivated;
+        public event _DVtChartEvents_SeriesLabelActivatedEventHandler SeriesLabelActivated;
+        public event EventHandler ClickEvent;
+        public event EventHandler DblClick;
+        public event _DVtChartEvents_KeyDownEventHandler KeyDownEvent;
+        public event _DVtChartEvents_KeyPressEventHandler KeyPressEvent;
+        public event _DVtChartEvents_KeyUpEventHandler KeyUpEvent;
+        public event _DVtChartEvents_MouseDownEventHandler MouseDownEvent;
+        public event _DVtChartEvents_MouseMoveEventHandler MouseMoveEvent;
+        public event _DVtChartEvents_MouseUpEventHandler MouseUpEvent;
+        public event EventHandler ApplyChanges;
+        public event _DVtChartEvents_AxisUpdatedEventHandler AxisUpdated;
+        public event _DVtChartEvents_AxisLabelUpdatedEventHandler AxisLabelUpdated;
+        public event _DVtChartEvents_AxisTitleUpdatedEventHandler AxisTitleUpdated;
+        public event _DVtChartEvents_ChartUpdatedEventHandler ChartUpdated;
+        public event _DVtChartEvents_FootnoteUpdatedEventHandler FootnoteUpdated;
+        public event _DVtChartEvents_LegendUpdatedEventHandler LegendUpdated;
+        public event _DVtChartEvents_PlotUpdatedEventHandler PlotUpdated;
+        public event _DVtChartEvents_PointUpdatedEventHandler PointUpdated;
+        public event _DVtChartEvents_PointLabelUpdatedEventHandler PointLabelUpdated;
+        public event _DVtChartEvents_SeriesUpdatedEventHandler SeriesUpdated;
+        public event _DVtChartEvents_SeriesLabelUpdatedEventHandler SeriesLabelUpdated;
+        public event _DVtChartEvents_TitleUpdatedEventHandler TitleUpdated;
+        public event _DVtChartEvents_DataUpdatedEventHandler DataUpdated;
+        public event EventHandler DonePainting;
+        
+        /// <summary>
+        /// Connects the multicaster to the chart's _DVtChartEvents source once the control exists.
+        /// </summary>
+        protected override void CreateSink()
+        {
+            this.eventMulticaster = new AxVtChartEventMulticaster(this);
+            this.cookie = new System.Windows.Forms.AxHost.ConnectionPointCookie(this.ocx, this.eventMulticaster, typeof(MivaVio._DVtChartEvents));
+        }
+        
+        protected override void DetachSink()
+        {
+            this.cookie.Disconnect();
+        }
+        
+        protected override void AttachInterfaces()
+        {
+            this.ocx = ((MivaVio._DVtChart)(this.GetOcx()));
+        }
+        
+        internal void RaiseOnChartSelected(object sender, _DVtChartEvents_ChartSelectedEvent e)
+        {
+            if ((this.ChartSelected != null))
+            {
+                this.ChartSelected(sender, e);
+            }
+        }
+        
+        internal void RaiseOnTitleSelected(object sender, _DVtChartEvents_TitleSelectedEvent e)
+        {
+            if ((this.TitleSelected != null))
+            {
+                this.TitleSelected(sender, e);
+            }
+        }
+        
+        internal void RaiseOnFootnoteSelected(object sender, _DVtChartEvents_FootnoteSelectedEvent e)
+        {
+            if ((this.FootnoteSelected != null))
+            {
+                this.FootnoteSelected(sender, e);
+            }
+        }
+        
+        internal void RaiseOnLegendSelected(object sender, _DVtChartEvents_LegendSelectedEvent e)
+        {
+            if ((this.LegendSelected != null))
+            {
+                this.LegendSelected(sender, e);
+            }
+        }
+        
+        internal void RaiseOnPlotSelected(object sender, _DVtChartEvents_PlotSelectedEvent e)
+        {
+            if ((this.PlotSelected != null))
+            {
+                this.PlotSelected(sender, e);
+            }
+        }
+        
+        internal void RaiseOnAxisSelected(object sender, _DVtChartEvents_AxisSelectedEvent e)
+        {
+            if ((this.AxisSelected != null))
+            {
+                this.AxisSelected(sender, e);
+            }
+        }
+        
+        internal void RaiseOnAxisLabelSelected(object sender, _DVtChartEvents_AxisLabelSelectedEvent e)
+        {
+            if ((this.AxisLabelSelected != null))
+            {
+                this.AxisLabelSelected(sender, e);
+            }
+        }
+        
+        internal void RaiseOnAxisTitleSelected(object sender, _DVtChartEvents_AxisTitleSelectedEvent e)
+        {
+            if ((this.AxisTitleSelected != null))
+            {
+                this.AxisTitleSelected(sender, e);
+            }
+        }
+        
+        internal void RaiseOnPointSelected(object sender, _DVtChartEvents_PointSelectedEvent e)
+        {
+            if ((this.PointSelected != null))
+            {
+                this.PointSelected(sender, e);
+            }
+        }
+        
+        internal void RaiseOnPointLabelSelected(object sender, _DVtChartEvents_PointLabelSelectedEvent e)
+        {
+            if ((this.PointLabelSelected != null))
+            {
+                this.PointLabelSelected(sender, e);
+            }
+        }
+        
+        internal void RaiseOnSeriesSelected(object sender, _DVtChartEvents_SeriesSelectedEvent e)
+        {
+            if ((this.SeriesSelected != null))
+            {
+                this.SeriesSelected(sender, e);
+            }
+        }
+        
+        internal void RaiseOnSeriesLabelSelected(object sender, _DVtChartEvents_SeriesLabelSelectedEvent e)
+        {
+            if ((this.SeriesLabelSelected != null))
+            {
+                this.SeriesLabelSelected(sender, e);
+            }
+        }
+        
+        internal void RaiseOnChartActivated(object sender, _DVtChartEvents_ChartActivatedEvent e)
+        {
+            if ((this.ChartActivated != null))
+            {
+                this.ChartActivated(sender, e);
+            }
+        }
+        
+        internal void RaiseOnTitleActivated(object sender, _DVtChartEvents_TitleActivatedEvent e)
+        {
+            if ((this.TitleActivated != null))
+            {
+                this.TitleActivated(sender, e);
+            }
+        }
+        
+        internal void RaiseOnFootnoteActivated(object sender, _DVtChartEvents_FootnoteActivatedEvent e)
+        {
+            if ((this.FootnoteActivated != null))
+            {
+                this.FootnoteActivated(sender, e);
+            }
+        }
+        
+        internal void RaiseOnLegendActivated(object sender, _DVtChartEvents_LegendActivatedEvent e)
+        {
+            if ((this.LegendActivated != null))
+            {
+                this.LegendActivated(sender, e);
+            }
+        }
+        
+        internal void RaiseOnPlotActivated(object sender, _DVtChartEvents_PlotActivatedEvent e)
+        {
+            if ((this.PlotActivated != null))
+            {
+                this.PlotActivated(sender, e);
+            }
+        }
+        
+        internal void RaiseOnAxisActivated(object sender, _DVtChartEvents_AxisActivatedEvent e)
+        {
+            if ((this.AxisActivated != null))
+            {
+                this.AxisActivated(sender, e);
+            }
+        }
+        
+        internal void RaiseOnAxisLabelActivated(object sender, _DVtChartEvents_AxisLabelActivatedEvent e)
+        {
+            if ((this.AxisLabelActivated != null))
+            {
+                this.AxisLabelActivated(sender, e);
+            }
+        }
+        
+        internal void RaiseOnAxisTitleActivated(object sender, _DVtChartEvents_AxisTitleActivatedEvent e)
+        {
+            if ((this.AxisTitleActivated != null))
+            {
+                this.AxisTitleActivated(sender, e);
+            }
+        }
+        
+        internal void RaiseOnPointActivated(object sender, _DVtChartEvents_PointActivatedEvent e)
+        {
+            if ((this.PointActivated != null))
+            {
+                this.PointActivated(sender, e);
+            }
+        }
+        
+        internal void RaiseOnPointLabelActivated(object sender, _DVtChartEvents_PointLabelActivatedEvent e)
+        {
+            if ((this.PointLabelActivated != null))
+            {
+                this.PointLabelActivated(sender, e);
+            }
+        }
+        
+        internal void RaiseOnSeriesActivated(object sender, _DVtChartEvents_SeriesActivatedEvent e)
+        {
+            if ((this.SeriesActivated != null))
+            {
+                this.SeriesActivated(sender, e);
+            }
+        }
+        
+        internal void RaiseOnSeriesLabelActivated(object sender, _DVtChartEvents_SeriesLabelActivatedEvent e)
+        {
+            if ((this.SeriesLabelActivated != null))
+            {
+                this.SeriesLabelActivated(sender, e);
+            }
+        }
+        
+        internal void RaiseOnClickEvent(object sender, System.EventArgs e)
+        {
+            if ((this.ClickEvent != null))
+            {
+                this.ClickEvent(sender, e);
+            }
+        }
+        
+        internal void RaiseOnDblClick(object sender, System.EventArgs e)
+        {
+            if ((this.DblClick != null))
+            {
+                this.DblClick(sender, e);
+            }
+        }
+        
+        internal void RaiseOnKeyDownEvent(object sender, _DVtChartEvents_KeyDownEvent e)
+        {
+            if ((this.KeyDownEvent != null))
+            {
+                this.KeyDownEvent(sender, e);
+            }
+        }
+        
+        internal void RaiseOnKeyPressEvent(object sender, _DVtChartEvents_KeyPressEvent e)
+        {
+            if ((this.KeyPressEvent != null))
+            {
+                this.KeyPressEvent(sender, e);
+            }
+        }
+        
+        internal void RaiseOnKeyUpEvent(object sender, _DVtChartEvents_KeyUpEvent e)
+        {
+            if ((this.KeyUpEvent != null))
+            {
+                this.KeyUpEvent(sender, e);
+            }
+        }
+        
+        internal void RaiseOnMouseDownEvent(object sender, _DVtChartEvents_MouseDownEvent e)
+        {
+            if ((this.MouseDownEvent != null))
+            {
+                this.MouseDownEvent(sender, e);
+            }
+        }
+        
+        internal void RaiseOnMouseMoveEvent(object sender, _DVtChartEvents_MouseMoveEvent e)
+        {
+            if ((this.MouseMoveEvent != null))
+            {
+                this.MouseMoveEvent(sender, e);
+            }
+        }
+        
+        internal void RaiseOnMouseUpEvent(object sender, _DVtChartEvents_MouseUpEvent e)
+        {
+            if ((this.MouseUpEvent != null))
+            {
+                this.MouseUpEvent(sender, e);
+            }
+        }
+        
+        internal void RaiseOnApplyChanges(object sender, System.EventArgs e)
+        {
+            if ((this.ApplyChanges != null))
+            {
+                this.ApplyChanges(sender, e);
+            }
+        }
+        
+        internal void RaiseOnAxisUpdated(object sender, _DVtChartEvents_AxisUpdatedEvent e)
+        {
+            if ((this.AxisUpdated != null))
+            {
+                this.AxisUpdated(sender, e);
+            }
+        }
+        
+        internal void RaiseOnAxisLabelUpdated(object sender, _DVtChartEvents_AxisLabelUpdatedEvent e)
+        {
+            if ((this.AxisLabelUpdated != null))
+            {
+                this.AxisLabelUpdated(sender, e);
+            }
+        }
+        
+        internal void RaiseOnAxisTitleUpdated(object sender, _DVtChartEvents_AxisTitleUpdatedEvent e)
+        {
+            if ((this.AxisTitleUpdated != null))
+            {
+                this.AxisTitleUpdated(sender, e);
+            }
+        }
+        
+        internal void RaiseOnChartUpdated(object sender, _DVtChartEvents_ChartUpdatedEvent e)
+        {
+            if ((this.ChartUpdated != null))
+            {
+                this.ChartUpdated(sender, e);
+            }
+        }
+        
+        internal void RaiseOnFootnoteUpdated(object sender, _DVtChartEvents_FootnoteUpdatedEvent e)
+        {
+            if ((this.FootnoteUpdated != null))
+            {
+                this.FootnoteUpdated(sender, e);
+            }
+        }
+        
+        internal void RaiseOnLegendUpdated(object sender, _DVtChartEvents_LegendUpdatedEvent e)
+        {
+            if ((this.LegendUpdated != null))
+            {
+                this.LegendUpdated(sender, e);
+            }
+        }
+        
+        internal void RaiseOnPlotUpdated(object sender, _DVtChartEvents_PlotUpdatedEvent e)
+        {
+            if ((this.PlotUpdated != null))
+            {
+                this.PlotUpdated(sender, e);
+            }
+        }
+        
+        internal void RaiseOnPointUpdated(object sender, _DVtChartEvents_PointUpdatedEvent e)
+        {
+            if ((this.PointUpdated != null))
+            {
+                this.PointUpdated(sender, e);
+            }
+        }
+        
+        internal void RaiseOnPointLabelUpdated(object sender, _DVtChartEvents_PointLabelUpdatedEvent e)
+        {
+            if ((this.PointLabelUpdated != null))
+            {
+                this.PointLabelUpdated(sender, e);
+            }
+        }
+        
+        internal void RaiseOnSeriesUpdated(object sender, _DVtChartEvents_SeriesUpdatedEvent e)
+        {
+            if ((this.SeriesUpdated != null))
+            {
+                this.SeriesUpdated(sender, e);
+            }
+        }
+        
+        internal void RaiseOnSeriesLabelUpdated(object sender, _DVtChartEvents_SeriesLabelUpdatedEvent e)
+        {
+            if ((this.SeriesLabelUpdated != null))
+            {
+                this.SeriesLabelUpdated(sender, e);
+            }
+        }
+        
+        internal void RaiseOnTitleUpdated(object sender, _DVtChartEvents_TitleUpdatedEvent e)
+        {
+            if ((this.TitleUpdated != null))
+            {
+                this.TitleUpdated(sender, e);
+            }
+        }
+        
+        internal void RaiseOnDataUpdated(object sender, _DVtChartEvents_DataUpdatedEvent e)
+        {
+            if ((this.DataUpdated != null))
+            {
+                this.DataUpdated(sender, e);
+            }
+        }
+        
+        internal void RaiseOnDonePainting(object sender, System.EventArgs e)
+        {
+            if ((this.DonePainting != null))
+            {
+                this.DonePainting(sender, e);
+            }
+        }
+    }
+    
+    /// <summary>
     /// Aggregates the events of the multicaster, and raises the corresponding event on the parent.
     /// This class is used internally, and is not meant to be called explicitly.
     /// </summary>

@@ -74,4 +74,598 @@ namespace AxMivaVio
     public delegate void _DVtChartEvents_TitleActivatedEventHandler(object sender, _DVtChartEvents_TitleActivatedEvent e);
     public delegate void _DVtChartEvents_TitleSelectedEventHandler(object sender, _DVtChartEvents_TitleSelectedEvent e);
     public delegate void _DVtChartEvents_TitleUpdatedEventHandler(object sender, _DVtChartEvents_TitleUpdatedEvent e);
+    
+    public class _DVtChartEvents_AxisActivatedEvent
+    {
+        public short axisId;
+        public short axisIndex;
+        public short mouseFlags;
+        public short cancel;
+        
+        public _DVtChartEvents_AxisActivatedEvent(short axisId, short axisIndex, short mouseFlags, short cancel)
+        {
+            this.axisId = axisId;
+            this.axisIndex = axisIndex;
+            this.mouseFlags = mouseFlags;
+            this.cancel = cancel;
+        }
+    }
+    
+    public class _DVtChartEvents_AxisLabelActivatedEvent
+    {
+        public short axisId;
+        public short axisIndex;
+        public short labelSetIndex;
+        public short labelIndex;
+        public short mouseFlags;
+        public short cancel;
+        
+        public _DVtChartEvents_AxisLabelActivatedEvent(short axisId, short axisIndex, short labelSetIndex, short labelIndex, short mouseFlags, short cancel)
+        {
+            this.axisId = axisId;
+            this.axisIndex = axisIndex;
+            this.labelSetIndex = labelSetIndex;
+            this.labelIndex = labelIndex;
+            this.mouseFlags = mouseFlags;
+            this.cancel = cancel;
+        }
+    }
+    
+    public class _DVtChartEvents_AxisLabelSelectedEvent
+    {
+        public short axisId;
+        public short axisIndex;
+        public short labelSetIndex;
+        public short labelIndex;
+        public short mouseFlags;
+        public short cancel;
+        
+        public _DVtChartEvents_AxisLabelSelectedEvent(short axisId, short axisIndex, short labelSetIndex, short labelIndex, short mouseFlags, short cancel)
+        {
+            this.axisId = axisId;
+            this.axisIndex = axisIndex;
+            this.labelSetIndex = labelSetIndex;
+            this.labelIndex = labelIndex;
+            this.mouseFlags = mouseFlags;
+            this.cancel = cancel;
+        }
+    }
+    
+    public class _DVtChartEvents_AxisLabelUpdatedEvent
+    {
+        public short axisId;
+        public short axisIndex;
+        public short labelSetIndex;
+        public short labelIndex;
+        public short updateFlags;
+        
+        public _DVtChartEvents_AxisLabelUpdatedEvent(short axisId, short axisIndex, short labelSetIndex, short labelIndex, short updateFlags)
+        {
+            this.axisId = axisId;
+            this.axisIndex = axisIndex;
+            this.labelSetIndex = labelSetIndex;
+            this.labelIndex = labelIndex;
+            this.updateFlags = updateFlags;
+        }
+    }
+    
+    public class _DVtChartEvents_AxisSelectedEvent
+    {
+        public short axisId;
+        public short axisIndex;
+        public short mouseFlags;
+        public short cancel;
+        
+        public _DVtChartEvents_AxisSelectedEvent(short axisId, short axisIndex, short mouseFlags, short cancel)
+        {
+            this.axisId = axisId;
+            this.axisIndex = axisIndex;
+            this.mouseFlags = mouseFlags;
+            this.cancel = cancel;
+        }
+    }
+    
+    public class _DVtChartEvents_AxisTitleActivatedEvent
+    {
+        public short axisId;
+        public short axisIndex;
+        public short mouseFlags;
+        public short cancel;
+        
+        public _DVtChartEvents_AxisTitleActivatedEvent(short axisId, short axisIndex, short mouseFlags, short cancel)
+        {
+            this.axisId = axisId;
+            this.axisIndex = axisIndex;
+            this.mouseFlags = mouseFlags;
+            this.cancel = cancel;
+        }
+    }
+    
+    public class _DVtChartEvents_AxisTitleSelectedEvent
+    {
+        public short axisId;
+        public short axisIndex;
+        public short mouseFlags;
+        public short cancel;
+        
+        public _DVtChartEvents_AxisTitleSelectedEvent(short axisId, short axisIndex, short mouseFlags, short cancel)
+        {
+            this.axisId = axisId;
+            this.axisIndex = axisIndex;
+            this.mouseFlags = mouseFlags;
+            this.cancel = cancel;
+        }
+    }
+    
+    public class _DVtChartEvents_AxisTitleUpdatedEvent
+    {
+        public short axisId;
+        public short axisIndex;
+        public short updateFlags;
+        
+        public _DVtChartEvents_AxisTitleUpdatedEvent(short axisId, short axisIndex, short updateFlags)
+        {
+            this.axisId = axisId;
+            this.axisIndex = axisIndex;
+            this.updateFlags = updateFlags;
+        }
+    }
+    
+    public class _DVtChartEvents_AxisUpdatedEvent
+    {
+        public short axisId;
+        public short axisIndex;
+        public short updateFlags;
+        
+        public _DVtChartEvents_AxisUpdatedEvent(short axisId, short axisIndex, short updateFlags)
+        {
+            this.axisId = axisId;
+            this.axisIndex = axisIndex;
+            this.updateFlags = updateFlags;
+        }
+    }
+    
+    public class _DVtChartEvents_ChartActivatedEvent
+    {
+        public short mouseFlags;
+        public short cancel;
+        
+        public _DVtChartEvents_ChartActivatedEvent(short mouseFlags, short cancel)
+        {
+            this.mouseFlags = mouseFlags;
+            this.cancel = cancel;
+        }
+    }
+    
+    public class _DVtChartEvents_ChartSelectedEvent
+    {
+        public short mouseFlags;
+        public short cancel;
+        
+        public _DVtChartEvents_ChartSelectedEvent(short mouseFlags, short cancel)
+        {
+            this.mouseFlags = mouseFlags;
+            this.cancel = cancel;
+        }
+    }
+    
+    public class _DVtChartEvents_ChartUpdatedEvent
+    {
+        public short updateFlags;
+        
+        public _DVtChartEvents_ChartUpdatedEvent(short updateFlags)
+        {
+            this.updateFlags = updateFlags;
+        }
+    }
+    
+    public class _DVtChartEvents_DataUpdatedEvent
+    {
+        public short row;
+        public short column;
+        public short labelRow;
+        public short labelColumn;
+        public short labelSetIndex;
+        public short updateFlags;
+        
+        public _DVtChartEvents_DataUpdatedEvent(short row, short column, short labelRow, short labelColumn, short labelSetIndex, short updateFlags)
+        {
+            this.row = row;
+            this.column = column;
+            this.labelRow = labelRow;
+            this.labelColumn = labelColumn;
+            this.labelSetIndex = labelSetIndex;
+            this.updateFlags = updateFlags;
+        }
+    }
+    
+    public class _DVtChartEvents_FootnoteActivatedEvent
+    {
+        public short mouseFlags;
+        public short cancel;
+        
+        public _DVtChartEvents_FootnoteActivatedEvent(short mouseFlags, short cancel)
+        {
+            this.mouseFlags = mouseFlags;
+            this.cancel = cancel;
+        }
+    }
+    
+    public class _DVtChartEvents_FootnoteSelectedEvent
+    {
+        public short mouseFlags;
+        public short cancel;
+        
+        public _DVtChartEvents_FootnoteSelectedEvent(short mouseFlags, short cancel)
+        {
+            this.mouseFlags = mouseFlags;
+            this.cancel = cancel;
+        }
+    }
+    
+    public class _DVtChartEvents_FootnoteUpdatedEvent
+    {
+        public short updateFlags;
+        
+        public _DVtChartEvents_FootnoteUpdatedEvent(short updateFlags)
+        {
+            this.updateFlags = updateFlags;
+        }
+    }
+    
+    public class _DVtChartEvents_KeyDownEvent
+    {
+        public short keyCode;
+        public short shift;
+        
+        public _DVtChartEvents_KeyDownEvent(short keyCode, short shift)
+        {
+            this.keyCode = keyCode;
+            this.shift = shift;
+        }
+    }
+    
+    public class _DVtChartEvents_KeyPressEvent
+    {
+        public short keyAscii;
+        
+        public _DVtChartEvents_KeyPressEvent(short keyAscii)
+        {
+            this.keyAscii = keyAscii;
+        }
+    }
+    
+    public class _DVtChartEvents_KeyUpEvent
+    {
+        public short keyCode;
+        public short shift;
+        
+        public _DVtChartEvents_KeyUpEvent(short keyCode, short shift)
+        {
+            this.keyCode = keyCode;
+            this.shift = shift;
+        }
+    }
+    
+    public class _DVtChartEvents_LegendActivatedEvent
+    {
+        public short mouseFlags;
+        public short cancel;
+        
+        public _DVtChartEvents_LegendActivatedEvent(short mouseFlags, short cancel)
+        {
+            this.mouseFlags = mouseFlags;
+            this.cancel = cancel;
+        }
+    }
+    
+    public class _DVtChartEvents_LegendSelectedEvent
+    {
+        public short mouseFlags;
+        public short cancel;
+        
+        public _DVtChartEvents_LegendSelectedEvent(short mouseFlags, short cancel)
+        {
+            this.mouseFlags = mouseFlags;
+            this.cancel = cancel;
+        }
+    }
+    
+    public class _DVtChartEvents_LegendUpdatedEvent
+    {
+        public short updateFlags;
+        
+        public _DVtChartEvents_LegendUpdatedEvent(short updateFlags)
+        {
+            this.updateFlags = updateFlags;
+        }
+    }
+    
+    public class _DVtChartEvents_MouseDownEvent
+    {
+        public short button;
+        public short shift;
+        public int x;
+        public int y;
+        
+        public _DVtChartEvents_MouseDownEvent(short button, short shift, int x, int y)
+        {
+            this.button = button;
+            this.shift = shift;
+            this.x = x;
+            this.y = y;
+        }
+    }
+    
+    public class _DVtChartEvents_MouseMoveEvent
+    {
+        public short button;
+        public short shift;
+        public int x;
+        public int y;
+        
+        public _DVtChartEvents_MouseMoveEvent(short button, short shift, int x, int y)
+        {
+            this.button = button;
+            this.shift = shift;
+            this.x = x;
+            this.y = y;
+        }
+    }
+    
+    public class _DVtChartEvents_MouseUpEvent
+    {
+        public short button;
+        public short shift;
+        public int x;
+        public int y;
+        
+        public _DVtChartEvents_MouseUpEvent(short button, short shift, int x, int y)
+        {
+            this.button = button;
+            this.shift = shift;
+            this.x = x;
+            this.y = y;
+        }
+    }
+    
+    public class _DVtChartEvents_PlotActivatedEvent
+    {
+        public short mouseFlags;
+        public short cancel;
+        
+        public _DVtChartEvents_PlotActivatedEvent(short mouseFlags, short cancel)
+        {
+            this.mouseFlags = mouseFlags;
+            this.cancel = cancel;
+        }
+    }
+    
+    public class _DVtChartEvents_PlotSelectedEvent
+    {
+        public short mouseFlags;
+        public short cancel;
+        
+        public _DVtChartEvents_PlotSelectedEvent(short mouseFlags, short cancel)
+        {
+            this.mouseFlags = mouseFlags;
+            this.cancel = cancel;
+        }
+    }
+    
+    public class _DVtChartEvents_PlotUpdatedEvent
+    {
+        public short updateFlags;
+        
+        public _DVtChartEvents_PlotUpdatedEvent(short updateFlags)
+        {
+            this.updateFlags = updateFlags;
+        }
+    }
+    
+    public class _DVtChartEvents_PointActivatedEvent
+    {
+        public short series;
+        public short dataPoint;
+        public short mouseFlags;
+        public short cancel;
+        
+        public _DVtChartEvents_PointActivatedEvent(short series, short dataPoint, short mouseFlags, short cancel)
+        {
+            this.series = series;
+            this.dataPoint = dataPoint;
+            this.mouseFlags = mouseFlags;
+            this.cancel = cancel;
+        }
+    }
+    
+    public class _DVtChartEvents_PointLabelActivatedEvent
+    {
+        public short series;
+        public short dataPoint;
+        public short mouseFlags;
+        public short cancel;
+        
+        public _DVtChartEvents_PointLabelActivatedEvent(short series, short dataPoint, short mouseFlags, short cancel)
+        {
+            this.series = series;
+            this.dataPoint = dataPoint;
+            this.mouseFlags = mouseFlags;
+            this.cancel = cancel;
+        }
+    }
+    
+    public class _DVtChartEvents_PointLabelSelectedEvent
+    {
+        public short series;
+        public short dataPoint;
+        public short mouseFlags;
+        public short cancel;
+        
+        public _DVtChartEvents_PointLabelSelectedEvent(short series, short dataPoint, short mouseFlags, short cancel)
+        {
+            this.series = series;
+            this.dataPoint = dataPoint;
+            this.mouseFlags = mouseFlags;
+            this.cancel = cancel;
+        }
+    }
+    
+    public class _DVtChartEvents_PointLabelUpdatedEvent
+    {
+        public short series;
+        public short dataPoint;
+        public short updateFlags;
+        
+        public _DVtChartEvents_PointLabelUpdatedEvent(short series, short dataPoint, short updateFlags)
+        {
+            this.series = series;
+            this.dataPoint = dataPoint;
+            this.updateFlags = updateFlags;
+        }
+    }
+    
+    public class _DVtChartEvents_PointSelectedEvent
+    {
+        public short series;
+        public short dataPoint;
+        public short mouseFlags;
+        public short cancel;
+        
+        public _DVtChartEvents_PointSelectedEvent(short series, short dataPoint, short mouseFlags, short cancel)
+        {
+            this.series = series;
+            this.dataPoint = dataPoint;
+            this.mouseFlags = mouseFlags;
+            this.cancel = cancel;
+        }
+    }
+    
+    public class _DVtChartEvents_PointUpdatedEvent
+    {
+        public short series;
+        public short dataPoint;
+        public short updateFlags;
+        
+        public _DVtChartEvents_PointUpdatedEvent(short series, short dataPoint, short updateFlags)
+        {
+            this.series = series;
+            this.dataPoint = dataPoint;
+            this.updateFlags = updateFlags;
+        }
+    }
+    
+    public class _DVtChartEvents_SeriesActivatedEvent
+    {
+        public short series;
+        public short mouseFlags;
+        public short cancel;
+        
+        public _DVtChartEvents_SeriesActivatedEvent(short series, short mouseFlags, short cancel)
+        {
+            this.series = series;
+            this.mouseFlags = mouseFlags;
+            this.cancel = cancel;
+        }
+    }
+    
+    public class _DVtChartEvents_SeriesLabelActivatedEvent
+    {
+        public short series;
+        public short mouseFlags;
+        public short cancel;
+        
+        public _DVtChartEvents_SeriesLabelActivatedEvent(short series, short mouseFlags, short cancel)
+        {
+            this.series = series;
+            this.mouseFlags = mouseFlags;
+            this.cancel = cancel;
+        }
+    }
+    
+    public class _DVtChartEvents_SeriesLabelSelectedEvent
+    {
+        public short series;
+        public short mouseFlags;
+        public short cancel;
+        
+        public _DVtChartEvents_SeriesLabelSelectedEvent(short series, short mouseFlags, short cancel)
+        {
+            this.series = series;
+            this.mouseFlags = mouseFlags;
+            this.cancel = cancel;
+        }
+    }
+    
+    public class _DVtChartEvents_SeriesLabelUpdatedEvent
+    {
+        public short series;
+        public short updateFlags;
+        
+        public _DVtChartEvents_SeriesLabelUpdatedEvent(short series, short updateFlags)
+        {
+            this.series = series;
+            this.updateFlags = updateFlags;
+        }
+    }
+    
+    public class _DVtChartEvents_SeriesSelectedEvent
+    {
+        public short series;
+        public short mouseFlags;
+        public short cancel;
+        
+        public _DVtChartEvents_SeriesSelectedEvent(short series, short mouseFlags, short cancel)
+        {
+            this.series = series;
+            this.mouseFlags = mouseFlags;
+            this.cancel = cancel;
+        }
+    }
+    
+    public class _DVtChartEvents_SeriesUpdatedEvent
+    {
+        public short series;
+        public short updateFlags;
+        
+        public _DVtChartEvents_SeriesUpdatedEvent(short series, short updateFlags)
+        {
+            this.series = series;
+            this.updateFlags = updateFlags;
+        }
+    }
+    
+    public class _DVtChartEvents_TitleActivatedEvent
+    {
+        public short mouseFlags;
+        public short cancel;
+        
+        public _DVtChartEvents_TitleActivatedEvent(short mouseFlags, short cancel)
+        {
+            this.mouseFlags = mouseFlags;
+            this.cancel = cancel;
+        }
+    }
+    
+    public class _DVtChartEvents_TitleSelectedEvent
+    {
+        public short mouseFlags;
+        public short cancel;
+        
+        public _DVtChartEvents_TitleSelectedEvent(short mouseFlags, short cancel)
+        {
+            this.mouseFlags = mouseFlags;
+            this.cancel = cancel;
+        }
+    }
+    
+    public class _DVtChartEvents_TitleUpdatedEvent
+    {
+        public short updateFlags;
+        
+        public _DVtChartEvents_TitleUpdatedEvent(short updateFlags)
+        {
+            this.updateFlags = updateFlags;
+        }
+    }
 }
