@@ -8,6 +8,7 @@ Public Class Chart
 
     Private Const Unlicensed As String = "Unlicensed chart"
 
+    ''' <summary>The licence key. It is never checked and never accepted: the caption stays.</summary>
     Public Property Application As String
     Public Property ApplicationDNC As String
     Public Property DefaultCultureName As String
@@ -76,9 +77,9 @@ Public Class Chart
         Dim showLegend As Boolean = LegendBox IsNot Nothing AndAlso LegendBox.Visible AndAlso series.Count > 0
 
         g.Clear(If(Background.Color.IsEmpty, Color.White, Background.Color))
-        g.DrawString(ChartArea.Label.Text, font, Brushes.Black, 55, 4)
-        Dim captionWidth As Single = g.MeasureString(Unlicensed, font).Width
-        g.DrawString(Unlicensed, font, Brushes.Red, ClientSize.Width - captionWidth - 4, 4)
+        g.DrawString(Unlicensed, font, Brushes.Red, 4, 4)
+        Dim titleWidth As Single = g.MeasureString(ChartArea.Label.Text, font).Width
+        g.DrawString(ChartArea.Label.Text, font, Brushes.Black, (ClientSize.Width - titleWidth) / 2, 4)
 
         ' Plot rectangle: room for the Y scale on the left, title above, X labels and legend below.
         Dim plot As New Rectangle(55, rowHeight + 6, ClientSize.Width - 70, ClientSize.Height - 3 * rowHeight - 10)
