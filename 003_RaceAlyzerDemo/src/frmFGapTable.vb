@@ -49,6 +49,54 @@ Public Class frmFGapTable
         End If
     End Sub
 
+    Private Sub frmFGapTable_Load(ByVal sender As Object, ByVal e As System.EventArgs)
+        ' A count of 0 in slot 4 means no move or resize was recorded, so the size comes from the
+        ' main window.
+        If lastSizeFGapTable(4) = 0 Then
+            Me.Width = mdiRaceAlyzer.Width - 100
+            Me.Height = mdiRaceAlyzer.Height - 130
+        Else
+            Me.Top = lastSizeFGapTable(0)
+            Me.Left = lastSizeFGapTable(1)
+            Me.Width = lastSizeFGapTable(2)
+            Me.Height = lastSizeFGapTable(3)
+        End If
+        FirstOpen = False
+    End Sub
+
+    Private Sub WindowUpdate_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+        ' Clearing the columns also removes the rows. Below five driven laps, as in the Future Gap
+        ' Time Graph, only the notice shows.
+        dgvFGapTable.Columns.Clear()
+        lblNotEnoughLaps.Visible = LapNo < 5
+        If LapNo < 5 Then Exit Sub
+
+        dgvFGapTable.Columns.Add("driver", "driver")
+        dgvFGapTable.Columns("driver").Frozen = True
+        dgvFGapTable.Columns("driver").DefaultCellStyle.BackColor = Color.LightGray
+        For d As Integer = 1 To MaxNoDriver
+            dgvFGapTable.Rows.Add()
+            dgvFGapTable.Rows(d - 1).Cells("driver").Value = DriverNames(2, d)
+        Next d
+
+        CalcRemainingLaps()
+
+        ' One column per lap of the race: the driven gaps to the leader, then the predicted ones.
+        For lap As Integer = 1 To CInt(mdiRaceAlyzer.txtRaceLaps.Text)
+            Dim colLap As New DataGridViewTextBoxColumn
+            colLap.HeaderText = lap
+            colLap.DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
+            colLap.Width = 60
+            dgvFGapTable.Columns.Add(colLap)
+            For d As Integer = 1 To MaxNoDriver
+                Dim value As String = ""
+                If Not IsNothing(Data2(d, lap, 4)) Then value = Format(Data2(d, lap, 4), "0.000")
+                PointToComma(value)
+                dgvFGapTable.Rows(d - 1).Cells(lap).Value = value
+            Next d
+        Next lap
+    End Sub
+
 #End Region
 
 End Class

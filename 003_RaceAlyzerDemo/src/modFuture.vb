@@ -42,7 +42,7 @@ Module modFuture
 			Next i
 			SekxiSum = 0
 			Sekxi = 0
-			For i = PitstopForSlope + 3 To LapNo
+			For i = PitstopForSlope + 2 To LapNo
 				SekxiSum = SekxiSum + i
 				Sekxi = Sekxi + i ^ 2
 			Next i
@@ -50,7 +50,7 @@ Module modFuture
 			sekyi = 0
 			ClimaxLap = 0
 			D = 0
-			For i = PitstopForSlope + 3 To LapNo
+			For i = PitstopForSlope + 2 To LapNo
 				sekyi = sekyi + ((LapNo - PitstopForSlope - 1) * i - SekxiSum) * Data2(InternalDriverNo, i, 3)
 				ClimaxLap = ClimaxLap + (-i * SekxiSum + Sekxi) * Data2(InternalDriverNo, i, 3)
 			Next i
@@ -62,7 +62,7 @@ Module modFuture
 			ClimaxLap = ClimaxLap + PitstopForSlope * sekyi
 			
 			NoPoints = 0
-			For i = PitstopForSlope + 3 To LapNo
+			For i = PitstopForSlope + 2 To LapNo
 				' Keeps laps below the first line and within 6 of the fastest lap.
 				If (Data2(InternalDriverNo, i, 3) <> 0) And (Data2(InternalDriverNo, i, 3) - (sekyi * (i - PitstopForSlope) + ClimaxLap)) < 0 And (Data2(InternalDriverNo, i, 3) < tmp2 + 6) Then
 					tmp(NoPoints) = i
@@ -93,6 +93,115 @@ Module modFuture
 				K(InternalDriverNo - 1) = K(InternalDriverNo - 1) + PitstopForSlope * m(InternalDriverNo - 1)
 			End If
 		End If
+	End Sub
+	
+	''' <summary>
+	''' Predicts the rest of the race for every driver: Data2 column 3 (lap time in seconds) and
+	''' column 4 (gap to the leader in seconds) for laps 1 to the race laps, m and K, the next six
+	''' pit stops and the virtual result. The driven laps come from Data; each later lap follows the
+	''' fitted line m * (lap - lap of the stint's pit stop) + K, and a predicted stop adds the
+	''' pit-lane time to its lap. A stopped or retired driver gets no predicted laps.
+	''' </summary>
+	Public Sub CalcRemainingLaps()
+		Dim d As Integer
+		Dim i As Integer
+		Dim p As Integer
+		Dim a As Integer
+		Dim RaceLaps As Integer
+		Dim LastPitstop As Integer
+		Dim StintLaps As Integer
+		Dim PredictedLapTime As Single
+		Dim Leader As Single
+		Dim RaceTime(MaxNoDriver) As Single
+		Dim Running(MaxNoDriver) As Boolean
+		
+		RaceLaps = VB.Val(mdiRaceAlyzer.txtRaceLaps.Text)
+		Dim PitlaneTime As Single = VB.Val(mdiRaceAlyzer.txtPitTime.Text)
+		Dim DriveThrough As Single = VB.Val(mdiRaceAlyzer.txtDriveThru.Text)
+		Dim FuelFlowRate As Single = VB.Val(mdiRaceAlyzer.txtFlowRate.Text) * multiplicateUnitLiter
+		Dim FuelLap As Single = VB.Val(mdiRaceAlyzer.txtFuelPerLap.Text) * multiplicateUnitLiter
+		
+		For d = 1 To MaxNoDriver
+			' Driven laps in seconds ("1:31.204" gives 91.204, 0 without a time) and their gaps; a
+			' gap that is no number ("2L") keeps the lap before's. Later laps start empty.
+			For i = 1 To RaceLaps
+				Data2(d, i, 3) = Nothing
+				Data2(d, i, 4) = Nothing
+				If i <= LapNo Then
+					a = InStr(1, Data(d, i, 3), ":")
+					Data2(d, i, 3) = 0
+					If a > 0 Then Data2(d, i, 3) = CSng(VB.Val(Left(Data(d, i, 3), a - 1)) * 60 + VB.Val(Mid(Data(d, i, 3), a + 1)))
+					If IsNumeric(Data(d, i, 4)) Then
+						Data2(d, i, 4) = CSng(VB.Val(Data(d, i, 4)))
+					Else
+						Data2(d, i, 4) = Data2(d, i - 1, 4)
+					End If
+				End If
+			Next i
+			Running(d) = (Data(d, LapNo, 10) <> "STOP" And Data(d, LapNo, 10) <> "RETIRED")
+			
+			LastPitstop = 0
+			If PitStopNo(d) > 0 Then LastPitstop = PitStops(d, PitStopNo(d))
+			SlopeOffset(d, LastPitstop)
+			
+			LapTimeLimited(d - 1) = False
+			If m(d - 1) < MinSlope_F Then m(d - 1) = MinSlope_F : LapTimeLimited(d - 1) = True
+			If m(d - 1) > MaxSlope_F Then m(d - 1) = MaxSlope_F : LapTimeLimited(d - 1) = True
+			
+			' The next stops: the planned first one, or after a driven stop the lap range that its
+			' fuel gives (frmCalibrate's rule); each later stop comes as many laps on, and its time
+			' is the drive-thru plus the fuel for the laps up to the next stop or the end.
+			If PitStopNo(d) > 0 Then
+				StintLaps = (PitStopTimes(d, PitStopNo(d)) - DriveThrough) * FuelFlowRate / FuelLap
+			Else
+				StintLaps = CalcFirstPitStop(d)
+			End If
+			For p = 1 To 6
+				CalcPitStops(d, p) = 0
+				CalcPitStopTimes(d, p) = 0
+				If Running(d) Then
+					If p = 1 Then CalcPitStops(d, p) = LastPitstop + StintLaps Else CalcPitStops(d, p) = CalcPitStops(d, p - 1) + StintLaps
+					' A stop that is due and not driven yet comes on the next lap.
+					If CalcPitStops(d, p) <= LapNo Then CalcPitStops(d, p) = LapNo + 1
+					CalcPitStopTimes(d, p) = DriveThrough + Math.Min(StintLaps, RaceLaps - CalcPitStops(d, p)) * FuelLap / FuelFlowRate
+				End If
+			Next p
+			
+			If Running(d) Then
+				p = 1
+				For i = LapNo + 1 To RaceLaps
+					PredictedLapTime = m(d - 1) * (i - LastPitstop) + K(d - 1)
+					If PredictedLapTime < MinLapTime_F Then PredictedLapTime = MinLapTime_F : LapTimeLimited(d - 1) = True
+					If PredictedLapTime > MaxLapTime_F Then PredictedLapTime = MaxLapTime_F : LapTimeLimited(d - 1) = True
+					If i = CalcPitStops(d, p) Then
+						PredictedLapTime = PredictedLapTime + PitlaneTime
+						LastPitstop = i
+						p = p + 1
+					End If
+					Data2(d, i, 3) = PredictedLapTime
+				Next i
+			End If
+		Next d
+		
+		' The gaps of the predicted laps: each running driver's time behind the leader of the last
+		' driven lap, plus his predicted laps, less that of the first of them at each lap.
+		For d = 1 To MaxNoDriver
+			RaceTime(d) = VB.Val(Data2(d, LapNo, 4))
+		Next d
+		For i = LapNo + 1 To RaceLaps
+			Leader = -1
+			For d = 1 To MaxNoDriver
+				If Running(d) Then
+					RaceTime(d) = RaceTime(d) + Data2(d, i, 3)
+					If Leader < 0 Or RaceTime(d) < Leader Then Leader = RaceTime(d)
+				End If
+			Next d
+			For d = 1 To MaxNoDriver
+				If Running(d) Then Data2(d, i, 4) = RaceTime(d) - Leader
+			Next d
+		Next i
+		
+		FinalResult()
 	End Sub
 	
 	Private Sub FinalResult()
