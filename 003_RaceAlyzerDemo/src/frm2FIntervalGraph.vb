@@ -34,6 +34,60 @@ Public Class frm2FIntervalgraph
     ''' </summary>
     Dim FirstOpen As Boolean = True
 
+    ''' <summary>
+    ''' Returns the series of both charts: index 1 for the left chart, index 2 for the right one.
+    ''' Each holds its combo's driver with the predicted gap to the other chart's driver on every
+    ''' lap of the race, behind plotting above 0, as the Future Interval Graph computes it. Below
+    ''' five driven laps there is no prediction and both hold no series.
+    ''' </summary>
+    Public Function get2FIntervalGraphData() As dotnetCHARTING.WinForms.SeriesCollection()
+        Dim chartdata(2) As dotnetCHARTING.WinForms.SeriesCollection
+        Dim intChart, intLap, intRaceLaps As Integer
+        Dim intDriver(2) As Integer
+        Dim strGap, strRef As String
+
+        Call CalcRemainingLaps()
+        intRaceLaps = mdiRaceAlyzer.txtRaceLaps.Text
+        intDriver(1) = cmb2FIntervalGraph1.SelectedIndex + 1
+        intDriver(2) = cmb2FIntervalGraph2.SelectedIndex + 1
+
+        For intChart = 1 To 2
+            chartdata(intChart) = New dotnetCHARTING.WinForms.SeriesCollection
+            If LapNo >= 5 Then
+                Dim mySeries As New dotnetCHARTING.WinForms.Series
+                mySeries.Name = DriverNames(2, intDriver(intChart))
+                mySeries.DefaultElement.Color = System.Drawing.Color.FromArgb(DriverColors(2, intDriver(intChart)))
+                mySeries.DefaultElement.Marker.Color = System.Drawing.Color.FromArgb(DriverColors(1, intDriver(intChart)))
+                If DriverDrawSize(intDriver(intChart)) = "small" Then
+                    mySeries.DefaultElement.Marker.Type = dotnetCHARTING.WinForms.ElementMarkerType.Point
+                    mySeries.DefaultElement.Marker.Size = 6
+                Else
+                    mySeries.DefaultElement.Marker.Type = dotnetCHARTING.WinForms.ElementMarkerType.Auto
+                    mySeries.DefaultElement.Marker.Size = 10
+                End If
+                mySeries.DefaultElement.LabelTemplate = DriverNames(2, intDriver(intChart))
+                For intLap = 1 To intRaceLaps
+                    Dim myElement As New dotnetCHARTING.WinForms.Element
+                    myElement.Name = "L " & intLap.ToString
+                    ' The other chart's driver is the reference: 3 - 1 = 2 and 3 - 2 = 1.
+                    strGap = Data2(intDriver(intChart), intLap, 4)
+                    strRef = Data2(intDriver(3 - intChart), intLap, 4)
+                    PointToComma(strGap)
+                    PointToComma(strRef)
+                    If IsNumeric(strGap) And IsNumeric(strRef) Then
+                        myElement.YValue = Val(strGap) - Val(strRef)
+                    Else
+                        myElement.YValue = 0
+                    End If
+                    mySeries.Elements.Add(myElement)
+                Next
+                chartdata(intChart).Add(mySeries)
+            End If
+        Next
+
+        Return chartdata
+    End Function
+
     Private Sub frm2FIntervalgraph_Activated(ByVal sender As Object, ByVal e As EventArgs) Handles Me.Activated
         ' Every activation reloads both series, so the charts follow data that changed while
         ' another window had focus.

@@ -11,7 +11,55 @@ Public Class frmFGapGraph
     Dim Clicked As Boolean
     Dim FirstOpen As Boolean = True
 
-   
+    Public Function getGapGraphData() As dotnetCHARTING.WinForms.SeriesCollection
+        Dim sc As New dotnetCHARTING.WinForms.SeriesCollection
+        Dim counter, lap, driver As Integer
+        Dim raceLaps As Integer
+        Dim gapText As String
+
+        Call CalcRemainingLaps()
+        ' Every lap of the race is plotted, the driven ones and the predicted ones.
+        raceLaps = mdiRaceAlyzer.txtRaceLaps.Text
+
+        For counter = 1 To 5
+            driver = CType(Controls("cmbFGapGraph" + counter.ToString), ComboBox).SelectedIndex + 1
+            Dim series As New dotnetCHARTING.WinForms.Series
+            series.Name = DriverNames(2, driver)
+            series.DefaultElement.Color = Color.FromArgb(DriverColors(2, driver))
+            series.DefaultElement.Marker.Color = Color.FromArgb(DriverColors(1, driver))
+            If DriverDrawSize(driver) = "small" Then
+                series.DefaultElement.Marker.Type = dotnetCHARTING.WinForms.ElementMarkerType.Point
+                series.DefaultElement.Marker.Size = 6
+            Else
+                series.DefaultElement.Marker.Type = dotnetCHARTING.WinForms.ElementMarkerType.Auto
+                series.DefaultElement.Marker.Size = 10
+            End If
+            series.DefaultElement.LabelTemplate = DriverNames(2, driver)
+            ' Below five driven laps there is no prediction: no series, only the label.
+            If LapNo >= 5 Then
+                lblNotEnoughLaps.Visible = False
+                For lap = 1 To raceLaps
+                    Dim element As New dotnetCHARTING.WinForms.Element
+                    element.Name = "L " & lap.ToString
+                    ' The gap behind the leader plots below 0; a value without a number plots as 0.
+                    gapText = Data2(driver, lap, 4)
+                    PointToComma(gapText)
+                    If IsNumeric(gapText) Then
+                        element.YValue = -Val(gapText)
+                    Else
+                        element.YValue = 0
+                    End If
+                    series.Elements.Add(element)
+                Next
+                sc.Add(series)
+            Else
+                lblNotEnoughLaps.Visible = True
+            End If
+        Next
+
+        Return sc
+    End Function
+
     Private Sub chtGapGraph_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles chtFGapGraph.MouseDown
         Dim chart As dotnetCHARTING.WinForms.Chart = DirectCast(sender, dotnetCHARTING.WinForms.Chart)
         Dim mousepoint As Point = chart.PointToClient(Cursor.Position)

@@ -22,6 +22,60 @@ Public Class frmFIntervalGraph
     ''' </summary>
     Private FirstOpen As Boolean = True
 
+    ''' <summary>
+    ''' Builds one series per box with the predicted gap to the reference driver in box 1 on every
+    ''' lap of the race: behind the reference plots above 0. Below five driven laps there is no
+    ''' prediction, so no series is added and lblNotEnoughLaps shows.
+    ''' </summary>
+    Public Function getFIntervalGraphData() As dotnetCHARTING.WinForms.SeriesCollection
+        Dim series As New dotnetCHARTING.WinForms.SeriesCollection
+        Dim z, lap, driver, reference, raceLaps As Integer
+        Dim gapText, refText As String
+
+        Call CalcRemainingLaps()
+        raceLaps = My.Forms.mdiRaceAlyzer.txtRaceLaps.Text
+        reference = cmbFIntervalGraph1.SelectedIndex + 1
+
+        For z = 1 To 5
+            driver = CType(Me.Controls("cmbFIntervalGraph" & z.ToString), ComboBox).SelectedIndex + 1
+            Dim serie As New dotnetCHARTING.WinForms.Series
+            serie.Name = DriverNames(2, driver)
+            serie.DefaultElement.Color = Color.FromArgb(DriverColors(2, driver))
+            serie.DefaultElement.Marker.Color = Color.FromArgb(DriverColors(1, driver))
+            If DriverDrawSize(driver) = "small" Then
+                serie.DefaultElement.Marker.Type = dotnetCHARTING.WinForms.ElementMarkerType.Point
+                serie.DefaultElement.Marker.Size = 6
+            Else
+                serie.DefaultElement.Marker.Type = dotnetCHARTING.WinForms.ElementMarkerType.Auto
+                serie.DefaultElement.Marker.Size = 10
+            End If
+            serie.DefaultElement.LabelTemplate = DriverNames(2, driver)
+            If LapNo >= 5 Then
+                Me.lblNotEnoughLaps.Visible = False
+                For lap = 1 To raceLaps
+                    Dim element As New dotnetCHARTING.WinForms.Element
+                    element.Name = "L " & lap.ToString
+                    ' A lap where either gap has no number plots as 0.
+                    gapText = Data2(driver, lap, 4)
+                    refText = Data2(reference, lap, 4)
+                    PointToComma(gapText)
+                    PointToComma(refText)
+                    If IsNumeric(gapText) And IsNumeric(refText) Then
+                        element.YValue = Val(gapText) - Val(refText)
+                    Else
+                        element.YValue = 0
+                    End If
+                    serie.Elements.Add(element)
+                Next
+                series.Add(serie)
+            Else
+                Me.lblNotEnoughLaps.Visible = True
+            End If
+        Next
+
+        Return series
+    End Function
+
     Private Sub chtFIntervalGraph_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles chtFIntervalGraph.MouseDown
         Dim c As dotnetCHARTING.WinForms.Chart = CType(sender, dotnetCHARTING.WinForms.Chart)
 

@@ -17,6 +17,47 @@ Public Class frmGapGraph
     Private Clicked As Boolean 		'If the user selectes one point instead of a zoom, save graph settings
     Private FirstOpen As Boolean = True 		'During the first open when some properties are set to standard the GraphSettingsLoad function should be ignored
 
+    'This function builds one series per combobox with the gap to the leader of every driven lap
+    Public Function getGapGraphData() As dotnetCHARTING.WinForms.SeriesCollection
+        Dim SeriesCol As New dotnetCHARTING.WinForms.SeriesCollection
+        Dim i, lap, driver As Integer
+        Dim gapText As String
+
+        For i = 1 To 5
+            ' Combo index + 1 is the driver; an empty combo gives driver 0.
+            driver = CType(Me.Controls("cmbGapGraph" + i.ToString()), ComboBox).SelectedIndex + 1
+            Dim mySeries As New dotnetCHARTING.WinForms.Series
+            mySeries.Name = DriverNames(2, driver)
+            mySeries.DefaultElement.Color = Color.FromArgb(DriverColors(2, driver))
+            mySeries.DefaultElement.Marker.Color = Color.FromArgb(DriverColors(1, driver))
+            If DriverDrawSize(driver) = "small" Then
+                mySeries.DefaultElement.Marker.Type = CType(4, dotnetCHARTING.WinForms.ElementMarkerType)
+                mySeries.DefaultElement.Marker.Size = 6
+            Else
+                mySeries.DefaultElement.Marker.Type = CType(6, dotnetCHARTING.WinForms.ElementMarkerType)
+                mySeries.DefaultElement.Marker.Size = 10
+            End If
+            mySeries.DefaultElement.LabelTemplate = DriverNames(2, driver)
+            For lap = 1 To LapNo
+                Dim myElement As New dotnetCHARTING.WinForms.Element
+                myElement.Name = "L " & lap.ToString
+                ' A gap behind the leader plots below 0. A rebuilt gap may hold a decimal comma.
+                ' Text without a number, such as a lapped "1L" or an empty lap, plots as 0.
+                gapText = Data(driver, lap, 4)
+                PointToComma(gapText)
+                If IsNumeric(gapText) Then
+                    myElement.YValue = -Val(gapText)
+                Else
+                    myElement.YValue = 0
+                End If
+                mySeries.Elements.Add(myElement)
+            Next lap
+            SeriesCol.Add(mySeries)
+        Next i
+
+        Return SeriesCol
+    End Function
+
     'This function zooms the graph
     Private Sub chtGapGraph_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles chtGapGraph.MouseDown
 

@@ -9,6 +9,48 @@ Partial Public Class frmIntervalGraph
     Private Clicked As Boolean
     Private FirstOpen As Boolean = True
 
+    ''' <summary>
+    ''' Builds one series per combo box with the interval to the car ahead on every driven lap.
+    ''' Combo index i stands for driver i + 1.
+    ''' </summary>
+    Public Function getIntervalGraphData() As dotnetCHARTING.WinForms.SeriesCollection
+        Dim lSeriesCollection As New dotnetCHARTING.WinForms.SeriesCollection
+        Dim lComboNo, lLap, lDriver As Integer
+        Dim lInterval As String
+
+        For lComboNo = 1 To 5
+            lDriver = CType(Me.Controls("cmbIntervalGraph" & lComboNo.ToString), ComboBox).SelectedIndex + 1
+            Dim lSeries As New dotnetCHARTING.WinForms.Series
+            lSeries.Name = DriverNames(2, lDriver)
+            lSeries.DefaultElement.Color = Color.FromArgb(DriverColors(2, lDriver))
+            lSeries.DefaultElement.Marker.Color = Color.FromArgb(DriverColors(1, lDriver))
+            If DriverDrawSize(lDriver) = "small" Then
+                lSeries.DefaultElement.Marker.Type = CType(4, dotnetCHARTING.WinForms.ElementMarkerType)
+                lSeries.DefaultElement.Marker.Size = 6
+            Else
+                lSeries.DefaultElement.Marker.Type = CType(6, dotnetCHARTING.WinForms.ElementMarkerType)
+                lSeries.DefaultElement.Marker.Size = 10
+            End If
+            lSeries.DefaultElement.LabelTemplate = DriverNames(2, lDriver)
+            For lLap = 1 To LapNo
+                Dim lElement As New dotnetCHARTING.WinForms.Element
+                lElement.Name = "L " & lLap.ToString
+                ' Text without a number, such as a lapped "1L" or an empty lap, plots as 0.
+                lInterval = Data(lDriver, lLap, 5)
+                PointToComma(lInterval)
+                If IsNumeric(lInterval) Then
+                    lElement.YValue = Val(lInterval)
+                Else
+                    lElement.YValue = 0
+                End If
+                lSeries.Elements.Add(lElement)
+            Next
+            lSeriesCollection.Add(lSeries)
+        Next
+
+        Return lSeriesCollection
+    End Function
+
 #Region "Selected Point and Draw Line Code Methods"
     ''' <summary>
     ''' Pressing the mouse starts a drag zoom. The Y value under the cursor is kept in glob, and

@@ -16,6 +16,52 @@ Public Class frmReferencedGapGraph
     Dim Clicked As Boolean
     Dim FirstOpen As Boolean = True
 
+    ''' <summary>
+    ''' Builds one series per combo box with each driven lap's gap relative to the reference driver
+    ''' in box 1: behind the reference plots below 0, ahead of it above 0.
+    ''' </summary>
+    Public Function getReferencedGapGraphData() As dotnetCHARTING.WinForms.SeriesCollection
+        Dim sets As New dotnetCHARTING.WinForms.SeriesCollection
+        Dim i, lap, d, refDriver As Integer
+        Dim gapText, refText As String
+
+        refDriver = cmbReferencedGapGraph1.SelectedIndex + 1
+        For i = 1 To 5
+            d = CType(Controls("cmbReferencedGapGraph" & i.ToString), ComboBox).SelectedIndex + 1
+            Dim s As New dotnetCHARTING.WinForms.Series
+            s.Name = DriverNames(2, d)
+            s.DefaultElement.Color = Color.FromArgb(DriverColors(2, d))
+            s.DefaultElement.Marker.Color = Color.FromArgb(DriverColors(1, d))
+            If DriverDrawSize(d) = "small" Then
+                s.DefaultElement.Marker.Type = CType(4, dotnetCHARTING.WinForms.ElementMarkerType)
+                s.DefaultElement.Marker.Size = 6
+            Else
+                s.DefaultElement.Marker.Type = CType(6, dotnetCHARTING.WinForms.ElementMarkerType)
+                s.DefaultElement.Marker.Size = 10
+            End If
+            s.DefaultElement.LabelTemplate = DriverNames(2, d)
+            For lap = 1 To LapNo
+                Dim el As New dotnetCHARTING.WinForms.Element
+                el.Name = "L " & lap.ToString
+                ' Where either gap is text without a number, such as a lapped "1L" or an empty
+                ' lap, the lap plots as 0.
+                gapText = Data(d, lap, 4)
+                refText = Data(refDriver, lap, 4)
+                PointToComma(gapText)
+                PointToComma(refText)
+                If IsNumeric(gapText) And IsNumeric(refText) Then
+                    el.YValue = Val(refText) - Val(gapText)
+                Else
+                    el.YValue = 0
+                End If
+                s.Elements.Add(el)
+            Next lap
+            sets.Add(s)
+        Next i
+
+        Return sets
+    End Function
+
     Private Sub chtReferencedGapGraph_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles chtReferencedGapGraph.MouseDown
 
         Dim pChart As dotnetCHARTING.WinForms.Chart = CType(sender, dotnetCHARTING.WinForms.Chart)
