@@ -60,6 +60,7 @@ Public Class frmFGapGraph
         Return sc
     End Function
 
+   
     Private Sub chtGapGraph_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles chtFGapGraph.MouseDown
         Dim chart As dotnetCHARTING.WinForms.Chart = DirectCast(sender, dotnetCHARTING.WinForms.Chart)
         Dim mousepoint As Point = chart.PointToClient(Cursor.Position)
