@@ -23,6 +23,7 @@ Public Class frmLoadHoleRace
         StartDrawingAfterLoadHoleRace = DateAndTime.Timer
         mdiRaceAlyzer.LoadWholeRaceToolStripMenuItem.Checked = False
         CaptureRate = oldCaptureRate
+        mdiRaceAlyzer.tmrCaptureTask.Interval = CInt(CaptureRate)
         frmCircuitMap.tmr_Cars.Enabled = True
         mdiRaceAlyzer.Enabled = True
         frmCircuitMap.Enabled = True
@@ -33,6 +34,7 @@ Public Class frmLoadHoleRace
     Private Sub btnCancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCancel.Click
         mdiRaceAlyzer.LoadWholeRaceToolStripMenuItem.Checked = False
         CaptureRate = oldCaptureRate
+        mdiRaceAlyzer.tmrCaptureTask.Interval = CInt(CaptureRate)
         Running = True
         frmCircuitMap.tmr_Cars.Enabled = True
         mdiRaceAlyzer.tmrCaptureTask.Enabled = True

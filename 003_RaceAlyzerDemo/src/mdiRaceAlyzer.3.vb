@@ -93,6 +93,25 @@ Partial Public Class mdiRaceAlyzer
 
 #End Region
 
+#Region "Load Whole Race"
+
+    Private Sub LoadWholeRaceToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LoadWholeRaceToolStripMenuItem.Click
+        ' The capture runs at the smallest rate until no next file is found. OK or Cancel of
+        ' frmLoadHoleRace gives back oldCaptureRate.
+        oldCaptureRate = CaptureRate
+        CaptureRate = CStr(10)
+        tmrCaptureTask.Interval = CInt(CaptureRate)
+        LoadWholeRaceToolStripMenuItem.Checked = True
+        Running = True
+        CapturingToolStripMenuItem.Checked = Running
+        tmrCaptureTask.Enabled = True
+        frmCircuitMap.tmr_Cars.Enabled = False
+        sbrStatusBar1.Text = "Running"
+        frmLoadHoleRace.Show()
+    End Sub
+
+#End Region
+
 #Region "Settings"
 
     Private Sub SettingsToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)

@@ -988,8 +988,9 @@ NextLine:
 				oldFileID = FileID
 			End If
 
-			' The live timing window is redrawn after every line, including skipped ones.
-			frmCircuitMap.txtLiveTiming.Lines = LiveTimingText
+			' The live timing window is redrawn after every line, including skipped ones. Slots not
+			' read are Nothing and show as empty lines (Mono's TextBox refuses Nothing).
+			frmCircuitMap.txtLiveTiming.Lines = Array.ConvertAll(LiveTimingText, Function(Line) Line & "")
 
 		Next n
 

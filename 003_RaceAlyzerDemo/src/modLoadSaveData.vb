@@ -537,6 +537,65 @@ ErrHandler:   ' Error-handling label
         Next K
         FileClose(FileNo)
     End Sub
+    ''' <summary>
+    ''' The inverse of Save_DataArray. It reads the file written when the lap before LapNo ended,
+    ''' so the laps 0 to LapNo - 1 come back; "Nothing" gives an empty value and column 16 is
+    ''' divided by 1000 again.
+    ''' </summary>
+    Sub Load_DataArray()
+        On Error GoTo ErrHandler
+
+        Dim Temp As String
+        Dim I, J, K As Integer
+
+        If Dir(DataArrayDirectory + "\DataArrayL" & (LapNo - 1) & ".txt") = vbNullString Then
+            MsgBox("Can't find Data Array file", MsgBoxStyle.Exclamation)
+        Else
+
+            FileClose(1)
+            FileOpen(1, DataArrayDirectory + "\DataArrayL" & (LapNo - 1) & ".txt", OpenMode.Input)
+
+            Temp = ""
+            If Not EOF(1) Then Temp = LineInput(1)
+
+            If LCase(Trim(Temp)) <> "[data array]" Then
+                FileClose(1)
+                MsgBox("wrong Data Array file", MsgBoxStyle.Exclamation)
+                Exit Sub
+            End If
+
+            For K = 0 To MaxNoDriver
+                Temp = ""
+                If Not EOF(1) Then Temp = LineInput(1)
+                VectorInitialDriverNo(K) = Val(Temp)
+            Next K
+
+            For K = 0 To MaxNoDriver
+                For J = 0 To LapNo - 1
+                    For I = 0 To 16
+                        If I = 0 Or (I >= 2 And I <= 6) Or I = 10 Or I = 16 Then
+                            Temp = ""
+                            If Not EOF(1) Then Temp = LineInput(1)
+                            If Temp = "Nothing" Then
+                                Data(K, J, I) = Nothing
+                            ElseIf I = 0 Or I = 2 Then
+                                ' numbers were written by PrintLine with a space on each side
+                                Data(K, J, I) = Val(Temp)
+                            ElseIf I = 16 Then
+                                Data(K, J, I) = Val(Temp) / 1000
+                            Else
+                                Data(K, J, I) = Temp
+                            End If
+                        End If
+                    Next I
+                Next J
+            Next K
+
+            FileClose(1)
+        End If
+ErrHandler:   ' Error-handling label
+        FileClose(1)
+    End Sub
 
 
 End Module

@@ -1,0 +1,175 @@
+Imports System.IO
+
+''' <summary>
+''' Replay of captured races: TexReader's reads, the lap change, the data array files, and the
+''' capture timer running the shipped demo race behind Tools > Load whole race.
+''' </summary>
+Public Class ReplayTests
+    Implements IDisposable
+
+    ' The program's own default form instances, which its code uses.
+    Private Shared ReadOnly Forms As RaceAlyzer_Demo.My.MyProject.MyForms = RaceAlyzer_Demo.My.MyProject.Forms
+    Private Shared ReadOnly Property Main As mdiRaceAlyzer
+        Get
+            Return Forms.mdiRaceAlyzer
+        End Get
+    End Property
+    Private Shared ReadOnly Here As String = AppDomain.CurrentDomain.BaseDirectory
+    Private ReadOnly Work As String = Path.Combine(Path.GetTempPath(), "ReplayTests" & Guid.NewGuid().ToString("N"))
+
+    ' A fresh start: no lap read yet, the first file still to collect the car numbers.
+    Public Sub New()
+        Directory.CreateDirectory(Path.Combine(Work, "SetupDemo"))
+        MainDirectory = Work
+        DataArrayDirectory = Work
+        CaptureDirectory = Path.Combine(Here, "SetupDemo", "RaceDemo")
+        Array.Clear(modGeneral.Data, 0, modGeneral.Data.Length)
+        Array.Clear(PitStops, 0, PitStops.Length)
+        Array.Clear(PitStopTimes, 0, PitStopTimes.Length)
+        Array.Clear(PitStopNo, 0, PitStopNo.Length)
+        Array.Clear(VectorInitialDriverNo, 0, VectorInitialDriverNo.Length)
+        HelpHelpPitstopCapturing = Nothing
+        MaxNoDriver = 4
+        LapNo = 0
+        FileID = 150
+        HelpFirstCapturing = 0
+        CaptureRate = "1000"
+        Main.tmrCaptureTask.Interval = 1000
+        Main.txtRaceLaps.Text = "15"
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        Main.tmrCaptureTask.Enabled = False
+        Running = False
+        If Main.Visible Then Main.Close()
+        File.Delete(Path.Combine(Here, "mainpath.ini"))
+        Directory.Delete(Work, True)
+    End Sub
+
+    Private Shared Sub Read(ByVal Name As String)
+        TexReader(Path.Combine(Here, "Data", "Replay", Name))
+    End Sub
+
+    ' The tables are MDI children and load only inside a shown main window. It is shown without
+    ' its start-up Load (settings files, the DEMO message box), which StartTests cover.
+    Private Shared Function PositionTable() As DataGridView
+        RemoveHandler Main.Load, CType([Delegate].CreateDelegate(GetType(EventHandler), Main, "mdiRaceAlyzer_Load"), EventHandler)
+        Main.Show()
+        Main.PositionToolStripButton.PerformClick()
+        For Each Child As Form In Main.MdiChildren
+            If Child.Name = "Position" Then Return CType(Child, frmPosition).dgvPosition
+        Next
+        Return Nothing
+    End Function
+
+    <Fact>
+    Public Sub FirstReadOnlyCollectsAndSortsTheCarNumbers()
+        Read("First.txt")
+
+        Assert.Equal(New Integer() {3, 8, 11, 27}, New Integer() {VectorInitialDriverNo(1), VectorInitialDriverNo(2), VectorInitialDriverNo(3), VectorInitialDriverNo(4)})
+        Assert.Equal(1L, LapNo)
+        For K As Integer = 0 To 4
+            Assert.Null(modGeneral.Data(K, 1, 2))
+            Assert.Null(modGeneral.Data(K, 1, 3))
+        Next
+    End Sub
+
+    <Fact>
+    Public Sub LaterReadStoresEachRowInTheSlotOfItsCarNumber()
+        Read("First.txt")
+        Read("Second.txt")
+
+        ' Slots follow the sorted numbers: 3, 8, 11, 27.
+        Assert.Equal(2L, LapNo)
+        Assert.Equal(1L, modGeneral.Data(1, 2, 2))
+        Assert.Equal("1:30.950", modGeneral.Data(1, 2, 3))
+        Assert.Equal(New Object() {"29.701", "31.420", "29.829"}, New Object() {modGeneral.Data(1, 2, 11), modGeneral.Data(1, 2, 12), modGeneral.Data(1, 2, 13)})
+        ' Out of the pits: seconds gap and interval, status, no sectors, and the pit stop.
+        Assert.Equal(2L, modGeneral.Data(2, 2, 2))
+        Assert.Equal(New Object() {"1:52.310", "24.112", "24.112", "OUT", ""}, New Object() {modGeneral.Data(2, 2, 3), modGeneral.Data(2, 2, 4), modGeneral.Data(2, 2, 5), modGeneral.Data(2, 2, 10), modGeneral.Data(2, 2, 11)})
+        Assert.Equal(1, PitStops(2, 1))
+        Assert.Equal(22.81, PitStopTimes(2, 1), 3)
+        Assert.Equal(1, PitStopNo(2))
+        ' Lapped behind a car in seconds: the gap is that car's gap plus the interval.
+        Assert.Equal(3L, modGeneral.Data(4, 2, 2))
+        Assert.Equal(37.062, Val(modGeneral.Data(4, 2, 4)), 3)
+        Assert.Equal("12.950", modGeneral.Data(4, 2, 5))
+        ' Lapped behind a lapped car: the gap stays in laps.
+        Assert.Equal(New Object() {4L, "2L", "RETIRED"}, New Object() {modGeneral.Data(3, 2, 2), modGeneral.Data(3, 2, 4), modGeneral.Data(3, 2, 10)})
+    End Sub
+
+    <Fact>
+    Public Sub LeadersLapRisingRefreshesAnOpenTableAndMovesTheLap()
+        Read("First.txt")
+        Dim Table As DataGridView = PositionTable()
+        Read("Second.txt")
+        Read("Third.txt")
+
+        Assert.Equal(3L, LapNo)
+        Assert.Equal("2", Table.Columns(1).HeaderText)
+        Assert.Equal(New Object() {1L, 2L, 4L, 3L}, New Object() {Table.Rows(0).Cells(1).Value, Table.Rows(1).Cells(1).Value, Table.Rows(2).Cells(1).Value, Table.Rows(3).Cells(1).Value})
+        Assert.True(File.Exists(Path.Combine(Work, "DataArrayL2.txt")))
+    End Sub
+
+    <Fact>
+    Public Sub DataArraySavedAtALapChangeLoadsBackTheSameData()
+        Read("First.txt")
+        Read("Second.txt")
+        Save_DataArray(2)
+        Dim Saved As Object(,,) = CType(modGeneral.Data.Clone(), Object(,,))
+        Dim Cars As Integer() = CType(VectorInitialDriverNo.Clone(), Integer())
+        Array.Clear(modGeneral.Data, 0, modGeneral.Data.Length)
+        Array.Clear(VectorInitialDriverNo, 0, VectorInitialDriverNo.Length)
+        ' The lap count has moved on past the saved lap, as after a lap change.
+        LapNo = 3
+
+        Load_DataArray()
+
+        Assert.Equal(Cars, VectorInitialDriverNo)
+        For K As Integer = 0 To 4
+            For J As Integer = 0 To 2
+                For Each I As Integer In New Integer() {0, 2, 3, 4, 5, 6, 10}
+                    Assert.True(Saved(K, J, I) = modGeneral.Data(K, J, I), String.Format("modGeneral.Data({0}, {1}, {2}): {3} <> {4}", K, J, I, Saved(K, J, I), modGeneral.Data(K, J, I)))
+                Next
+                Assert.Equal(CDbl(Saved(K, J, 16)), CDbl(modGeneral.Data(K, J, 16)), 3)
+            Next
+        Next
+    End Sub
+
+    <Fact>
+    Public Sub LoadWholeRaceReplaysTheDemoRaceToItsEnd()
+        MaxNoDriver = 8
+        Dim Table As DataGridView = PositionTable()
+        ' Capture running as after F2 reads the first file; the progress dialog needs lap 1 or more.
+        Main.tmrCaptureTask.Enabled = True
+        Pump(Function() FileID = 151)
+        Main.LoadWholeRaceToolStripMenuItem.PerformClick()
+        ' The dialog disables the circuit map, so the missing next file ends the replay at once
+        ' without a message box.
+        Pump(Function() Not Main.tmrCaptureTask.Enabled)
+
+        Assert.Equal(15L, LapNo)
+        Assert.Equal(196L, FileID)
+        Assert.Equal("Done", Forms.frmLoadHoleRace.lblLapBack.Text)
+        ' Lap 14, slots in car-number order 3, 7, 11, 14, 19, 22, 27, 31: 22 retired, 31 lapped.
+        Assert.Equal("14", Table.Columns(1).HeaderText)
+        Dim Lap14(7) As Object
+        For D As Integer = 0 To 7
+            Lap14(D) = Table.Rows(D).Cells(1).Value
+        Next
+        Assert.Equal(New Object() {1L, 2L, 3L, 6L, 5L, 8L, 4L, 7L}, Lap14)
+
+        Forms.frmLoadHoleRace.btnOK.PerformClick()
+        Assert.False(Main.LoadWholeRaceToolStripMenuItem.Checked)
+        Assert.Equal(1000, Main.tmrCaptureTask.Interval)
+    End Sub
+
+    Private Shared Sub Pump(ByVal Done As Func(Of Boolean))
+        Dim Limit As Date = Date.Now.AddSeconds(30)
+        While Not Done() AndAlso Date.Now < Limit
+            Application.DoEvents()
+            Threading.Thread.Sleep(5)
+        End While
+    End Sub
+
+End Class
