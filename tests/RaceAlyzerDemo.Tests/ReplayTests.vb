@@ -16,6 +16,9 @@ Public Class ReplayTests
     End Property
     Private Shared ReadOnly Here As String = AppDomain.CurrentDomain.BaseDirectory
     Private ReadOnly Work As String = Path.Combine(Path.GetTempPath(), "ReplayTests" & Guid.NewGuid().ToString("N"))
+    ' Each capture tick's Save_Ini writes mainpath.ini beside the program.
+    Private ReadOnly MainPathIni As String = Path.Combine(Here, "mainpath.ini")
+    Private ReadOnly OldMainPathIni As String() = If(File.Exists(MainPathIni), File.ReadAllLines(MainPathIni), Nothing)
 
     ' A fresh start: no lap read yet, the first file still to collect the car numbers.
     Public Sub New()
@@ -42,7 +45,7 @@ Public Class ReplayTests
         Main.tmrCaptureTask.Enabled = False
         Running = False
         If Main.Visible Then Main.Close()
-        File.Delete(Path.Combine(Here, "mainpath.ini"))
+        If OldMainPathIni Is Nothing Then File.Delete(MainPathIni) Else File.WriteAllLines(MainPathIni, OldMainPathIni)
         Directory.Delete(Work, True)
     End Sub
 
