@@ -44,6 +44,9 @@ Public Class ReplayTests
     Public Sub Dispose() Implements IDisposable.Dispose
         Main.tmrCaptureTask.Enabled = False
         Running = False
+        Forms.frmLoadHoleRace.Close()
+        Forms.frmCircuitMap.tmr_Cars.Enabled = False
+        Forms.frmCircuitMap.Enabled = True
         If Main.Visible Then Main.Close()
         If OldMainPathIni Is Nothing Then File.Delete(MainPathIni) Else File.WriteAllLines(MainPathIni, OldMainPathIni)
         Directory.Delete(Work, True)
