@@ -668,6 +668,132 @@ Public Class frmCircuitMap
     End Function
 
     ''' <summary>
+    ''' Fills row p of x for DrawCar_Circle with driver p: x(p, 1) the driver, x(p, 2) the angle
+    ''' clockwise from S/F and x(p, 3) the distance from the centre in thousandths of the radius.
+    ''' Row 1 is always filled, so the picture is reset on every tick.
+    ''' </summary>
+    Public Function CalibrateAndCalculate_Circle(ByVal x(,) As Object, ByVal LapTime As Double)
+        Dim DriverNo As Integer
+        Dim k As Integer
+        Dim Step_Idicator As Integer
+        Dim DriverNoHelp As Integer
+        Dim RunTime As Single
+        Dim MarkAngle(5) As Single
+
+        RunTime = DateAndTime.Timer
+        TextOutCircuit = ""
+
+        ' Each mark sits at the share of LapTime that the best sectors up to it take, and the last
+        ' sector ends at S/F. Example: best sectors 30, 30 and 30 put S1 at 120 and S2 at 240.
+        For k = 1 To 5
+            If k < MaxNoS Then
+                MarkAngle(k) = MarkAngle(k - 1) + MinSector(k) / LapTime * 360
+            Else
+                MarkAngle(k) = 360
+            End If
+        Next
+
+        ' The same circle as in DrawCar_Circle.
+        Rad = (CircleDiam - 4) * 0.5
+        XM = CircleMidX + Rad - 3
+        YM = CircleMidY + Rad - 3
+        SetSectorMark_Circle(PosS1_Circle, MarkAngle(1))
+        SetSectorMark_Circle(PosS2_Circle, MarkAngle(2))
+        SetSectorMark_Circle(PosS3_Circle, MarkAngle(3))
+        SetSectorMark_Circle(PosS4_Circle, MarkAngle(4))
+        SetSectorMark_Circle(PosS5_Circle, MarkAngle(5))
+
+        For DriverNo = 1 To MaxNoDriver
+            x(DriverNo, 1) = DriverNo
+            ' Only drivers with a position in the current lap are drawn, so the tick at start
+            ' draws the rings and marks alone.
+            VisibleDriver(DriverNo) = Val(Data(DriverNo, LapNo, 2)) > 0
+            LeadDriver(DriverNo) = Val(Data(DriverNo, LapNo, 2)) = 1
+
+            ' As in CalibrateAndCalculate_Circuit, the highest filled column from 11 to 14 picks
+            ' the section, and a filled column 15 or a complete lap sets it back to 1.
+            Step_Idicator = 1
+            For k = 11 To 14
+                If Data(DriverNo, LapNo, k) <> "" Then
+                    Step_Idicator = k - 9
+                End If
+            Next
+            If Data(DriverNo, LapNo, 15) <> "" Or Step_Idicator > MaxNoS Then
+                Step_Idicator = 1
+            End If
+
+            ' A car still at or beyond the S2 mark in section 1 has crossed the line.
+            If Step_Idicator = 1 And LastAngle(DriverNo) >= MarkAngle(2) Then
+                LastAngle(DriverNo) = 0
+            End If
+
+            ' The car moves on by the time since its last call at the pace of LapTime. Example:
+            ' LapTime 90 and 10 seconds give 40 degrees. A car seen for the first time stays.
+            If VisibleDriver(DriverNo) And LastRuntime(DriverNo) > 0 Then
+                LastAngle(DriverNo) = LastAngle(DriverNo) + (RunTime - LastRuntime(DriverNo)) / LapTime * 360
+            End If
+            LastRuntime(DriverNo) = RunTime
+
+            ' The car waits at the next mark until its sector time comes in. A time that comes in
+            ' earlier puts the car on the mark it has passed.
+            If LastAngle(DriverNo) < MarkAngle(Step_Idicator - 1) Then
+                LastAngle(DriverNo) = MarkAngle(Step_Idicator - 1)
+            End If
+            If LastAngle(DriverNo) > MarkAngle(Step_Idicator) Then
+                LastAngle(DriverNo) = MarkAngle(Step_Idicator)
+            End If
+
+            ' Each lower driver at the same angle moves this car 5 degrees back, so waiting cars
+            ' spread along the ring.
+            DriverNoHelp = 0
+            For k = 1 To DriverNo - 1
+                If VisibleDriver(k) And LastAngle(k) = LastAngle(DriverNo) Then
+                    DriverNoHelp += 1
+                End If
+            Next k
+            x(DriverNo, 2) = (LastAngle(DriverNo) - 5 * DriverNoHelp + 360) Mod 360
+            x(DriverNo, 3) = 1000
+
+            ' As on the circuit map, cars in the pits, stopped or retired leave the line and are
+            ' listed: the pits inside S/F, stopped and retired cars together a quarter lap on. A
+            ' car leaving the pits runs just inside the ring.
+            Select Case Data(DriverNo, LapNo, 10)
+                Case "PIT"
+                    TextOutCircuit = TextOutCircuit & DriverNames(1, DriverNo) & "   PIT IN" & vbCrLf
+                    x(DriverNo, 2) = 0
+                    x(DriverNo, 3) = 800
+                Case "OUT"
+                    TextOutCircuit = TextOutCircuit & DriverNames(1, DriverNo) & "   PIT OUT" & vbCrLf
+                    x(DriverNo, 3) = 950
+                Case "STOP", "RETIRED"
+                    TextOutCircuit = TextOutCircuit & DriverNames(1, DriverNo) & "   " & Data(DriverNo, LapNo, 10) & vbCrLf
+                    x(DriverNo, 2) = 90
+                    x(DriverNo, 3) = 700
+            End Select
+        Next
+
+        txtStatus.Text = TextOutCircuit
+
+        Return x
+    End Function
+
+    ''' <summary>
+    ''' Indexes 1 to 4 get the ends of a line across the ring at Angle, 5 and 6 the label
+    ''' position inside the ring, as S/F has it.
+    ''' </summary>
+    Private Sub SetSectorMark_Circle(ByVal PosS() As Single, ByVal Angle As Single)
+        Dim CosAngle As Double
+
+        CosAngle = (Angle - 90) * 3.1416 / 180
+        PosS(1) = XM + Rad * 0.9 * Math.Cos(CosAngle)
+        PosS(2) = YM + Rad * 0.9 * Math.Sin(CosAngle)
+        PosS(3) = XM + Rad * 1.05 * Math.Cos(CosAngle)
+        PosS(4) = YM + Rad * 1.05 * Math.Sin(CosAngle)
+        PosS(5) = XM + Rad * 0.75 * Math.Cos(CosAngle) - CircleDiam / 23
+        PosS(6) = YM + Rad * 0.75 * Math.Sin(CosAngle) - CircleDiam / 23
+    End Sub
+
+    ''' <summary>
     ''' Driver 1 resets the buffer and redraws the track, and later drivers paint over it. The tick
     ''' loop therefore has to start at 1.
     ''' </summary>

@@ -497,4 +497,42 @@ jump:
         DefineCaptureRateToolStripMenuItem_Click(sender, e)
     End Sub
 
+    Private Sub CircuitMapInsteadOfCircleToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CircuitMapInsteadOfCircleToolStripMenuItem.Click
+        ' The next tick of frmCircuitMap draws the view that the check picks.
+        CircuitMapInsteadOfCircleToolStripMenuItem.Checked = Not CircuitMapInsteadOfCircleToolStripMenuItem.Checked
+    End Sub
+
+    Private Sub TVfeedToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TVfeedToolStripMenuItem.Click
+        ' DrawCar_Circle reads the check to place the rings.
+        TVfeedToolStripMenuItem.Checked = Not TVfeedToolStripMenuItem.Checked
+    End Sub
+
+    Private Sub ArtificialLiveTimingWindowToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ArtificialLiveTimingWindowToolStripMenuItem.Click
+        ArtificialLiveTimingWindowToolStripMenuItem.Checked = Not ArtificialLiveTimingWindowToolStripMenuItem.Checked
+        frmCircuitMap.txtLiveTiming.Visible = ArtificialLiveTimingWindowToolStripMenuItem.Checked
+    End Sub
+
+    Private Sub HeightOfLiveTimingWindowToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles HeightOfLiveTimingWindowToolStripMenuItem.Click
+        Dim String1
+        String1 = InputBox("Define the height of the live timing window [pixel]", "Live Timing Window Height", Trim(Str(LiveTimingWindowHeight)))
+        ' An empty answer, including Cancel, keeps the current height.
+        If String1 = "" Then Exit Sub
+        ' The main window below it keeps at least 25 px of the screen.
+        If Val(String1) < 1 Then GoTo jump
+        If Val(String1) > Screen.PrimaryScreen.Bounds.Height - 50 Then GoTo jump
+        LiveTimingWindowHeight = Val(String1)
+        Save_Ini()
+        ' Both windows are laid out again as their Load handlers do.
+        frmCircuitMap.Height = LiveTimingWindowHeight
+        frmCircuitMap.txtStatus.Height = frmCircuitMap.Height - 55
+        frmCircuitMap.txtDemo.Top = frmCircuitMap.Height - frmCircuitMap.txtDemo.Height - 12
+        frmCircuitMap.lblCarSpeedAdjust.Top = LiveTimingWindowHeight - 15
+        Me.Top = LiveTimingWindowHeight
+        Me.Height = Screen.PrimaryScreen.Bounds.Height - LiveTimingWindowHeight - 25
+        Exit Sub
+jump:
+        MsgBox("Wrong height!! Please input a value > 0 and < " & Trim(Str(Screen.PrimaryScreen.Bounds.Height - 50)) & "!", MsgBoxStyle.Exclamation)
+        HeightOfLiveTimingWindowToolStripMenuItem_Click(sender, e)
+    End Sub
+
 End Class
