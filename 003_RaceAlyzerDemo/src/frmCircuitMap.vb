@@ -755,20 +755,21 @@ Public Class frmCircuitMap
             x(DriverNo, 3) = 1000
 
             ' As on the circuit map, cars in the pits, stopped or retired leave the line and are
-            ' listed: the pits inside S/F, stopped and retired cars together a quarter lap on. A
-            ' car leaving the pits runs just inside the ring.
+            ' listed: the pits inside S/F, stopped and retired cars together a quarter lap on, about
+            ' 30 and 40 px inside the ring of CircleDiam 230. A car leaving the pits runs just
+            ' inside the ring.
             Select Case Data(DriverNo, LapNo, 10)
                 Case "PIT"
                     TextOutCircuit = TextOutCircuit & DriverNames(1, DriverNo) & "   PIT IN" & vbCrLf
                     x(DriverNo, 2) = 0
-                    x(DriverNo, 3) = 800
+                    x(DriverNo, 3) = 750
                 Case "OUT"
                     TextOutCircuit = TextOutCircuit & DriverNames(1, DriverNo) & "   PIT OUT" & vbCrLf
                     x(DriverNo, 3) = 950
                 Case "STOP", "RETIRED"
                     TextOutCircuit = TextOutCircuit & DriverNames(1, DriverNo) & "   " & Data(DriverNo, LapNo, 10) & vbCrLf
                     x(DriverNo, 2) = 90
-                    x(DriverNo, 3) = 700
+                    x(DriverNo, 3) = 650
             End Select
         Next
 
