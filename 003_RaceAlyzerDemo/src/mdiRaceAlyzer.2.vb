@@ -531,7 +531,7 @@ jump:
         Me.Height = Screen.PrimaryScreen.Bounds.Height - LiveTimingWindowHeight - 25
         Exit Sub
 jump:
-        MsgBox("Wrong height!! Please input a value > 0 and < " & Trim(Str(Screen.PrimaryScreen.Bounds.Height - 50)) & "!", MsgBoxStyle.Exclamation)
+        MsgBox("Wrong height!! Please input a value from 1 to " & Trim(Str(Screen.PrimaryScreen.Bounds.Height - 50)) & "!", MsgBoxStyle.Exclamation)
         HeightOfLiveTimingWindowToolStripMenuItem_Click(sender, e)
     End Sub
 
