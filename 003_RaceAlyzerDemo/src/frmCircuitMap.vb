@@ -55,8 +55,8 @@ Public Class frmCircuitMap
         txtStatus.Height = Me.Height - 55
 
         ' CircuitBackImage stays unchanged. Every redraw starts from a clone of it in
-        ' CircuitBackBuffer. Image.FromFile throws if the file is missing.
-        CircuitBackImage = System.Drawing.Image.FromFile(MainDirectory & "\SetupDemo\circuit.jpg")
+        ' CircuitBackBuffer. File.OpenRead throws if the file is missing.
+        CircuitBackImage = System.Drawing.Image.FromStream(System.IO.File.OpenRead(MainDirectory & "\SetupDemo\circuit.jpg"))
         CircuitBackBuffer = CircuitBackImage.Clone
         pnlCircuit.BackgroundImage = CircuitBackImage
         pnlCircuit.Visible = True
