@@ -288,6 +288,11 @@ Jump:
             ExitToolStripMenuItem.PerformClick()
         End If
         Load_Event()
+        ' Mono sizes a tool strip text box by its text at the first layout, which comes before
+        ' Load_Event: a minimum width lets the event values show.
+        For Each Box As ToolStripItem In CaptureStrip.Items
+            If TypeOf Box Is ToolStripTextBox Then CType(Box, ToolStripTextBox).TextBox.MinimumSize = New Size(40, 0)
+        Next
         Load_Driver()
         ' The track file is looked up under MainDirectory, so it must be loaded after Load_Ini.
         CircuitFileName = MainDirectory + "\SetupDemo\TrackData.txt"
