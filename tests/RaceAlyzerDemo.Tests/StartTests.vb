@@ -1,0 +1,179 @@
+Imports System.IO
+Imports System.Linq
+
+' Start-up: the settings readers on the shipped SetupDemo files, and the views built from their
+' .resx files.
+Public Class StartTests
+
+    ' The test run may shadow-copy the program; the shipped SetupDemo stays in the output folder.
+    Private Shared ReadOnly ProgramDirectory As String = AppDomain.CurrentDomain.BaseDirectory.TrimEnd("/"c, "\"c)
+
+    Private Shared ReadOnly Property Main As mdiRaceAlyzer
+        Get
+            Return RaceAlyzer_Demo.My.MyProject.Forms.mdiRaceAlyzer
+        End Get
+    End Property
+
+    ' Load_Ini reads mainpath.ini beside the program first; a run that saved one must not steer it.
+    Private Shared Sub LoadShippedIni()
+        File.Delete(Path.Combine(RaceAlyzer_Demo.My.MyProject.Application.Info.DirectoryPath, "mainpath.ini"))
+        MainDirectory = ProgramDirectory
+        CloseMessageBoxes(AddressOf Load_Ini)
+    End Sub
+
+    ' A wrong or missing file ends in a MsgBox; this closes it as a user would.
+    Private Shared Sub CloseMessageBoxes(ByVal Action As Action)
+        Dim Closer As New Timer With {.Interval = 200}
+        AddHandler Closer.Tick, Sub()
+                                    For Each Open As Form In Application.OpenForms
+                                        If Open.GetType().Name.Contains("MessageBox") Then Open.Close() : Exit For
+                                    Next
+                                End Sub
+        Closer.Start()
+        Try
+            Action()
+        Finally
+            Closer.Dispose()
+        End Try
+    End Sub
+
+#Region "Shipped settings"
+
+    <Fact>
+    Public Sub Load_Ini_ReadsCaptureIni()
+        LoadShippedIni()
+
+        Assert.Equal(8, MaxNoDriver)
+        Assert.Equal(150L, FileID)
+        Assert.False(Running)
+        Assert.Equal(0L, LapNo)
+        Assert.Equal(0L, HelpFirstCapturing)
+        Assert.Equal(400, LiveTimingWindowHeight)
+        Assert.Equal(20, PosS1_Circuit)
+        Assert.Equal(40, PosS2_Circuit)
+        Assert.Equal(1000, Main.tmrCaptureTask.Interval)
+        Assert.Equal(ProgramDirectory & "\SetupDemo\RaceDemo", CaptureDirectory)
+    End Sub
+
+    <Fact>
+    Public Sub Load_Event_FillsCaptureStrip()
+        LoadShippedIni()
+        ' mdiRaceAlyzer_Load offers the units before it reads the event.
+        If Main.cmbUnits.Items.Count = 0 Then Main.cmbUnits.Items.AddRange({"metric", "imperial"})
+
+        CloseMessageBoxes(AddressOf Load_Event)
+
+        Assert.Equal("15", Main.txtRaceLaps.Text)
+        Assert.Equal("20", Main.txtPitTime.Text)
+        Assert.Equal("20", Main.txtDriveThru.Text)
+        Assert.Equal("2.5", Main.txtFuelPerLap.Text)
+        Assert.Equal("12", Main.txtFlowRate.Text)
+        Assert.Equal("0.03", Main.txtWeightEffect.Text)
+        Assert.Equal("metric", Main.cmbUnits.SelectedItem)
+    End Sub
+
+    <Fact>
+    Public Sub Load_Driver_ReadsDriversInCarNumberOrder()
+        LoadShippedIni()
+
+        CloseMessageBoxes(AddressOf Load_Driver)
+
+        Assert.Equal({0, 3, 7, 11, 14, 19, 22, 27, 31}, DriverNumbers.Take(9).ToArray())
+        Assert.Equal("MOR", DriverNames(1, 1))
+        Assert.Equal("D.LINDQVIST", DriverNames(2, 5))
+        Assert.Equal("SAN", modGeneral.Data(8, 0, 1))
+        Assert.Equal(31, modGeneral.Data(8, 0, 0))
+        Assert.Equal(&HFFE10600, DriverColors(1, 1))
+        Assert.Equal(&HFF000000, DriverColors(2, 4))
+        Assert.Equal("small", DriverDrawSize(8))
+        Assert.Equal(5, CalcFirstPitStop(3))
+        Assert.Equal("", LogoFileName)
+        Assert.Equal(8, Enumerable.Range(1, 8).Select(Function(N) DriverColors(1, N)).Distinct().Count())
+    End Sub
+
+    <Fact>
+    Public Sub Load_CircuitVector_ReadsTheOval()
+        LoadShippedIni()
+        CircuitFileName = MainDirectory & "\SetupDemo\TrackData.txt"
+
+        Load_CircuitVector()
+
+        Assert.Equal(59, CircuitPointsCounter)
+        Assert.Equal({0.0F, 1.0F, 1.0F, 0.0F}, {CircuitVector(0, 0), CircuitVector(0, 1), CircuitVector(0, 2), CircuitVector(0, 3)})
+        Assert.Equal(521.0F, CircuitVector(PosS1_Circuit, 1))
+        Assert.NotEqual(CircuitVector(PosS2_Circuit, 1), CircuitVector(PosS2_Circuit + 1, 1))
+        Assert.Equal({-599.0F, 601.0F, 1.0F, 601.0F}, {XMinimumCircuit, XMaximumCircuit, YMinimumCircuit, YMaximumCircuit})
+    End Sub
+
+    <Theory>
+    <InlineData("Capture.ini")>
+    <InlineData("Event.set")>
+    <InlineData("Driver.set")>
+    Public Sub WrongHeader_LeavesSettingsAsTheyAre(ByVal FileName As String)
+        LoadShippedIni()
+        CloseMessageBoxes(AddressOf Load_Driver)
+        Dim Folder As String = Path.Combine(Path.GetTempPath(), "StartTests" & Guid.NewGuid().ToString("N"))
+        Directory.CreateDirectory(Path.Combine(Folder, "SetupDemo"))
+        File.WriteAllText(Path.Combine(Folder, "SetupDemo", FileName), "[wrong header]" & vbCrLf & "number of drivers = 3" & vbCrLf)
+        Main.txtRaceLaps.Text = "15"
+        MainDirectory = Folder
+        Try
+            CloseMessageBoxes(Sub()
+                                  Select Case FileName
+                                      Case "Capture.ini" : Load_Ini()
+                                      Case "Event.set" : Load_Event()
+                                      Case Else : Load_Driver()
+                                  End Select
+                              End Sub)
+        Finally
+            Directory.Delete(Folder, True)
+        End Try
+
+        Assert.Equal(8, MaxNoDriver)
+        Assert.Equal(150L, FileID)
+        Assert.Equal("15", Main.txtRaceLaps.Text)
+        Assert.Equal("MOR", DriverNames(1, 1))
+    End Sub
+
+#End Region
+
+#Region "Views"
+
+    <Fact>
+    Public Sub MainWindow_BuildsMenusFromItsResx()
+        Using Window As New mdiRaceAlyzer
+            Dim Texts = Window.MenuStrip.Items.Cast(Of ToolStripItem)().Select(Function(Item) Item.Text)
+            Assert.Equal({"&File", "&View", "&Tools", "&Windows", "&Setup", "&Help"}, Texts)
+            Assert.Equal("Capturing", Window.CapturingToolStripMenuItem.Text)
+            Assert.Equal(Keys.F2, Window.CapturingToolStripMenuItem.ShortcutKeys)
+            Assert.Equal(Keys.F12, Window.CircuitMapInsteadOfCircleToolStripMenuItem.ShortcutKeys)
+            Assert.Equal("Future Lap Time Graph", Window.FLapTimeGraphToolStripButton.ToolTipText)
+            ' Every menu item, tool strip item and status label carries a text, separators aside.
+            Dim Untitled As New List(Of String)
+            Dim Walk As Action(Of ToolStripItemCollection) =
+                Sub(Items)
+                    For Each Item As ToolStripItem In Items
+                        If TypeOf Item Is ToolStripSeparator OrElse TypeOf Item Is ToolStripControlHost Then Continue For
+                        If Item.Text = "" AndAlso Item.Name <> "sbrStatusbar3" AndAlso Item.Name <> "BlankToolStripStatusLabel" Then Untitled.Add(Item.Name)
+                        If TypeOf Item Is ToolStripMenuItem Then Walk(CType(Item, ToolStripMenuItem).DropDownItems)
+                    Next
+                End Sub
+            For Each Strip As ToolStrip In {Window.MenuStrip, Window.ToolStrip, Window.CaptureStrip, Window.StatusStrip}
+                Walk(Strip.Items)
+            Next
+            Assert.Empty(Untitled)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub EveryForm_BuildsFromItsResx()
+        For Each FormType In GetType(mdiRaceAlyzer).Assembly.GetTypes().Where(Function(T) T.IsSubclassOf(GetType(Form)))
+            Using Window As Form = CType(Activator.CreateInstance(FormType), Form)
+                If FormType Is GetType(frmCircuitMap) Then Assert.Contains("DEMO", CType(Window, frmCircuitMap).txtDemo.Text)
+            End Using
+        Next
+    End Sub
+
+#End Region
+
+End Class
