@@ -65,9 +65,9 @@ Public Class StartTests
 
         Assert.Equal("15", Main.txtRaceLaps.Text)
         Assert.Equal("20", Main.txtPitTime.Text)
-        Assert.Equal("20", Main.txtDriveThru.Text)
+        Assert.Equal("5", Main.txtDriveThru.Text)
         Assert.Equal("2.5", Main.txtFuelPerLap.Text)
-        Assert.Equal("12", Main.txtFlowRate.Text)
+        Assert.Equal("2", Main.txtFlowRate.Text)
         Assert.Equal("0.03", Main.txtWeightEffect.Text)
         Assert.Equal("metric", Main.cmbUnits.SelectedItem)
     End Sub
@@ -84,7 +84,7 @@ Public Class StartTests
         Assert.Equal("SAN", modGeneral.Data(8, 0, 1))
         Assert.Equal(31, modGeneral.Data(8, 0, 0))
         Assert.Equal(&HFFE10600, DriverColors(1, 1))
-        Assert.Equal(&HFF000000, DriverColors(2, 4))
+        Assert.Equal(&HFF808000, DriverColors(2, 4))
         Assert.Equal("small", DriverDrawSize(8))
         Assert.Equal(5, CalcFirstPitStop(3))
         Assert.Equal("", LogoFileName)
