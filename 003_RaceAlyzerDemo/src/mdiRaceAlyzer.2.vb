@@ -288,6 +288,11 @@ Jump:
             ExitToolStripMenuItem.PerformClick()
         End If
         Load_Event()
+        ' Mono sizes a tool strip text box by its text at the first layout, which comes before
+        ' Load_Event: a minimum width lets the event values show.
+        For Each Box As ToolStripItem In CaptureStrip.Items
+            If TypeOf Box Is ToolStripTextBox Then CType(Box, ToolStripTextBox).TextBox.MinimumSize = New Size(40, 0)
+        Next
         Load_Driver()
         ' The track file is looked up under MainDirectory, so it must be loaded after Load_Ini.
         CircuitFileName = MainDirectory + "\SetupDemo\TrackData.txt"
@@ -495,6 +500,44 @@ jump:
         MsgBox("Wrong capture rate!! Please Input a value > 10 and < 6500!", MsgBoxStyle.Exclamation)
         ' The prompt calls itself again until a value in range or an empty answer is given.
         DefineCaptureRateToolStripMenuItem_Click(sender, e)
+    End Sub
+
+    Private Sub CircuitMapInsteadOfCircleToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CircuitMapInsteadOfCircleToolStripMenuItem.Click
+        ' The next tick of frmCircuitMap draws the view that the check picks.
+        CircuitMapInsteadOfCircleToolStripMenuItem.Checked = Not CircuitMapInsteadOfCircleToolStripMenuItem.Checked
+    End Sub
+
+    Private Sub TVfeedToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TVfeedToolStripMenuItem.Click
+        ' DrawCar_Circle reads the check to place the rings.
+        TVfeedToolStripMenuItem.Checked = Not TVfeedToolStripMenuItem.Checked
+    End Sub
+
+    Private Sub ArtificialLiveTimingWindowToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ArtificialLiveTimingWindowToolStripMenuItem.Click
+        ArtificialLiveTimingWindowToolStripMenuItem.Checked = Not ArtificialLiveTimingWindowToolStripMenuItem.Checked
+        frmCircuitMap.txtLiveTiming.Visible = ArtificialLiveTimingWindowToolStripMenuItem.Checked
+    End Sub
+
+    Private Sub HeightOfLiveTimingWindowToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles HeightOfLiveTimingWindowToolStripMenuItem.Click
+        Dim String1
+        String1 = InputBox("Define the height of the live timing window [pixel]", "Live Timing Window Height", Trim(Str(LiveTimingWindowHeight)))
+        ' An empty answer, including Cancel, keeps the current height.
+        If String1 = "" Then Exit Sub
+        ' The main window below it keeps at least 25 px of the screen.
+        If Val(String1) < 1 Then GoTo jump
+        If Val(String1) > Screen.PrimaryScreen.Bounds.Height - 50 Then GoTo jump
+        LiveTimingWindowHeight = Val(String1)
+        Save_Ini()
+        ' Both windows are laid out again as their Load handlers do.
+        frmCircuitMap.Height = LiveTimingWindowHeight
+        frmCircuitMap.txtStatus.Height = frmCircuitMap.Height - 55
+        frmCircuitMap.txtDemo.Top = frmCircuitMap.Height - frmCircuitMap.txtDemo.Height - 12
+        frmCircuitMap.lblCarSpeedAdjust.Top = LiveTimingWindowHeight - 15
+        Me.Top = LiveTimingWindowHeight
+        Me.Height = Screen.PrimaryScreen.Bounds.Height - LiveTimingWindowHeight - 25
+        Exit Sub
+jump:
+        MsgBox("Wrong height!! Please input a value from 1 to " & Trim(Str(Screen.PrimaryScreen.Bounds.Height - 50)) & "!", MsgBoxStyle.Exclamation)
+        HeightOfLiveTimingWindowToolStripMenuItem_Click(sender, e)
     End Sub
 
 End Class
