@@ -8,7 +8,7 @@ Public Class MainWindowTests
 
     Private ReadOnly Main As mdiRaceAlyzer = RaceAlyzer_Demo.My.MyProject.Forms.mdiRaceAlyzer
     Private ReadOnly Temp As String = Path.Combine(Path.GetTempPath(), "MainWindowTests" & Guid.NewGuid().ToString("N"))
-    Private ReadOnly MainPathIni As String = Path.Combine(Path.GetDirectoryName(GetType(mdiRaceAlyzer).Assembly.Location), "mainpath.ini")
+    Private ReadOnly MainPathIni As String = Path.Combine(RaceAlyzer_Demo.My.MyProject.Application.Info.DirectoryPath, "mainpath.ini")
     Private ReadOnly OldMainPathIni As String() = If(File.Exists(MainPathIni), File.ReadAllLines(MainPathIni), Nothing)
     Private ReadOnly OldMainDirectory As String = MainDirectory
     Private ReadOnly OldDataArrayDirectory As String = DataArrayDirectory
@@ -177,7 +177,7 @@ Public Class MainWindowTests
         Dim timer As New Timer With {.Interval = 200}
         AddHandler timer.Tick, Sub()
                                    For Each f As Form In Application.OpenForms
-                                       If f.Modal Then
+                                       If f.Modal AndAlso f.Visible Then
                                            timer.Stop()
                                            shown = f
                                            Try
