@@ -140,7 +140,10 @@ Module modFuture
 			Next i
 			Running(d) = (Data(d, LapNo, 10) <> "STOP" And Data(d, LapNo, 10) <> "RETIRED")
 			
+			' SlopeOffset keeps m and K when too few laps since the stop are left to fit, so the fit
+			' since the stop before (or the start) stands in for a stint just begun.
 			LastPitstop = 0
+			If PitStopNo(d) > 1 Then SlopeOffset(d, PitStops(d, PitStopNo(d) - 1)) Else If PitStopNo(d) = 1 Then SlopeOffset(d, 0)
 			If PitStopNo(d) > 0 Then LastPitstop = PitStops(d, PitStopNo(d))
 			SlopeOffset(d, LastPitstop)
 			

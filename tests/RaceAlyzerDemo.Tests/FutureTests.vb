@@ -65,6 +65,14 @@ Public Class FutureTests
         Assert.Equal(91.15, K(1), 3)
         Assert.Equal(91.15 + 0.1 * 7, CDbl(Data2(2, 9, 3)), 3)
         Assert.Null(Data2(3, 9, 3))
+
+        ' Driver 1 stops on lap 7: one lap since is too few to fit, so the fit since the start
+        ' stands in and its line starts again at the stop.
+        PitStopNo(1) = 1 : PitStops(1, 1) = 7 : PitStopTimes(1, 1) = 32
+        Array.Clear(m, 0, m.Length)
+        CalcRemainingLaps()
+        Assert.Equal(0.2, m(0), 3)
+        Assert.Equal(89.95 + 0.2 * 2, CDbl(Data2(1, 9, 3)), 3)
     End Sub
 
     <Fact>

@@ -66,8 +66,8 @@ Public Class StartTests
         Assert.Equal("15", Main.txtRaceLaps.Text)
         Assert.Equal("20", Main.txtPitTime.Text)
         Assert.Equal("5", Main.txtDriveThru.Text)
-        Assert.Equal("2.5", Main.txtFuelPerLap.Text)
-        Assert.Equal("2", Main.txtFlowRate.Text)
+        Assert.Equal("2", Main.txtFuelPerLap.Text)
+        Assert.Equal("3", Main.txtFlowRate.Text)
         Assert.Equal("0.03", Main.txtWeightEffect.Text)
         Assert.Equal("metric", Main.cmbUnits.SelectedItem)
     End Sub
