@@ -38,7 +38,7 @@ Public Class ReplayTests
         HelpFirstCapturing = 0
         CaptureRate = "1000"
         Main.tmrCaptureTask.Interval = 1000
-        Main.txtRaceLaps.Text = "15"
+        Main.txtRaceLaps.Text = "24"
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
@@ -154,16 +154,16 @@ Public Class ReplayTests
         ' without a message box.
         Pump(Function() Not Main.tmrCaptureTask.Enabled)
 
-        Assert.Equal(15L, LapNo)
-        Assert.Equal(196L, FileID)
+        Assert.Equal(24L, LapNo)
+        Assert.Equal(223L, FileID)
         Assert.Equal("Done", Forms.frmLoadHoleRace.lblLapBack.Text)
-        ' Lap 14, slots in car-number order 3, 7, 11, 14, 19, 22, 27, 31: 22 retired, 31 lapped.
-        Assert.Equal("14", Table.Columns(1).HeaderText)
-        Dim Lap14(7) As Object
+        ' Lap 23, slots in car-number order 3, 7, 11, 14, 19, 22, 27, 31: 22 retired, 31 lapped.
+        Assert.Equal("23", Table.Columns(1).HeaderText)
+        Dim Lap23(7) As Object
         For D As Integer = 0 To 7
-            Lap14(D) = Table.Rows(D).Cells(1).Value
+            Lap23(D) = Table.Rows(D).Cells(1).Value
         Next
-        Assert.Equal(New Object() {1L, 2L, 3L, 6L, 5L, 8L, 4L, 7L}, Lap14)
+        Assert.Equal(New Object() {2L, 1L, 5L, 3L, 4L, 8L, 6L, 7L}, Lap23)
 
         Forms.frmLoadHoleRace.btnOK.PerformClick()
         Assert.False(Main.LoadWholeRaceToolStripMenuItem.Checked)

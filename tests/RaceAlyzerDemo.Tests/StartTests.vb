@@ -63,7 +63,7 @@ Public Class StartTests
 
         CloseMessageBoxes(AddressOf Load_Event)
 
-        Assert.Equal("15", Main.txtRaceLaps.Text)
+        Assert.Equal("24", Main.txtRaceLaps.Text)
         Assert.Equal("20", Main.txtPitTime.Text)
         Assert.Equal("5", Main.txtDriveThru.Text)
         Assert.Equal("2", Main.txtFuelPerLap.Text)
