@@ -1,4 +1,0 @@
-Partial Class mdiRaceAlyzer
-    Inherits System.Windows.Forms.Form
-
-End Class
