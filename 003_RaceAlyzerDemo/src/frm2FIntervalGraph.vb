@@ -54,18 +54,7 @@ Public Class frm2FIntervalgraph
         For intChart = 1 To 2
             chartdata(intChart) = New dotnetCHARTING.WinForms.SeriesCollection
             If LapNo >= 5 Then
-                Dim mySeries As New dotnetCHARTING.WinForms.Series
-                mySeries.Name = DriverNames(2, intDriver(intChart))
-                mySeries.DefaultElement.Color = System.Drawing.Color.FromArgb(DriverColors(2, intDriver(intChart)))
-                mySeries.DefaultElement.Marker.Color = System.Drawing.Color.FromArgb(DriverColors(1, intDriver(intChart)))
-                If DriverDrawSize(intDriver(intChart)) = "small" Then
-                    mySeries.DefaultElement.Marker.Type = dotnetCHARTING.WinForms.ElementMarkerType.Point
-                    mySeries.DefaultElement.Marker.Size = 6
-                Else
-                    mySeries.DefaultElement.Marker.Type = dotnetCHARTING.WinForms.ElementMarkerType.Auto
-                    mySeries.DefaultElement.Marker.Size = 10
-                End If
-                mySeries.DefaultElement.LabelTemplate = DriverNames(2, intDriver(intChart))
+                Dim mySeries As dotnetCHARTING.WinForms.Series = DriverSeries(intDriver(intChart))
                 For intLap = 1 To intRaceLaps
                     Dim myElement As New dotnetCHARTING.WinForms.Element
                     myElement.Name = "L " & intLap.ToString

@@ -23,18 +23,7 @@ Public Class frmFGapGraph
 
         For counter = 1 To 5
             driver = CType(Controls("cmbFGapGraph" + counter.ToString), ComboBox).SelectedIndex + 1
-            Dim series As New dotnetCHARTING.WinForms.Series
-            series.Name = DriverNames(2, driver)
-            series.DefaultElement.Color = Color.FromArgb(DriverColors(2, driver))
-            series.DefaultElement.Marker.Color = Color.FromArgb(DriverColors(1, driver))
-            If DriverDrawSize(driver) = "small" Then
-                series.DefaultElement.Marker.Type = dotnetCHARTING.WinForms.ElementMarkerType.Point
-                series.DefaultElement.Marker.Size = 6
-            Else
-                series.DefaultElement.Marker.Type = dotnetCHARTING.WinForms.ElementMarkerType.Auto
-                series.DefaultElement.Marker.Size = 10
-            End If
-            series.DefaultElement.LabelTemplate = DriverNames(2, driver)
+            Dim series As dotnetCHARTING.WinForms.Series = DriverSeries(driver)
             ' Below five driven laps there is no prediction: no series, only the label.
             If LapNo >= 5 Then
                 lblNotEnoughLaps.Visible = False

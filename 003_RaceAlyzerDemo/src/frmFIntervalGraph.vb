@@ -38,18 +38,7 @@ Public Class frmFIntervalGraph
 
         For z = 1 To 5
             driver = CType(Me.Controls("cmbFIntervalGraph" & z.ToString), ComboBox).SelectedIndex + 1
-            Dim serie As New dotnetCHARTING.WinForms.Series
-            serie.Name = DriverNames(2, driver)
-            serie.DefaultElement.Color = Color.FromArgb(DriverColors(2, driver))
-            serie.DefaultElement.Marker.Color = Color.FromArgb(DriverColors(1, driver))
-            If DriverDrawSize(driver) = "small" Then
-                serie.DefaultElement.Marker.Type = dotnetCHARTING.WinForms.ElementMarkerType.Point
-                serie.DefaultElement.Marker.Size = 6
-            Else
-                serie.DefaultElement.Marker.Type = dotnetCHARTING.WinForms.ElementMarkerType.Auto
-                serie.DefaultElement.Marker.Size = 10
-            End If
-            serie.DefaultElement.LabelTemplate = DriverNames(2, driver)
+            Dim serie As dotnetCHARTING.WinForms.Series = DriverSeries(driver)
             If LapNo >= 5 Then
                 Me.lblNotEnoughLaps.Visible = False
                 For lap = 1 To raceLaps

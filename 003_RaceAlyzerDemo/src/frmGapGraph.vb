@@ -26,18 +26,7 @@ Public Class frmGapGraph
         For i = 1 To 5
             ' Combo index + 1 is the driver; an empty combo gives driver 0.
             driver = CType(Me.Controls("cmbGapGraph" + i.ToString()), ComboBox).SelectedIndex + 1
-            Dim mySeries As New dotnetCHARTING.WinForms.Series
-            mySeries.Name = DriverNames(2, driver)
-            mySeries.DefaultElement.Color = Color.FromArgb(DriverColors(2, driver))
-            mySeries.DefaultElement.Marker.Color = Color.FromArgb(DriverColors(1, driver))
-            If DriverDrawSize(driver) = "small" Then
-                mySeries.DefaultElement.Marker.Type = CType(4, dotnetCHARTING.WinForms.ElementMarkerType)
-                mySeries.DefaultElement.Marker.Size = 6
-            Else
-                mySeries.DefaultElement.Marker.Type = CType(6, dotnetCHARTING.WinForms.ElementMarkerType)
-                mySeries.DefaultElement.Marker.Size = 10
-            End If
-            mySeries.DefaultElement.LabelTemplate = DriverNames(2, driver)
+            Dim mySeries As dotnetCHARTING.WinForms.Series = DriverSeries(driver)
             For lap = 1 To LapNo
                 Dim myElement As New dotnetCHARTING.WinForms.Element
                 myElement.Name = "L " & lap.ToString

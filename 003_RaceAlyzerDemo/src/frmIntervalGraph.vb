@@ -20,18 +20,7 @@ Partial Public Class frmIntervalGraph
 
         For lComboNo = 1 To 5
             lDriver = CType(Me.Controls("cmbIntervalGraph" & lComboNo.ToString), ComboBox).SelectedIndex + 1
-            Dim lSeries As New dotnetCHARTING.WinForms.Series
-            lSeries.Name = DriverNames(2, lDriver)
-            lSeries.DefaultElement.Color = Color.FromArgb(DriverColors(2, lDriver))
-            lSeries.DefaultElement.Marker.Color = Color.FromArgb(DriverColors(1, lDriver))
-            If DriverDrawSize(lDriver) = "small" Then
-                lSeries.DefaultElement.Marker.Type = CType(4, dotnetCHARTING.WinForms.ElementMarkerType)
-                lSeries.DefaultElement.Marker.Size = 6
-            Else
-                lSeries.DefaultElement.Marker.Type = CType(6, dotnetCHARTING.WinForms.ElementMarkerType)
-                lSeries.DefaultElement.Marker.Size = 10
-            End If
-            lSeries.DefaultElement.LabelTemplate = DriverNames(2, lDriver)
+            Dim lSeries As dotnetCHARTING.WinForms.Series = DriverSeries(lDriver)
             For lLap = 1 To LapNo
                 Dim lElement As New dotnetCHARTING.WinForms.Element
                 lElement.Name = "L " & lLap.ToString

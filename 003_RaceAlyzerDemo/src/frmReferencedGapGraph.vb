@@ -28,18 +28,7 @@ Public Class frmReferencedGapGraph
         refDriver = cmbReferencedGapGraph1.SelectedIndex + 1
         For i = 1 To 5
             d = CType(Controls("cmbReferencedGapGraph" & i.ToString), ComboBox).SelectedIndex + 1
-            Dim s As New dotnetCHARTING.WinForms.Series
-            s.Name = DriverNames(2, d)
-            s.DefaultElement.Color = Color.FromArgb(DriverColors(2, d))
-            s.DefaultElement.Marker.Color = Color.FromArgb(DriverColors(1, d))
-            If DriverDrawSize(d) = "small" Then
-                s.DefaultElement.Marker.Type = CType(4, dotnetCHARTING.WinForms.ElementMarkerType)
-                s.DefaultElement.Marker.Size = 6
-            Else
-                s.DefaultElement.Marker.Type = CType(6, dotnetCHARTING.WinForms.ElementMarkerType)
-                s.DefaultElement.Marker.Size = 10
-            End If
-            s.DefaultElement.LabelTemplate = DriverNames(2, d)
+            Dim s As dotnetCHARTING.WinForms.Series = DriverSeries(d)
             For lap = 1 To LapNo
                 Dim el As New dotnetCHARTING.WinForms.Element
                 el.Name = "L " & lap.ToString

@@ -1104,4 +1104,23 @@ err_TexReader:
 
 	#End Region
 
+	''' <summary>
+	''' The series of driver slot N for the graph forms: its name and label, the line colour (the
+	''' second driver colour), the marker colour (the first) and a marker by its draw size.
+	''' </summary>
+	Function DriverSeries(ByVal N As Integer) As dotnetCHARTING.WinForms.Series
+		DriverSeries = New dotnetCHARTING.WinForms.Series
+		DriverSeries.Name = DriverNames(2, N)
+		DriverSeries.DefaultElement.Color = Color.FromArgb(DriverColors(2, N))
+		DriverSeries.DefaultElement.Marker.Color = Color.FromArgb(DriverColors(1, N))
+		If DriverDrawSize(N) = "small" Then
+			DriverSeries.DefaultElement.Marker.Type = dotnetCHARTING.WinForms.ElementMarkerType.Point
+			DriverSeries.DefaultElement.Marker.Size = 6
+		Else
+			DriverSeries.DefaultElement.Marker.Type = dotnetCHARTING.WinForms.ElementMarkerType.Auto
+			DriverSeries.DefaultElement.Marker.Size = 10
+		End If
+		DriverSeries.DefaultElement.LabelTemplate = DriverNames(2, N)
+	End Function
+	
 End Module

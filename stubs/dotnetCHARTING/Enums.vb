@@ -47,8 +47,8 @@ Public Enum TimeScaleLabelMode
 End Enum
 
 Public Enum ElementMarkerType
-    Point
-    Auto
+    Point = 4
+    Auto = 6
 End Enum
 
 Public Enum TimeInterval
