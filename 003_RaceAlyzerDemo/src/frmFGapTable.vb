@@ -65,36 +65,7 @@ Public Class frmFGapTable
     End Sub
 
     Private Sub WindowUpdate_Click(ByVal sender As Object, ByVal e As System.EventArgs)
-        ' Clearing the columns also removes the rows. Below five driven laps, as in the Future Gap
-        ' Time Graph, only the notice shows.
-        dgvFGapTable.Columns.Clear()
-        lblNotEnoughLaps.Visible = LapNo < 5
-        If LapNo < 5 Then Exit Sub
-
-        dgvFGapTable.Columns.Add("driver", "driver")
-        dgvFGapTable.Columns("driver").Frozen = True
-        dgvFGapTable.Columns("driver").DefaultCellStyle.BackColor = Color.LightGray
-        For d As Integer = 1 To MaxNoDriver
-            dgvFGapTable.Rows.Add()
-            dgvFGapTable.Rows(d - 1).Cells("driver").Value = DriverNames(2, d)
-        Next d
-
-        CalcRemainingLaps()
-
-        ' One column per lap of the race: the driven gaps to the leader, then the predicted ones.
-        For lap As Integer = 1 To CInt(mdiRaceAlyzer.txtRaceLaps.Text)
-            Dim colLap As New DataGridViewTextBoxColumn
-            colLap.HeaderText = lap
-            colLap.DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
-            colLap.Width = 60
-            dgvFGapTable.Columns.Add(colLap)
-            For d As Integer = 1 To MaxNoDriver
-                Dim value As String = ""
-                If Not IsNothing(Data2(d, lap, 4)) Then value = Format(Data2(d, lap, 4), "0.000")
-                PointToComma(value)
-                dgvFGapTable.Rows(d - 1).Cells(lap).Value = value
-            Next d
-        Next lap
+        FillFutureTable(dgvFGapTable, lblNotEnoughLaps, 4)
     End Sub
 
 #End Region

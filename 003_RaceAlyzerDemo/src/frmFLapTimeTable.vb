@@ -56,36 +56,7 @@ Partial Public Class frmFLapTimeTable
     End Sub
 
     Private Sub WindowUpdate_Click(ByVal sender As Object, ByVal e As System.EventArgs)
-        ' Clearing the columns also removes the rows. Below five driven laps, as in the Future Lap
-        ' Time Graph, only the notice shows.
-        dgvFLapTimeTable.Columns.Clear()
-        lblNotEnoughLaps.Visible = LapNo < 5
-        If LapNo < 5 Then Exit Sub
-
-        dgvFLapTimeTable.Columns.Add("driver", "driver")
-        dgvFLapTimeTable.Columns("driver").Frozen = True
-        dgvFLapTimeTable.Columns("driver").DefaultCellStyle.BackColor = Color.LightGray
-        For d As Integer = 1 To MaxNoDriver
-            dgvFLapTimeTable.Rows.Add()
-            dgvFLapTimeTable.Rows(d - 1).Cells("driver").Value = DriverNames(2, d)
-        Next d
-
-        CalcRemainingLaps()
-
-        ' One column per lap of the race: the driven lap times, then the predicted ones.
-        For lap As Integer = 1 To CInt(mdiRaceAlyzer.txtRaceLaps.Text)
-            Dim colLap As New DataGridViewTextBoxColumn
-            colLap.HeaderText = lap
-            colLap.DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
-            colLap.Width = 60
-            dgvFLapTimeTable.Columns.Add(colLap)
-            For d As Integer = 1 To MaxNoDriver
-                Dim value As String = ""
-                If Not IsNothing(Data2(d, lap, 3)) Then value = Format(Data2(d, lap, 3), "0.000")
-                PointToComma(value)
-                dgvFLapTimeTable.Rows(d - 1).Cells(lap).Value = value
-            Next d
-        Next lap
+        FillFutureTable(dgvFLapTimeTable, lblNotEnoughLaps, 3)
     End Sub
 
 End Class

@@ -266,4 +266,40 @@ Module modFuture
 			TextVirtualResult = TextResult
 		End If
 	End Sub
+	''' <summary>
+	''' Fills a future table: a frozen grey "driver" column, one row per driver, then after
+	''' CalcRemainingLaps one column per lap of the race with Data2's Column (3 lap times, 4 gaps),
+	''' driven and predicted. Clearing the columns also removes the rows; below five driven laps, as
+	''' in the Future Lap Time Graph, only the notice shows.
+	''' </summary>
+	Public Sub FillFutureTable(ByVal Grid As DataGridView, ByVal NotEnoughLaps As Label, ByVal Column As Integer)
+		Grid.Columns.Clear()
+		NotEnoughLaps.Visible = LapNo < 5
+		If LapNo < 5 Then Exit Sub
+		
+		Grid.Columns.Add("driver", "driver")
+		Grid.Columns("driver").Frozen = True
+		Grid.Columns("driver").DefaultCellStyle.BackColor = Color.LightGray
+		For d As Integer = 1 To MaxNoDriver
+			Grid.Rows.Add()
+			Grid.Rows(d - 1).Cells("driver").Value = DriverNames(2, d)
+		Next d
+		
+		CalcRemainingLaps()
+		
+		For lap As Integer = 1 To CInt(mdiRaceAlyzer.txtRaceLaps.Text)
+			Dim colLap As New DataGridViewTextBoxColumn
+			colLap.HeaderText = lap
+			colLap.DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
+			colLap.Width = 60
+			Grid.Columns.Add(colLap)
+			For d As Integer = 1 To MaxNoDriver
+				Dim value As String = ""
+				If Not IsNothing(Data2(d, lap, Column)) Then value = VB.Format(Data2(d, lap, Column), "0.000")
+				PointToComma(value)
+				Grid.Rows(d - 1).Cells(lap).Value = value
+			Next d
+		Next lap
+	End Sub
+	
 End Module
