@@ -34,7 +34,7 @@ Partial Public Class mdiRaceAlyzer
         Dim frm2FIntervalGraph As frm2FIntervalgraph
         Dim frmCalibrate As frmCalibrate
         Dim Fam() As Integer
-        If Dir(FName) = "" Then Exit Sub
+        If FName = "" Or Dir(FName) = "" Then Exit Sub
         'closing all
         For I = 1 To Me.MdiChildren.Length
             Me.MdiChildren(0).Close()

@@ -96,6 +96,11 @@ Partial Public Class mdiRaceAlyzer
 #Region "Load Whole Race"
 
     Private Sub LoadWholeRaceToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LoadWholeRaceToolStripMenuItem.Click
+        ' frmLoadHoleRace's progress bar starts at lap 1.
+        If LapNo < 1 Then
+            MsgBox("Please press 'F2' to begin the capturing of the livetiming data first.", MsgBoxStyle.Information, "DEMO version")
+            Exit Sub
+        End If
         ' The capture runs at the smallest rate until no next file is found. OK or Cancel of
         ' frmLoadHoleRace gives back oldCaptureRate.
         oldCaptureRate = CaptureRate
@@ -337,7 +342,7 @@ Partial Public Class mdiRaceAlyzer
         of1Dlg.Filter = "Pictures (*.jpg, *.bmp, *.png, *.tif)|*.jpg; *.bmp; *.png; *.tif|All files (*.*)|*.*"
         If of1Dlg.ShowDialog(Me) = DialogResult.OK Then LogoFileName = of1Dlg.FileName
 
-        If Dir(LogoFileName) <> "" Then
+        If LogoFileName <> vbNullString And Dir(LogoFileName) <> "" Then
             'Get the file
             CircuitMiddleImage = Bitmap.FromFile(LogoFileName)
 
@@ -1016,7 +1021,8 @@ ViewSetHandler:
     Private Sub DefineMainPathToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DefineMainPathToolStripMenuItem.Click
         FolderBrowserDialogMain.Description = "Select main folder containing a 'SetupDemo' folder."
         FolderBrowserDialogMain.SelectedPath = MainDirectory
-        If FolderBrowserDialogMain.ShowDialog() = DialogResult.OK Then
+        ' As in Load_Ini, a main folder is taken only when it holds a SetupDemo folder.
+        If FolderBrowserDialogMain.ShowDialog() = DialogResult.OK And Dir(FolderBrowserDialogMain.SelectedPath + "\SetupDemo\") <> vbNullString Then
             MainDirectory = FolderBrowserDialogMain.SelectedPath
             Save_Ini()
         End If

@@ -114,6 +114,8 @@ Public Class MainWindowTests
         Dim arrays As String = Path.Combine(Temp, "arrays")
         Directory.CreateDirectory(Path.Combine(Temp, "SetupDemo"))
         Directory.CreateDirectory(Path.Combine(chosen, "SetupDemo"))
+        ' Dir reads an empty SetupDemo folder as none.
+        File.WriteAllText(Path.Combine(chosen, "SetupDemo", "Event.set"), "")
         MainDirectory = Temp
         ' Load_Ini reads the capture rectangle; Save_Ini stops at a value that was never read.
         For i As Integer = 1 To 4
@@ -162,6 +164,49 @@ Public Class MainWindowTests
         Dim shown As Form = WhileModal(Main.AboutToolStripMenuItem, Sub(dialog) CType(dialog, frmAbout).btnClose.PerformClick())
         Assert.IsType(Of frmAbout)(shown)
         Assert.False(shown.Visible)
+    End Sub
+
+    ' Harmless steps: each leaves the program running with its windows and settings as they were.
+    <Fact>
+    Public Sub LoadWholeRaceBeforeTheFirstLapOnlyAsksForF2()
+        LapNo = 0
+        CaptureRate = "1000"
+        Main.tmrCaptureTask.Interval = 1000
+        Running = False
+        Dim shown As Form = WhileModal(Main.LoadWholeRaceToolStripMenuItem, Sub(dialog) dialog.Close())
+        Assert.Contains("MessageBox", shown.GetType().Name)
+        Assert.Equal({"1000", "1000"}, {CaptureRate, CStr(Main.tmrCaptureTask.Interval)})
+        Assert.False(Running Or Main.tmrCaptureTask.Enabled Or Main.LoadWholeRaceToolStripMenuItem.Checked)
+        Assert.Null(Application.OpenForms("frmLoadHoleRace"))
+    End Sub
+
+    <Fact>
+    Public Sub CancelledOpenKeepsTheWindows()
+        Main.PositionToolStripButton.PerformClick()
+        WhileModal(Main.OpenToolStripMenuItem, Sub(dialog) dialog.Close())
+        Assert.Single(Main.MdiChildren)
+    End Sub
+
+    <Fact>
+    Public Sub CancelledTeamLogoWithoutALogoKeepsRunning()
+        LogoFileName = ""
+        MainDirectory = Path.GetTempPath()
+        WhileModal(Main.DefineTeamLogoToolStripMenuItem, Sub(dialog) dialog.Close())
+        Assert.Equal("", LogoFileName)
+    End Sub
+
+    <Fact>
+    Public Sub MainPathWithoutSetupDemoIsNotTaken()
+        Dim chosen As String = Path.Combine(Temp, "chosen")
+        Directory.CreateDirectory(chosen)
+        MainDirectory = Temp
+        File.Delete(MainPathIni)
+        WhileModal(Main.DefineMainPathToolStripMenuItem, Sub(dialog)
+                                                             Main.FolderBrowserDialogMain.SelectedPath = chosen
+                                                             dialog.AcceptButton.PerformClick()
+                                                         End Sub)
+        Assert.Equal(Temp, MainDirectory)
+        Assert.False(File.Exists(MainPathIni))
     End Sub
 
     Private Function Item(name As String) As ToolStripItem
