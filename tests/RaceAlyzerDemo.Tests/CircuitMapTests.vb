@@ -6,11 +6,11 @@ Public Class CircuitMapTests
         Return GetType(frmCircuitMap).GetField(name, System.Reflection.BindingFlags.NonPublic Or System.Reflection.BindingFlags.Instance).GetValue(f)
     End Function
 
-    ' The demo's 8 drivers in lap 2 and no data yet. The window is created afterwards, as the
+    ' Eight drivers in lap 2 and no data yet. The window is created afterwards, as the
     ' program creates it after Load_Ini.
     Private Shared Function NewRace() As frmCircuitMap
         MaxNoDriver = 8
-        ReDim modGeneral.Data(MaxNoDriver + 10, MaxNoLaps, 16)
+        ReDim modGeneral.Data(22, MaxNoLaps, 16)
         LapNo = 2
         Return New frmCircuitMap
     End Function

@@ -12,7 +12,7 @@ Public Class FutureTests
     Public Sub New()
         MaxNoDriver = 3
         LapNo = 8
-        ReDim modGeneral.Data(MaxNoDriver + 10, MaxNoLaps, 16)
+        ReDim modGeneral.Data(22, MaxNoLaps, 16)
         ReDim Data2(22, MaxNoLaps, 16)
         Array.Clear(PitStops, 0, PitStops.Length)
         Array.Clear(PitStopTimes, 0, PitStopTimes.Length)

@@ -15,7 +15,7 @@ Public Class GraphTests
     Public Sub New()
         MaxNoDriver = 3
         LapNo = 3
-        ReDim modGeneral.Data(MaxNoDriver + 10, MaxNoLaps, 16)
+        ReDim modGeneral.Data(22, MaxNoLaps, 16)
         ReDim Data2(22, MaxNoLaps, 16)
         Array.Clear(PitStopNo, 0, PitStopNo.Length)
         Array.Clear(CalcFirstPitStop, 0, CalcFirstPitStop.Length)

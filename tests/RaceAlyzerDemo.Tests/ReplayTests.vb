@@ -144,7 +144,7 @@ Public Class ReplayTests
 
     <Fact>
     Public Sub LoadWholeRaceReplaysTheDemoRaceToItsEnd()
-        MaxNoDriver = 8
+        MaxNoDriver = 16
         Dim Table As DataGridView = PositionTable()
         ' Capture running as after F2 reads the first file; the progress dialog needs lap 1 or more.
         Main.tmrCaptureTask.Enabled = True
@@ -157,13 +157,14 @@ Public Class ReplayTests
         Assert.Equal(24L, LapNo)
         Assert.Equal(223L, FileID)
         Assert.Equal("Done", Forms.frmLoadHoleRace.lblLapBack.Text)
-        ' Lap 23, slots in car-number order 3, 7, 11, 14, 19, 22, 27, 31: 22 retired, 31 lapped.
+        ' Lap 23, slots in car-number order 3, 5, 7, 9, 11, 14, 16, 17, 19, 22, 24, 25, 27, 29, 31, 33:
+        ' 22 retired, 31 lapped.
         Assert.Equal("23", Table.Columns(1).HeaderText)
-        Dim Lap23(7) As Object
-        For D As Integer = 0 To 7
+        Dim Lap23(15) As Object
+        For D As Integer = 0 To 15
             Lap23(D) = Table.Rows(D).Cells(1).Value
         Next
-        Assert.Equal(New Object() {2L, 1L, 5L, 3L, 4L, 8L, 6L, 7L}, Lap23)
+        Assert.Equal(New Object() {2L, 5L, 1L, 10L, 7L, 4L, 9L, 6L, 3L, 16L, 11L, 12L, 8L, 13L, 15L, 14L}, Lap23)
 
         Forms.frmLoadHoleRace.btnOK.PerformClick()
         Assert.False(Main.LoadWholeRaceToolStripMenuItem.Checked)

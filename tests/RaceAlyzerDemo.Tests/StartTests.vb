@@ -43,7 +43,7 @@ Public Class StartTests
     Public Sub Load_Ini_ReadsCaptureIni()
         LoadShippedIni()
 
-        Assert.Equal(8, MaxNoDriver)
+        Assert.Equal(16, MaxNoDriver)
         Assert.Equal(150L, FileID)
         Assert.False(Running)
         Assert.Equal(0L, LapNo)
@@ -78,17 +78,38 @@ Public Class StartTests
 
         CloseMessageBoxes(AddressOf Load_Driver)
 
-        Assert.Equal({0, 3, 7, 11, 14, 19, 22, 27, 31}, DriverNumbers.Take(9).ToArray())
+        Assert.Equal({0, 3, 5, 7, 9, 11, 14, 16, 17, 19, 22, 24, 25, 27, 29, 31, 33}, DriverNumbers.Take(17).ToArray())
         Assert.Equal("MOR", DriverNames(1, 1))
-        Assert.Equal("D.LINDQVIST", DriverNames(2, 5))
-        Assert.Equal("SAN", modGeneral.Data(8, 0, 1))
-        Assert.Equal(31, modGeneral.Data(8, 0, 0))
+        Assert.Equal("D.LINDQVIST", DriverNames(2, 9))
+        Assert.Equal("SAN", modGeneral.Data(15, 0, 1))
+        Assert.Equal(31, modGeneral.Data(15, 0, 0))
         Assert.Equal(&HFFE10600, DriverColors(1, 1))
-        Assert.Equal(&HFF808000, DriverColors(2, 4))
-        Assert.Equal("small", DriverDrawSize(8))
-        Assert.Equal(5, CalcFirstPitStop(3))
+        Assert.Equal(&HFF808000, DriverColors(2, 6))
+        Assert.Equal("small", DriverDrawSize(16))
+        Assert.Equal(5, CalcFirstPitStop(5))
         Assert.Equal("", LogoFileName)
-        Assert.Equal(8, Enumerable.Range(1, 8).Select(Function(N) DriverColors(1, N)).Distinct().Count())
+        Assert.Equal(16, Enumerable.Range(1, 16).Select(Function(N) DriverColors(1, N)).Distinct().Count())
+    End Sub
+
+    <Fact>
+    Public Sub InitialDriverButton_ListsTheShippedDrivers()
+        LoadShippedIni()
+        CloseMessageBoxes(AddressOf Load_Driver)
+
+        ' The window loads only inside a shown main window, shown here without its start-up Load.
+        RemoveHandler Main.Load, CType([Delegate].CreateDelegate(GetType(EventHandler), Main, "mdiRaceAlyzer_Load"), EventHandler)
+        Main.Show()
+        Try
+            Main.InitialDriverToolStripButton.PerformClick()
+            Dim Window As frmInitialDriver = Main.MdiChildren.OfType(Of frmInitialDriver)().Single()
+
+            Assert.Equal(16, CInt(Window.cmbNumberOfDrivers.SelectedItem))
+            Dim Cars = Window.dgvInitialDriver.Rows.Cast(Of DataGridViewRow)().Select(Function(Row) CInt(Row.Cells("txtCarNumber").Value))
+            Assert.Equal(DriverNumbers.Skip(1).Take(16), Cars)
+            Assert.Equal("D.LINDQVIST", Window.dgvInitialDriver.Rows(8).Cells("txtDriverName").Value)
+        Finally
+            Main.Close()
+        End Try
     End Sub
 
     <Fact>
@@ -129,7 +150,7 @@ Public Class StartTests
             Directory.Delete(Folder, True)
         End Try
 
-        Assert.Equal(8, MaxNoDriver)
+        Assert.Equal(16, MaxNoDriver)
         Assert.Equal(150L, FileID)
         Assert.Equal("15", Main.txtRaceLaps.Text)
         Assert.Equal("MOR", DriverNames(1, 1))
