@@ -107,6 +107,17 @@ Public Class StartTests
             Dim Cars = Window.dgvInitialDriver.Rows.Cast(Of DataGridViewRow)().Select(Function(Row) CInt(Row.Cells("txtCarNumber").Value))
             Assert.Equal(DriverNumbers.Skip(1).Take(16), Cars)
             Assert.Equal("D.LINDQVIST", Window.dgvInitialDriver.Rows(8).Cells("txtDriverName").Value)
+            ' A changed first stop stays through save, and save refills the table with the chosen count
+            ' as often as it is pressed. Load_Event fills the race laps that unset first stops take.
+            Main.txtRaceLaps.Text = "24"
+            Window.dgvInitialDriver.Rows(1).Cells("txtFirstPitstop").Value = 8
+            For Each Count As Integer In {18, 16}
+                Window.cmbNumberOfDrivers.SelectedItem = Count
+                Window.btnSave.PerformClick()
+                Assert.Equal(Count, Window.dgvInitialDriver.Rows.Count)
+            Next
+            Assert.Equal(8, CalcFirstPitStop(2))
+            Assert.Equal(8, CInt(Window.dgvInitialDriver.Rows(1).Cells("txtFirstPitstop").Value))
         Finally
             Main.Close()
         End Try
