@@ -174,10 +174,9 @@ Public Class frmInitialDriver
 
     Private Sub btnSave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSave.Click
         MaxNoDriver = cmbNumberOfDrivers.SelectedIndex + 15
-        ' Under Mono, a cell left in edit mode keeps Rows.Clear from dropping the current cell, and
-        ' the next Clear then fails on the removed cell.
+        ' Under Mono, Rows.Clear keeps the current cell while it is in edit mode, and the next Clear
+        ' then fails on the removed cell.
         dgvInitialDriver.CancelEdit()
-        dgvInitialDriver.CurrentCell = Nothing
         dgvInitialDriver.Rows.Clear()
         ' Filling sets every car number cell, which would otherwise trigger the "not allowed"
         ' message once per row.
