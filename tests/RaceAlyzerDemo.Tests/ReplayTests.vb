@@ -56,11 +56,8 @@ Public Class ReplayTests
         TexReader(Path.Combine(Here, "Data", "Replay", Name))
     End Sub
 
-    ' The tables are MDI children and load only inside a shown main window. It is shown without
-    ' its start-up Load (settings files, the DEMO message box), which StartTests cover.
     Private Shared Function PositionTable() As DataGridView
-        RemoveHandler Main.Load, CType([Delegate].CreateDelegate(GetType(EventHandler), Main, "mdiRaceAlyzer_Load"), EventHandler)
-        Main.Show()
+        ShowWithoutStartUp(Main)
         Main.PositionToolStripButton.PerformClick()
         For Each Child As Form In Main.MdiChildren
             If Child.Name = "Position" Then Return CType(Child, frmPosition).dgvPosition

@@ -96,9 +96,7 @@ Public Class StartTests
         LoadShippedIni()
         CloseMessageBoxes(AddressOf Load_Driver)
 
-        ' The window loads only inside a shown main window, shown here without its start-up Load.
-        RemoveHandler Main.Load, CType([Delegate].CreateDelegate(GetType(EventHandler), Main, "mdiRaceAlyzer_Load"), EventHandler)
-        Main.Show()
+        ShowWithoutStartUp(Main)
         Try
             Main.InitialDriverToolStripButton.PerformClick()
             Dim Window As frmInitialDriver = Main.MdiChildren.OfType(Of frmInitialDriver)().Single()
@@ -120,6 +118,8 @@ Public Class StartTests
             Assert.Equal(8, CInt(Window.dgvInitialDriver.Rows(1).Cells("txtFirstPitstop").Value))
         Finally
             Main.Close()
+            ' The changed first stop must not reach later tests.
+            CloseMessageBoxes(AddressOf Load_Driver)
         End Try
     End Sub
 
