@@ -182,6 +182,8 @@ Public Class MainWindowTests
 
     <Fact>
     Public Sub CancelledOpenKeepsTheWindows()
+        Directory.CreateDirectory(Temp)
+        MainDirectory = Temp
         Main.PositionToolStripButton.PerformClick()
         WhileModal(Main.OpenToolStripMenuItem, Sub(dialog) dialog.Close())
         Assert.Single(Main.MdiChildren)
@@ -190,7 +192,8 @@ Public Class MainWindowTests
     <Fact>
     Public Sub CancelledTeamLogoWithoutALogoKeepsRunning()
         LogoFileName = ""
-        MainDirectory = Path.GetTempPath()
+        Directory.CreateDirectory(Temp)
+        MainDirectory = Temp
         WhileModal(Main.DefineTeamLogoToolStripMenuItem, Sub(dialog) dialog.Close())
         Assert.Equal("", LogoFileName)
     End Sub
