@@ -13,6 +13,12 @@ Public Class MainWindowTests
     Private ReadOnly OldMainDirectory As String = MainDirectory
     Private ReadOnly OldDataArrayDirectory As String = DataArrayDirectory
 
+    ' Every test, and every dialog it opens, works in the class's own folder.
+    Public Sub New()
+        Directory.CreateDirectory(Temp)
+        MainDirectory = Temp
+    End Sub
+
     Public Sub Dispose() Implements IDisposable.Dispose
         For Each child As Form In Main.MdiChildren
             child.Close()
@@ -20,7 +26,7 @@ Public Class MainWindowTests
         MainDirectory = OldMainDirectory
         DataArrayDirectory = OldDataArrayDirectory
         If OldMainPathIni Is Nothing Then File.Delete(MainPathIni) Else File.WriteAllLines(MainPathIni, OldMainPathIni)
-        If Directory.Exists(Temp) Then Directory.Delete(Temp, True)
+        Directory.Delete(Temp, True)
     End Sub
 
     ' Button (or status label), the item that opens the same window, and the Name that OpenFile
@@ -73,8 +79,6 @@ Public Class MainWindowTests
                                             Next
                                             dialog.AcceptButton.PerformClick()
                                         End Sub
-        Directory.CreateDirectory(Temp)
-        MainDirectory = Temp
         Dim opened As New List(Of String)
         For Each row As Object() In Windows
             If Not opened.Contains(row(2)) Then
@@ -116,7 +120,6 @@ Public Class MainWindowTests
         Directory.CreateDirectory(Path.Combine(chosen, "SetupDemo"))
         ' Dir reads an empty SetupDemo folder as none.
         File.WriteAllText(Path.Combine(chosen, "SetupDemo", "Event.set"), "")
-        MainDirectory = Temp
         ' Load_Ini reads the capture rectangle; Save_Ini stops at a value that was never read.
         For i As Integer = 1 To 4
             If RectangleSize(i) Is Nothing Then RectangleSize(i) = 0
@@ -141,7 +144,6 @@ Public Class MainWindowTests
         ' mdiRaceAlyzer_Load fills the list; it does not run here.
         If Main.cmbUnits.Items.Count = 0 Then Main.cmbUnits.Items.AddRange(New Object() {"metric", "imperial"})
         Main.cmbUnits.SelectedItem = "metric"
-        MainDirectory = Temp
         Directory.CreateDirectory(Path.Combine(Temp, "SetupDemo"))
         File.WriteAllLines(Path.Combine(Temp, "SetupDemo", "Event.set"), {"[event setup demo parameters]", "pitlane time = 20",
             "fuel per lap = 2", "fuel flow rate = 1", "drive thru = 20", "race laps = 15", "weight effect = 0.0454", "unit = imperial"})
@@ -182,8 +184,6 @@ Public Class MainWindowTests
 
     <Fact>
     Public Sub CancelledOpenKeepsTheWindows()
-        Directory.CreateDirectory(Temp)
-        MainDirectory = Temp
         Main.PositionToolStripButton.PerformClick()
         WhileModal(Main.OpenToolStripMenuItem, Sub(dialog) dialog.Close())
         Assert.Single(Main.MdiChildren)
@@ -192,8 +192,6 @@ Public Class MainWindowTests
     <Fact>
     Public Sub CancelledTeamLogoWithoutALogoKeepsRunning()
         LogoFileName = ""
-        Directory.CreateDirectory(Temp)
-        MainDirectory = Temp
         WhileModal(Main.DefineTeamLogoToolStripMenuItem, Sub(dialog) dialog.Close())
         Assert.Equal("", LogoFileName)
     End Sub
@@ -202,7 +200,6 @@ Public Class MainWindowTests
     Public Sub MainPathWithoutSetupDemoIsNotTaken()
         Dim chosen As String = Path.Combine(Temp, "chosen")
         Directory.CreateDirectory(chosen)
-        MainDirectory = Temp
         File.Delete(MainPathIni)
         WhileModal(Main.DefineMainPathToolStripMenuItem, Sub(dialog)
                                                              Main.FolderBrowserDialogMain.SelectedPath = chosen
