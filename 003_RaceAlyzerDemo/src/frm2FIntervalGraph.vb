@@ -47,7 +47,7 @@ Public Class frm2FIntervalgraph
         Dim strGap, strRef As String
 
         Call CalcRemainingLaps()
-        intRaceLaps = mdiRaceAlyzer.txtRaceLaps.Text
+        intRaceLaps = Val(mdiRaceAlyzer.txtRaceLaps.Text)
         intDriver(1) = cmb2FIntervalGraph1.SelectedIndex + 1
         intDriver(2) = cmb2FIntervalGraph2.SelectedIndex + 1
 
@@ -110,7 +110,7 @@ Public Class frm2FIntervalgraph
         WindowUpdate.Left = CInt(hsb2FIntervalGraph.Left + ((hsb2FIntervalGraph.Width * hsb2FIntervalGraph.Value / 50 - WindowUpdate.Width) / 2))
         ' Centres the left combo between the slider start and the update button.
         cmb2FIntervalGraph1.Left = CInt(hsb2FIntervalGraph.Left + (WindowUpdate.Left - hsb2FIntervalGraph.Left - cmb2FIntervalGraph1.Width) / 2)
-        cmb2FIntervalGraph2.Left = CInt(WindowUpdate.Left + (hsb2FIntervalGraph.Left + hsb2FIntervalGraph.Width - (WindowUpdate.Left + WindowUpdate.Width) + cmb2FIntervalGraph2.Width) / 2)
+        cmb2FIntervalGraph2.Left = CInt(WindowUpdate.Left + (hsb2FIntervalGraph.Left + hsb2FIntervalGraph.Width - (WindowUpdate.Left + WindowUpdate.Width)) / 2)
 
         With Me.cht2FIntervalGraph1
             'RC 1.1 - New window dimension is proportional to the control value
@@ -230,7 +230,7 @@ Public Class frm2FIntervalgraph
 
     Private Sub frm2FIntervalgraph_Move(ByVal sender As Object, ByVal e As EventArgs) Handles Me.Move
         'RC 1.1 - New window size and position
-        If Not FirstOpen Then
+        If Not FirstOpen And Me.WindowState = FormWindowState.Normal Then
             lastSize2FIntervalGraph(0) = Me.Top
             lastSize2FIntervalGraph(1) = Me.Left
             lastSize2FIntervalGraph(2) = Me.Width
@@ -271,7 +271,7 @@ Public Class frm2FIntervalgraph
         Me.cht2FIntervalGraph1.Height = Me.Height - 88
         Me.cht2FIntervalGraph2.Height = Me.Height - 88
         'RC 1.1 - New window size and position
-        If Not FirstOpen Then
+        If Not FirstOpen And Me.WindowState = FormWindowState.Normal Then
             lastSize2FIntervalGraph(0) = Me.Top
             lastSize2FIntervalGraph(1) = Me.Left
             lastSize2FIntervalGraph(2) = Me.Width
@@ -345,9 +345,11 @@ Public Class frm2FIntervalgraph
             ' left chart it starts at a tenth of the slider width plus 15.
             Gr = chart.CreateGraphics
             Gr.DrawLine(System.Drawing.Pens.Black, CSng(hsb2FIntervalGraph.Width / 10 + 15), CSng(globPoint.Y), CSng(hsb2FIntervalGraph.Width - hsb2FIntervalGraph.Width / 10), CSng(globPoint.Y))
+            Gr.Dispose()
         End If
 
-        Clicked = True
+        ' A press off the plot has no value and starts no drag.
+        Clicked = y IsNot Nothing
 
     End Sub
 
@@ -375,9 +377,10 @@ Public Class frm2FIntervalgraph
             ' On the right chart the line starts at the left edge.
             Gr = chart.CreateGraphics
             Gr.DrawLine(System.Drawing.Pens.Black, 0, CSng(globPoint.Y), CSng(hsb2FIntervalGraph.Width - hsb2FIntervalGraph.Width / 10), CSng(globPoint.Y))
+            Gr.Dispose()
         End If
 
-        Clicked = True
+        Clicked = y IsNot Nothing
 
     End Sub
 
@@ -408,6 +411,8 @@ Public Class frm2FIntervalgraph
                 Gr = chart.CreateGraphics
                 Gr.DrawLine(System.Drawing.Pens.Black, CSng(hsb2FIntervalGraph.Width / 10 + 15), CSng(globPoint.Y), CSng(hsb2FIntervalGraph.Width - hsb2FIntervalGraph.Width / 10), CSng(globPoint.Y))
                 Gr.DrawLine(System.Drawing.Pens.Black, CSng(hsb2FIntervalGraph.Width / 10 + 15), CSng(myPoint.Y), CSng(hsb2FIntervalGraph.Width - hsb2FIntervalGraph.Width / 10), CSng(myPoint.Y))
+                Gr.Dispose()
+                freeBrush1.Dispose()
             End If
         End If
     End Sub
@@ -436,6 +441,8 @@ Public Class frm2FIntervalgraph
                 Gr = chart.CreateGraphics
                 Gr.DrawLine(System.Drawing.Pens.Black, 0, CSng(globPoint.Y), CSng(hsb2FIntervalGraph.Width - hsb2FIntervalGraph.Width / 10), CSng(globPoint.Y))
                 Gr.DrawLine(System.Drawing.Pens.Black, 0, CSng(myPoint.Y), CSng(hsb2FIntervalGraph.Width - hsb2FIntervalGraph.Width / 10), CSng(myPoint.Y))
+                Gr.Dispose()
+                freeBrush1.Dispose()
             End If
         End If
     End Sub
@@ -445,6 +452,7 @@ Public Class frm2FIntervalgraph
     ''' Ends a drag zoom. Both charts get the range between the Y values at mouse down and mouse up.
     ''' </summary>
     Private Sub cht2FIntervalGraph1_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles cht2FIntervalGraph1.MouseUp
+        If Not Clicked Then Exit Sub
         Dim chart As dotnetCHARTING.WinForms.Chart = CType(sender, dotnetCHARTING.WinForms.Chart)
         Dim myPoint As System.Drawing.Point
         Dim str As String
@@ -461,13 +469,14 @@ Public Class frm2FIntervalgraph
         glob2 = CSng(value)
 
         ' Comparing the two values keeps Minimum below Maximum whichever way the drag went. A
-        ' click without movement sets both to the same value.
-        If glob < glob2 Then
+        ' release off the plot, or a click without movement, keeps the range.
+        If y Is Nothing Then
+        ElseIf glob < glob2 Then
             cht2FIntervalGraph1.YAxis.Minimum = glob
             cht2FIntervalGraph1.YAxis.Maximum = glob2
             cht2FIntervalGraph2.YAxis.Minimum = glob
             cht2FIntervalGraph2.YAxis.Maximum = glob2
-        Else
+        ElseIf glob2 < glob Then
             cht2FIntervalGraph1.YAxis.Minimum = glob2
             cht2FIntervalGraph1.YAxis.Maximum = glob
             cht2FIntervalGraph2.YAxis.Minimum = glob2
@@ -477,7 +486,10 @@ Public Class frm2FIntervalgraph
         Me.cht2FIntervalGraph1.Focus()
         Me.cht2FIntervalGraph2.Focus()
         ' Clicked is still True here, so the ValueChanged handlers skip these writes. The values
-        ' must lie within the controls' current bounds.
+        ' must lie within the controls' bounds, so the bounds those handlers narrow are opened
+        ' first.
+        nudMaxY.Minimum = nudMinY.Minimum
+        nudMinY.Maximum = nudMaxY.Maximum
         nudMinY.Value = CDec(cht2FIntervalGraph1.YAxis.Minimum)
         nudMaxY.Value = CDec(cht2FIntervalGraph1.YAxis.Maximum)
 
@@ -501,6 +513,7 @@ Public Class frm2FIntervalgraph
     ''' Same as the left chart's mouse up. Both charts always get the same range.
     ''' </summary>
     Private Sub cht2FIntervalGraph2_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles cht2FIntervalGraph2.MouseUp
+        If Not Clicked Then Exit Sub
         Dim chart As dotnetCHARTING.WinForms.Chart = CType(sender, dotnetCHARTING.WinForms.Chart)
         Dim myPoint As System.Drawing.Point
         Dim str As String
@@ -515,12 +528,13 @@ Public Class frm2FIntervalgraph
         value = Convert.ToDouble(y)
         glob2 = CSng(value)
 
-        If glob < glob2 Then
+        If y Is Nothing Then
+        ElseIf glob < glob2 Then
             cht2FIntervalGraph1.YAxis.Minimum = glob
             cht2FIntervalGraph1.YAxis.Maximum = glob2
             cht2FIntervalGraph2.YAxis.Minimum = glob
             cht2FIntervalGraph2.YAxis.Maximum = glob2
-        Else
+        ElseIf glob2 < glob Then
             cht2FIntervalGraph1.YAxis.Minimum = glob2
             cht2FIntervalGraph1.YAxis.Maximum = glob
             cht2FIntervalGraph2.YAxis.Minimum = glob2
@@ -529,6 +543,8 @@ Public Class frm2FIntervalgraph
 
         Me.cht2FIntervalGraph1.Focus()
         Me.cht2FIntervalGraph2.Focus()
+        nudMaxY.Minimum = nudMinY.Minimum
+        nudMinY.Maximum = nudMaxY.Maximum
         nudMinY.Value = CDec(cht2FIntervalGraph1.YAxis.Minimum)
         nudMaxY.Value = CDec(cht2FIntervalGraph1.YAxis.Maximum)
 

@@ -104,15 +104,15 @@ Public Class frmCalibrate
             dgvCalcPitstops.Columns.Insert(c, PitstopColumn)
             For r As Integer = 1 To MaxNoDriver
                 ' Predictions within the last 8 laps are hidden. With 60 race laps, only laps
-                ' below 52 are shown. CInt throws if the race-laps box is empty or not a number.
-                If CalcPitStops(r, c) <> 0 And CalcPitStops(r, c) < CInt(mdiRaceAlyzer.txtRaceLaps.Text) - 8 Then
+                ' below 52 are shown. Val reads an empty or non-numeric race-laps box as 0.
+                If CalcPitStops(r, c) <> 0 And CalcPitStops(r, c) < Val(mdiRaceAlyzer.txtRaceLaps.Text) - 8 Then
                     PitstopEntry = "Lap " & CalcPitStops(r, c) & " Time: " & Format(Math.Round(CalcPitStopTimes(r, c), 1), "0.0") & " s"
                 Else
                     PitstopEntry = ""
                 End If
-                ' Only the first column shows "done", once the first prediction is past the
+                ' Only the first column shows "done", once the first prediction is at or past the
                 ' cutoff.
-                If CalcPitStops(r, 1) > CInt(mdiRaceAlyzer.txtRaceLaps.Text) - 8 And c < 2 Then
+                If CalcPitStops(r, 1) >= Val(mdiRaceAlyzer.txtRaceLaps.Text) - 8 And c < 2 Then
                     PitstopEntry = "done"
                 End If
                 PointToComma(PitstopEntry)
@@ -131,7 +131,7 @@ Public Class frmCalibrate
 
     'save location on move
     Private Sub frmCalibrate_Move(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Move
-        If Not FirstOpen Then
+        If Not FirstOpen And Me.WindowState = FormWindowState.Normal Then
             lastSizeCalibrate(0) = Me.Top
             lastSizeCalibrate(1) = Me.Left
             lastSizeCalibrate(2) = Me.Width
@@ -151,7 +151,7 @@ Public Class frmCalibrate
         lblCalcPitstops.Left = (Me.Width - 140) / 2 + 120
         WindowUpdate.Left = (Me.Width - 140) / 2 + 35
         'save location
-        If Not FirstOpen Then
+        If Not FirstOpen And Me.WindowState = FormWindowState.Normal Then
             lastSizeCalibrate(0) = Me.Top
             lastSizeCalibrate(1) = Me.Left
             lastSizeCalibrate(2) = Me.Width

@@ -126,6 +126,7 @@ Public Class frmCircuitMap
         Dim PenCircleLine1 As New System.Drawing.Pen(System.Drawing.Brushes.White)
         Dim PenCircleLine2 As New System.Drawing.Pen(System.Drawing.Brushes.Black)
         Dim PenCircleLine3 As New System.Drawing.Pen(System.Drawing.Brushes.White)
+        Dim OldBuffer As System.Drawing.Bitmap = Nothing
 
         If N Is Nothing Then Exit Sub
 
@@ -184,8 +185,7 @@ Public Class frmCircuitMap
         End If
 
         If CalcFirstPitStop(N) = 0 Then
-            ' CInt throws if the race-laps box does not hold a number.
-            CalcFirstPitStop(N) = CInt(mdiRaceAlyzer.txtRaceLaps.Text)
+            CalcFirstPitStop(N) = Val(mdiRaceAlyzer.txtRaceLaps.Text)
         End If
 
         PenCircleLine1.Width = 2
@@ -196,10 +196,12 @@ Public Class frmCircuitMap
         ' The clone comes before the Graphics is created again below, so later drawing goes to the
         ' fresh copy.
         If Position = 1 Then
+            OldBuffer = CircuitBackBuffer
             CircuitBackBuffer = CircuitBackImage.Clone
         End If
 
         'Graphics-Class initialisieren
+        GraphicsLapNo.Dispose()
         GraphicsLapNo = System.Drawing.Graphics.FromImage(CircuitBackBuffer)
 
 
@@ -303,6 +305,9 @@ Public Class frmCircuitMap
         ' Str puts a leading space before positive numbers, and Trim removes it.
         lblLapBack.Text = "L " & Trim(Str(LapNo)) & " / " & mdiRaceAlyzer.txtRaceLaps.Text
         pnlCircuit.BackgroundImage = CircuitBackBuffer
+        ' The buffer it replaces is no longer shown.
+        GraphicsLapNo.Dispose()
+        If OldBuffer IsNot Nothing Then OldBuffer.Dispose()
         pnlCircuit.Show()
         LapTime_Acc = 0
     End Sub 'DrawCar_Circle
@@ -589,15 +594,18 @@ Public Class frmCircuitMap
         'Cars with the same position
         Dim DriverNoHelp As Integer
         Dim k As Integer
+        Dim StackPoint As Integer
         DriverNoHelp = 0
         ' Each driver with a lower index at the same point moves this car a further 3 points back,
-        ' so stacked cars spread along the track. PointNo must be at least 3 times that count, or
-        ' the index falls below 0.
-        For k = 0 To DriverNo - 1
+        ' so stacked cars spread along the track. Behind point 0 the track goes on from its last
+        ' point. Slot 0 is no driver.
+        For k = 1 To DriverNo - 1
             If PointNo(k) = PointNo(DriverNo) Then
                 DriverNoHelp += 1
-                y(1) = CInt(CircuitVector(PointNo(DriverNo) - 3 * DriverNoHelp, 1) / ZoomFactor) + ShiftFactorX
-                y(2) = -(CInt(CircuitVector(PointNo(DriverNo) - 3 * DriverNoHelp, 2) / ZoomFactor)) + ShiftFactorY 'Minus because clokwise y-coordinate give peak. (+) down
+                StackPoint = (PointNo(DriverNo) - 3 * DriverNoHelp) Mod (CircuitPointsCounter + 1)
+                If StackPoint < 0 Then StackPoint += CircuitPointsCounter + 1
+                y(1) = CInt(CircuitVector(StackPoint, 1) / ZoomFactor) + ShiftFactorX
+                y(2) = -(CInt(CircuitVector(StackPoint, 2) / ZoomFactor)) + ShiftFactorY 'Minus because clokwise y-coordinate give peak. (+) down
             End If
         Next k
         y(3) = mOrtho
@@ -815,6 +823,7 @@ Public Class frmCircuitMap
         Dim PenLines2 As New System.Drawing.Pen(System.Drawing.Brushes.White)
         Dim PenLines3 As New System.Drawing.Pen(System.Drawing.Brushes.Black)
         Dim PenLines4 As New System.Drawing.Pen(System.Drawing.Brushes.White)
+        Dim OldBuffer As System.Drawing.Bitmap = Nothing
 
         'Line widths for the circuit map
         PenLines1.Width = 4
@@ -823,6 +832,7 @@ Public Class frmCircuitMap
         PenLines4.Width = 5
 
         If DriverNo = 1 Then
+            OldBuffer = CircuitBackBuffer
             CircuitBackBuffer = CircuitBackImage.Clone
         End If
 
@@ -840,14 +850,15 @@ Public Class frmCircuitMap
             'Apply a loop to draw all marks
             s = 1
             ' Drawing stops at the first point whose x or y is exactly 0. A real point lying on an
-            ' axis ends the outline there.
+            ' axis ends the outline there. Past the last point the lines go on from point 0, since
+            ' the track is a loop.
             Do Until CircuitVector(s, 1) = 0 Or CircuitVector(s, 2) = 0
                 ' Both white lines come before both black ones, so a white line never covers the
                 ' black centre of a neighbouring segment.
-                GraphicsLapNo.DrawLine(PenLines4, CInt(CircuitVector(s, 1) / ZoomFactor) + ShiftFactorX, -CInt(CircuitVector(s, 2) / ZoomFactor) + ShiftFactorY, CInt(CircuitVector(s + 2, 1) / ZoomFactor) + ShiftFactorX, -CInt(CircuitVector(s + 2, 2) / ZoomFactor) + ShiftFactorY)
-                GraphicsLapNo.DrawLine(PenLines4, CInt(CircuitVector(s, 1) / ZoomFactor) + ShiftFactorX, -CInt(CircuitVector(s, 2) / ZoomFactor) + ShiftFactorY, CInt(CircuitVector(s + 3, 1) / ZoomFactor) + ShiftFactorX, -CInt(CircuitVector(s + 3, 2) / ZoomFactor) + ShiftFactorY)
-                GraphicsLapNo.DrawLine(PenLines3, CInt(CircuitVector(s, 1) / ZoomFactor) + ShiftFactorX, -CInt(CircuitVector(s, 2) / ZoomFactor) + ShiftFactorY, CInt(CircuitVector(s + 2, 1) / ZoomFactor) + ShiftFactorX, -CInt(CircuitVector(s + 2, 2) / ZoomFactor) + ShiftFactorY)
-                GraphicsLapNo.DrawLine(PenLines3, CInt(CircuitVector(s, 1) / ZoomFactor) + ShiftFactorX, -CInt(CircuitVector(s, 2) / ZoomFactor) + ShiftFactorY, CInt(CircuitVector(s + 3, 1) / ZoomFactor) + ShiftFactorX, -CInt(CircuitVector(s + 3, 2) / ZoomFactor) + ShiftFactorY)
+                GraphicsLapNo.DrawLine(PenLines4, CInt(CircuitVector(s, 1) / ZoomFactor) + ShiftFactorX, -CInt(CircuitVector(s, 2) / ZoomFactor) + ShiftFactorY, CInt(CircuitVector((s + 2) Mod (CircuitPointsCounter + 1), 1) / ZoomFactor) + ShiftFactorX, -CInt(CircuitVector((s + 2) Mod (CircuitPointsCounter + 1), 2) / ZoomFactor) + ShiftFactorY)
+                GraphicsLapNo.DrawLine(PenLines4, CInt(CircuitVector(s, 1) / ZoomFactor) + ShiftFactorX, -CInt(CircuitVector(s, 2) / ZoomFactor) + ShiftFactorY, CInt(CircuitVector((s + 3) Mod (CircuitPointsCounter + 1), 1) / ZoomFactor) + ShiftFactorX, -CInt(CircuitVector((s + 3) Mod (CircuitPointsCounter + 1), 2) / ZoomFactor) + ShiftFactorY)
+                GraphicsLapNo.DrawLine(PenLines3, CInt(CircuitVector(s, 1) / ZoomFactor) + ShiftFactorX, -CInt(CircuitVector(s, 2) / ZoomFactor) + ShiftFactorY, CInt(CircuitVector((s + 2) Mod (CircuitPointsCounter + 1), 1) / ZoomFactor) + ShiftFactorX, -CInt(CircuitVector((s + 2) Mod (CircuitPointsCounter + 1), 2) / ZoomFactor) + ShiftFactorY)
+                GraphicsLapNo.DrawLine(PenLines3, CInt(CircuitVector(s, 1) / ZoomFactor) + ShiftFactorX, -CInt(CircuitVector(s, 2) / ZoomFactor) + ShiftFactorY, CInt(CircuitVector((s + 3) Mod (CircuitPointsCounter + 1), 1) / ZoomFactor) + ShiftFactorX, -CInt(CircuitVector((s + 3) Mod (CircuitPointsCounter + 1), 2) / ZoomFactor) + ShiftFactorY)
                 s += 1
             Loop
 
@@ -858,13 +869,13 @@ Public Class frmCircuitMap
             ModulS3_1 = CircuitVector(PosS2_Circuit, 2) - CircuitVector(PosS2_Circuit + 1, 2) ' Diff. y
 
             Dim mSChange_0, mSOrtho_0, mSChange_1, mSOrtho_1 As Single
-            ' Dividing by the absolute x difference makes mSChange ±1 and mSOrtho the slope, not a
-            ' unit length. Example: differences -4 and 2 give -1 and 0.5.
-            mSChange_0 = ModulS2_0 / System.Math.Abs(ModulS2_0)
-            mSOrtho_0 = ModulS2_1 / System.Math.Abs(ModulS2_0)
+            ' Dividing by the segment length gives the unit direction, also where the segment is
+            ' vertical. Example: differences -4 and 3 give -0.8 and 0.6.
+            mSChange_0 = ModulS2_0 / System.Math.Sqrt(ModulS2_0 ^ 2 + ModulS2_1 ^ 2)
+            mSOrtho_0 = ModulS2_1 / System.Math.Sqrt(ModulS2_0 ^ 2 + ModulS2_1 ^ 2)
 
-            mSChange_1 = ModulS3_0 / System.Math.Abs(ModulS3_0)
-            mSOrtho_1 = ModulS3_1 / System.Math.Abs(ModulS3_0)
+            mSChange_1 = ModulS3_0 / System.Math.Sqrt(ModulS3_0 ^ 2 + ModulS3_1 ^ 2)
+            mSOrtho_1 = ModulS3_1 / System.Math.Sqrt(ModulS3_0 ^ 2 + ModulS3_1 ^ 2)
 
 
             'Mark start/finishline
@@ -916,6 +927,9 @@ Public Class frmCircuitMap
         End If
         lblLapBack.Text = "L " & Trim(Str(LapNo)) & " / " & mdiRaceAlyzer.txtRaceLaps.Text
         pnlCircuit.BackgroundImage = CircuitBackBuffer
+        ' The buffer it replaces is no longer shown.
+        GraphicsLapNo.Dispose()
+        If OldBuffer IsNot Nothing Then OldBuffer.Dispose()
     End Sub 'DrawCar_Circuit
 
     Private Sub calculate_ShiftAndZoomFactor()

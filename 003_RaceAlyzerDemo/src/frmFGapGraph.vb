@@ -19,7 +19,7 @@ Public Class frmFGapGraph
 
         Call CalcRemainingLaps()
         ' Every lap of the race is plotted, the driven ones and the predicted ones.
-        raceLaps = mdiRaceAlyzer.txtRaceLaps.Text
+        raceLaps = Val(mdiRaceAlyzer.txtRaceLaps.Text)
 
         For counter = 1 To 5
             driver = CType(Controls("cmbFGapGraph" + counter.ToString), ComboBox).SelectedIndex + 1
@@ -69,8 +69,10 @@ Public Class frmFGapGraph
             Dim x2 As Single = chtFGapGraph.Width - (chtFGapGraph.Width / 10)
             Dim y2 As Single = globPoint.Y
             gr.DrawLine(Pens.Black, x1, y1, x2, y2)
+            gr.Dispose()
         End If
-        Clicked = True
+        ' Off the plot there is no start value, so no drag starts.
+        Clicked = Not objyvalue Is Nothing
     End Sub
 
     Private Sub chtFGapGraph_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chtFGapGraph.Load
@@ -141,10 +143,13 @@ Public Class frmFGapGraph
             x2 = chtFGapGraph.Width - (chtFGapGraph.Width / 10)
             y2 = mousepoint.Y
             gr.DrawLine(Pens.Black, x1, y1, x2, y2)
+            gr.Dispose()
+            myBrush.Dispose()
         End If
     End Sub
 
     Private Sub chtFGapGraph_MouseUp(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles chtFGapGraph.MouseUp
+        If Not Clicked Then Exit Sub
         Dim chart As dotnetCHARTING.WinForms.Chart = DirectCast(sender, dotnetCHARTING.WinForms.Chart)
         Dim mousepoint As Point
         Dim sc As dotnetCHARTING.WinForms.SeriesCollection = getGapGraphData()
@@ -157,18 +162,22 @@ Public Class frmFGapGraph
         glob2 = yvalue
 
         ' Orders the two values so Minimum stays below Maximum whichever way the user dragged,
-        ' e.g. press at 5 and release at -3 gives -3 to 5.
-        If glob < glob2 Then
+        ' e.g. press at 5 and release at -3 gives -3 to 5. A release off the plot, or a click
+        ' without a drag, keeps the range.
+        If objyvalue Is Nothing Then
+        ElseIf glob < glob2 Then
             chtFGapGraph.YAxis.Minimum = glob
             chtFGapGraph.YAxis.Maximum = glob2
-        Else
+        ElseIf glob2 < glob Then
             chtFGapGraph.YAxis.Minimum = glob2
             chtFGapGraph.YAxis.Maximum = glob
         End If
         chtFGapGraph.Focus()
         ' Clicked is still True here, so the ValueChanged handlers return early and do not reload
         ' the data a second time. Each value must lie within that box's Minimum and Maximum, or
-        ' NumericUpDown throws.
+        ' NumericUpDown throws, so the bounds that those handlers narrow are opened first.
+        nudMaxY.Minimum = nudMinY.Minimum
+        nudMinY.Maximum = nudMaxY.Maximum
         nudMinY.Value = chtFGapGraph.YAxis.Minimum
         nudMaxY.Value = chtFGapGraph.YAxis.Maximum
 
@@ -295,7 +304,7 @@ Public Class frmFGapGraph
 
     Private Sub frmFGapGraph_Move(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Move
         ' While loading, the size and position set in Load must not be saved or counted.
-        If FirstOpen = True Then
+        If FirstOpen = True Or Me.WindowState <> FormWindowState.Normal Then
             'return is needed otherwise it adds + 1 on count on first opening
             Exit Sub
         End If
@@ -324,7 +333,7 @@ Public Class frmFGapGraph
         lblNotEnoughLaps.Top = Me.chtFGapGraph.Top + ((Me.chtFGapGraph.Height - 4 * Me.lblNotEnoughLaps.Height) / 2)
         lblNotEnoughLaps.Left = Me.chtFGapGraph.Left + ((Me.chtFGapGraph.Width - Me.lblNotEnoughLaps.Width) / 2)
 
-        If FirstOpen = True Then
+        If FirstOpen = True Or Me.WindowState <> FormWindowState.Normal Then
             'return is needed otherwise it adds + 1 on count on first opening
             Exit Sub
         End If

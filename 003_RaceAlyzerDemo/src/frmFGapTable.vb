@@ -18,7 +18,7 @@ Public Class frmFGapTable
 
     Private Sub frmFGapTable_Move(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Move
         ' Nothing is recorded while FirstOpen is True.
-        If Not FirstOpen Then
+        If Not FirstOpen And Me.WindowState = FormWindowState.Normal Then
             lastSizeFGapTable(0) = Me.Top
             lastSizeFGapTable(1) = Me.Left
             lastSizeFGapTable(2) = Me.Width
@@ -40,7 +40,7 @@ Public Class frmFGapTable
         lblNotEnoughLaps.Top = CInt(dgvFGapTable.Top + (dgvFGapTable.Height - lblNotEnoughLaps.Height) / 2)
         lblNotEnoughLaps.Left = CInt(dgvFGapTable.Left + (dgvFGapTable.Width - lblNotEnoughLaps.Width) / 2)
 
-        If Not FirstOpen Then
+        If Not FirstOpen And Me.WindowState = FormWindowState.Normal Then
             lastSizeFGapTable(0) = Me.Top
             lastSizeFGapTable(1) = Me.Left
             lastSizeFGapTable(2) = Me.Width

@@ -33,7 +33,7 @@ Public Class frmFIntervalGraph
         Dim gapText, refText As String
 
         Call CalcRemainingLaps()
-        raceLaps = My.Forms.mdiRaceAlyzer.txtRaceLaps.Text
+        raceLaps = Val(My.Forms.mdiRaceAlyzer.txtRaceLaps.Text)
         reference = cmbFIntervalGraph1.SelectedIndex + 1
 
         For z = 1 To 5
@@ -95,11 +95,12 @@ Public Class frmFIntervalGraph
                 ' The line runs from a tenth of the chart width plus 15 to a tenth short of the
                 ' right edge. At width 877 that is about 103 to 789.
                 gr.DrawLine(Pens.Black, CSng((Me.chtFIntervalGraph.Width / 10) + 15), globPoint.Y, CSng(Me.chtFIntervalGraph.Width - (Me.chtFIntervalGraph.Width / 10)), globPoint.Y)
+                gr.Dispose()
             End With
         End If
 
-        ' This is set even when the press misses the plot, so the release still zooms.
-        Clicked = True
+        ' A press that misses the plot has no value and starts no drag.
+        Clicked = Not ValueAtY_object Is Nothing
     End Sub
 
     Private Sub chtFIntervalGraph_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chtFIntervalGraph.Load
@@ -152,12 +153,15 @@ Public Class frmFIntervalGraph
                     Dim gr As Graphics = c.CreateGraphics
                     gr.DrawLine(Pens.Black, CSng((Me.chtFIntervalGraph.Width / 10) + 15), globPoint.Y, CSng(Me.chtFIntervalGraph.Width - (Me.chtFIntervalGraph.Width / 10)), globPoint.Y)
                     gr.DrawLine(Pens.Black, CSng((Me.chtFIntervalGraph.Width / 10) + 15), a.Y, CSng(Me.chtFIntervalGraph.Width - (Me.chtFIntervalGraph.Width / 10)), a.Y)
+                    gr.Dispose()
                 End With
+                SomeBrush.Dispose()
             End If
         End If
     End Sub
 
     Private Sub chtFIntervalGraph_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles chtFIntervalGraph.MouseUp
+        If Clicked = False Then Exit Sub
         Dim c As dotnetCHARTING.WinForms.Chart = CType(sender, dotnetCHARTING.WinForms.Chart)
         ' The series are fetched before the Clear further down, because Clear drops them and they
         ' must be added back after the axis change.
@@ -170,11 +174,13 @@ Public Class frmFIntervalGraph
         glob2 = CType(valueAtY_double, Single)
 
         ' Dragging up or down gives the same zoom, because the smaller of the press and release
-        ' values always becomes the minimum.
-        If glob < glob2 Then
+        ' values always becomes the minimum. A release off the plot, or a click without a drag,
+        ' keeps the range.
+        If ValueAtY_object Is Nothing Then
+        ElseIf glob < glob2 Then
             chtFIntervalGraph.YAxis.Minimum = glob
             chtFIntervalGraph.YAxis.Maximum = glob2
-        Else
+        ElseIf glob2 < glob Then
             chtFIntervalGraph.YAxis.Minimum = glob2
             chtFIntervalGraph.YAxis.Maximum = glob
         End If
@@ -182,7 +188,10 @@ Public Class frmFIntervalGraph
         Me.chtFIntervalGraph.Focus()
 
 
-        'for screen-information
+        'for screen-information; the bounds that the ValueChanged handlers narrow are opened first,
+        'since the new range may lie outside them
+        Me.nudMaxY.Minimum = Me.nudMinY.Minimum
+        Me.nudMinY.Maximum = Me.nudMaxY.Maximum
         Me.nudMinY.Value = CType(chtFIntervalGraph.YAxis.Minimum, Decimal)
         Me.nudMaxY.Value = CType(chtFIntervalGraph.YAxis.Maximum, Decimal)
 
@@ -250,7 +259,7 @@ Public Class frmFIntervalGraph
         Me.nudMaxY.Value = CType(glob_max, Decimal)
         Me.nudMinY.Minimum = CType(glob_min, Decimal)
         Me.nudMinY.Maximum = CType(glob_max, Decimal)
-        Me.nudMaxY.Minimum = 0
+        Me.nudMaxY.Minimum = CType(glob_min, Decimal)
         Me.nudMaxY.Maximum = CType(glob_max, Decimal)
         Me.chtFIntervalGraph.RefreshChart()
     End Sub
@@ -297,10 +306,11 @@ Public Class frmFIntervalGraph
     End Sub
 
     ''' <summary>
-    ''' The bounds are saved on every move, and Resize does the same.
+    ''' The bounds are saved on every move of the window in its normal state, and Resize does the
+    ''' same.
     ''' </summary>
     Private Sub frmFIntervalGraph_Move(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Move
-        If FirstOpen = False Then
+        If FirstOpen = False And Me.WindowState = FormWindowState.Normal Then
             modGeneral.lastSizeFIntervalGraph(0) = Me.Top
             modGeneral.lastSizeFIntervalGraph(1) = Me.Left
             modGeneral.lastSizeFIntervalGraph(2) = Me.Width
@@ -326,7 +336,7 @@ Public Class frmFIntervalGraph
         ' 25, the top is 39 + 139 = 178.
         lblNotEnoughLaps.Top = CInt(chtFIntervalGraph.Top + ((chtFIntervalGraph.Height - lblNotEnoughLaps.Height) / 2))
         lblNotEnoughLaps.Left = CInt(chtFIntervalGraph.Left + ((chtFIntervalGraph.Width - lblNotEnoughLaps.Width) / 2))
-        If FirstOpen = False Then
+        If FirstOpen = False And Me.WindowState = FormWindowState.Normal Then
             modGeneral.lastSizeFIntervalGraph(0) = Me.Top
             modGeneral.lastSizeFIntervalGraph(1) = Me.Left
             modGeneral.lastSizeFIntervalGraph(2) = Me.Width

@@ -21,9 +21,8 @@ Public Class frmFLapTimeGraph
         Dim dataSC As New dotnetCHARTING.WinForms.SeriesCollection
         Call CalcRemainingLaps()
         Dim FirstLap As Integer
-        ' The text is converted implicitly, so non-numeric text throws. Every lap of the race is
-        ' plotted.
-        FirstLap = mdiRaceAlyzer.txtRaceLaps.Text
+        ' Every lap of the race is plotted; text that is no number gives no laps.
+        FirstLap = Val(mdiRaceAlyzer.txtRaceLaps.Text)
 
         For n = 1 To 5
             ' Combo index + 1 is the driver number, because the list holds the names in driver
@@ -110,8 +109,9 @@ Public Class frmFLapTimeGraph
             ' The line spans from a tenth of the width plus 15 to nine tenths of it. With a width
             ' of 859 that is about 101 to 773.
             g.DrawLine(Pens.Black, CSng(chtFLapTime.Width / 10 + 15), globPoint.Y, CSng(chtFLapTime.Width - chtFLapTime.Width / 10), globPoint.Y) 'draw first line
+            g.Dispose()
         End If
-        Clicked = True
+        Clicked = Not MyPointerValY Is Nothing    'a press off the plot starts no drag
 
     End Sub
     Private Sub chtLapTime_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles chtFLapTime.MouseMove
@@ -135,11 +135,14 @@ Public Class frmFLapTimeGraph
                 Dim g As Graphics = c.CreateGraphics()  'create graphic
                 g.DrawLine(Pens.Black, CSng(chtFLapTime.Width / 10 + 15), globPoint.Y, CSng(chtFLapTime.Width - chtFLapTime.Width / 10), globPoint.Y)
                 g.DrawLine(Pens.Black, CSng(chtFLapTime.Width / 10 + 15), point.Y, CSng(chtFLapTime.Width - chtFLapTime.Width / 10), point.Y)
+                g.Dispose()
+                solidbrush.Dispose()
             End If
 
         End If  'if clicked
     End Sub
     Private Sub chtLapTime_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles chtFLapTime.MouseUp
+        If Not Clicked Then Exit Sub
         Dim c As dotnetCHARTING.WinForms.Chart = CType(sender, dotnetCHARTING.WinForms.Chart)
         Dim dsc As dotnetCHARTING.WinForms.SeriesCollection = getLapTimeData()
         Dim MyPointerValY As Object
@@ -149,17 +152,21 @@ Public Class frmFLapTimeGraph
         dblValueY = Convert.ToDouble(MyPointerValY) 'get the y value in double
         glob2 = dblValueY
 
-        ' Orders the two drag values, so dragging upward or downward gives the same axis range.
-        If glob < glob2 Then
+        ' Orders the two drag values, so dragging upward or downward gives the same axis range. A
+        ' release off the plot, or a click without a drag, keeps the range.
+        If MyPointerValY Is Nothing Then
+        ElseIf glob < glob2 Then
             chtFLapTime.YAxis.Minimum = glob
             chtFLapTime.YAxis.Maximum = glob2
-        Else
+        ElseIf glob2 < glob Then
             chtFLapTime.YAxis.Minimum = glob2
             chtFLapTime.YAxis.Maximum = glob
         End If
         chtFLapTime.Focus()
         ' Clicked is still True here, so the ValueChanged handlers fired by these assignments skip
-        ' their work. It is cleared only after the scroll range is set.
+        ' their work. It is cleared only after the scroll range is set. The maximum's floor of 0 is
+        ' opened to the minimum's, since the new range may lie below it.
+        nudMaxY.Minimum = nudMinY.Minimum
         nudMinY.Value = chtFLapTime.YAxis.Minimum
         nudMaxY.Value = chtFLapTime.YAxis.Maximum
 
@@ -332,7 +339,8 @@ Public Class frmFLapTimeGraph
                 chtFLapTime.SeriesCollection.Add(dsc)
 
                 vsbFLapTimeGraph.Enabled = True
-                WindowHeight = chtFLapTime.YAxis.Maximum - chtFLapTime.YAxis.Minimum
+                ' The new window, which the axis takes below, sets the scroll range.
+                WindowHeight = nudMaxY.Value - nudMinY.Value
                 vsbFLapTimeGraph.Minimum = CType((CType(nudMinY.Minimum, Single) + WindowHeight) * 10, Integer)
                 vsbFLapTimeGraph.Maximum = Convert.ToInt32(nudMaxY.Maximum * 10)
                 vsbFLapTimeGraph.Value = vsbFLapTimeGraph.Maximum - (chtFLapTime.YAxis.Maximum * 10 - vsbFLapTimeGraph.Minimum)
@@ -350,7 +358,7 @@ Public Class frmFLapTimeGraph
 
     Private Sub frmFLapTimeGraph_Move(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Move
 
-        If FirstOpen = False Then
+        If FirstOpen = False And Me.WindowState = FormWindowState.Normal Then
             lastSizeFLapTimeGraph(0) = Me.Top
             lastSizeFLapTimeGraph(1) = Me.Left
             lastSizeFLapTimeGraph(2) = Me.Width
@@ -382,7 +390,7 @@ Public Class frmFLapTimeGraph
         lblNotEnoughLaps.Top = chtFLapTime.Top + (chtFLapTime.Height - lblNotEnoughLaps.Height) / 2
         lblNotEnoughLaps.Left = chtFLapTime.Left + (chtFLapTime.Width - lblNotEnoughLaps.Width) / 2
 
-        If FirstOpen = False Then
+        If FirstOpen = False And Me.WindowState = FormWindowState.Normal Then
             lastSizeFLapTimeGraph(0) = Me.Top
             lastSizeFLapTimeGraph(1) = Me.Left
             lastSizeFLapTimeGraph(2) = Me.Width

@@ -14,7 +14,7 @@ Partial Public Class frmFLapTimeTable
     End Sub
     Private Sub frmFLapTimeTable_Move(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Move
         ' Slots: 0 top, 1 left, 2 width, 3 height; slot 4 counts every recorded change.
-        If FirstOpen = False Then
+        If FirstOpen = False And Me.WindowState = FormWindowState.Normal Then
             lastSizeFLapTimeTable(0) = Me.Top
             lastSizeFLapTimeTable(1) = Me.Left
             lastSizeFLapTimeTable(2) = Me.Width
@@ -31,7 +31,7 @@ Partial Public Class frmFLapTimeTable
         lblNotEnoughLaps.Top = CInt(dgvFLapTimeTable.Top + (dgvFLapTimeTable.Height - lblNotEnoughLaps.Height) / 2)
         lblNotEnoughLaps.Left = CInt(dgvFLapTimeTable.Left + (dgvFLapTimeTable.Width - lblNotEnoughLaps.Width) / 2)
 
-        If FirstOpen = False Then
+        If FirstOpen = False And Me.WindowState = FormWindowState.Normal Then
             lastSizeFLapTimeTable(0) = Me.Top
             lastSizeFLapTimeTable(1) = Me.Left
             lastSizeFLapTimeTable(2) = Me.Width

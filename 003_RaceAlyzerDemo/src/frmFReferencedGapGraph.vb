@@ -27,7 +27,7 @@ Public Class frmFReferencedGapGraph
         Dim gapText, refText As String
 
         Call CalcRemainingLaps()
-        raceLaps = My.Forms.mdiRaceAlyzer.txtRaceLaps.Text
+        raceLaps = Val(My.Forms.mdiRaceAlyzer.txtRaceLaps.Text)
         refDriver = cmbFReferencedGapGraph1.SelectedIndex + 1
         For i = 1 To 5
             d = CType(Controls("cmbFReferencedGapGraph" & i.ToString), ComboBox).SelectedIndex + 1
@@ -78,10 +78,11 @@ Public Class frmFReferencedGapGraph
             ' The guide line spans from width/10 + 15 to width - width/10, so a chart 877 wide
             ' gets a line from x 102.7 to 789.3.
             g.DrawLine(Pens.Black, CSng(chtFReferencedGapGraph.Width / 10 + 15), globPoint.Y, CSng(chtFReferencedGapGraph.Width - chtFReferencedGapGraph.Width / 10), globPoint.Y)
-
+            g.Dispose()
         End If
 
-        Clicked = True
+        ' A press off the plot has no value and starts no drag.
+        Clicked = Not yValue Is Nothing
 
 
 
@@ -144,13 +145,15 @@ Public Class frmFReferencedGapGraph
                 Dim g As Graphics = pChart.CreateGraphics
                 g.DrawLine(Pens.Black, CSng(chtFReferencedGapGraph.Width / 10 + 15), globPoint.Y, CSng(chtFReferencedGapGraph.Width - chtFReferencedGapGraph.Width / 10), globPoint.Y)
                 g.DrawLine(Pens.Black, CSng(chtFReferencedGapGraph.Width / 10 + 15), pt.Y, CSng(chtFReferencedGapGraph.Width - chtFReferencedGapGraph.Width / 10), pt.Y)
+                g.Dispose()
+                opBrush.Dispose()
             End If
         End If
 
     End Sub
 
     Private Sub chtFReferencedGapGraph_MouseUp(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles chtFReferencedGapGraph.MouseUp
-
+        If Not Clicked Then Exit Sub
         Dim pChart As dotnetCHARTING.WinForms.Chart = CType(sender, dotnetCHARTING.WinForms.Chart)
 
         Dim pt As Point
@@ -164,11 +167,12 @@ Public Class frmFReferencedGapGraph
         glob2 = CSng(yval)
 
         ' The drag can run up or down, so the two ends are ordered before they become minimum and
-        ' maximum.
-        If glob < glob2 Then
+        ' maximum. A release off the plot, or a click without a drag, keeps the range.
+        If yValue Is Nothing Then
+        ElseIf glob < glob2 Then
             chtFReferencedGapGraph.YAxis.Minimum = glob
             chtFReferencedGapGraph.YAxis.Maximum = glob2
-        Else
+        ElseIf glob2 < glob Then
             chtFReferencedGapGraph.YAxis.Minimum = glob2
             chtFReferencedGapGraph.YAxis.Maximum = glob
         End If
@@ -176,7 +180,10 @@ Public Class frmFReferencedGapGraph
         chtFReferencedGapGraph.Focus()
 
         ' Clicked is still True here, so these value changes do not trigger the spin box handlers;
-        ' this handler refreshes the chart itself.
+        ' this handler refreshes the chart itself. The bounds those handlers narrow are opened
+        ' first, since the new range may lie outside them.
+        nudMaxY.Minimum = nudMinY.Minimum
+        nudMinY.Maximum = nudMaxY.Maximum
         nudMinY.Value = chtFReferencedGapGraph.YAxis.Minimum
         nudMaxY.Value = chtFReferencedGapGraph.YAxis.Maximum
 
@@ -300,7 +307,7 @@ Public Class frmFReferencedGapGraph
 
         ' Without this guard, setting the size during Load would be saved as a user placement and
         ' bump the counter.
-        If Not FirstOpen Then
+        If Not FirstOpen And Me.WindowState = FormWindowState.Normal Then
             lastSizeFReferencedGapGraph(0) = Me.Top
             lastSizeFReferencedGapGraph(1) = Me.Left
             lastSizeFReferencedGapGraph(2) = Me.Width
@@ -325,7 +332,7 @@ Public Class frmFReferencedGapGraph
         lblNotEnoughLaps.Top = chtFReferencedGapGraph.Top + (chtFReferencedGapGraph.Height - lblNotEnoughLaps.Height) / 2
         lblNotEnoughLaps.Left = chtFReferencedGapGraph.Left + (chtFReferencedGapGraph.Width - lblNotEnoughLaps.Width) / 2
 
-        If Not FirstOpen Then
+        If Not FirstOpen And Me.WindowState = FormWindowState.Normal Then
             lastSizeFReferencedGapGraph(0) = Me.Top
             lastSizeFReferencedGapGraph(1) = Me.Left
             lastSizeFReferencedGapGraph(2) = Me.Width

@@ -66,13 +66,14 @@ Public Class frmGapGraph
         globPoint = _point					'store point
 
         If _value Is Nothing Then				'if there is no y value do nothing
-            'do nothing
+            Exit Sub					'no drag starts off the plot
         Else							'if there is a value draw a line to mark the point in the graph
             Dim G As System.Drawing.Graphics = _chtP.CreateGraphics()
             ' Spans the plot width without the margins. For example, a width of 800 gives x from
             ' 95 to 720.
             G.DrawLine(Pens.Black, CSng(chtGapGraph.Width / 10 + 15), globPoint.Y, CSng(chtGapGraph.Width - chtGapGraph.Width / 10), _
             globPoint.Y)
+            G.Dispose()
         End If
         Clicked = True					'set variable to click
     End Sub
@@ -146,13 +147,15 @@ Public Class frmGapGraph
                 globPoint.Y)	'draw the first marking line
                 G.DrawLine(Pens.Black, CSng(chtGapGraph.Width / 10 + 15), _point.Y, CSng(chtGapGraph.Width - chtGapGraph.Width / 10), _
                 _point.Y)	'draw the second, moving marking line
+                G.Dispose()
+                myBrush.Dispose()
             End If
         End If
     End Sub
 
     'This function zooms the graph
     Private Sub chtGapGraph_MouseUp(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles chtGapGraph.MouseUp
-
+        If Clicked = False Then Exit Sub		'the press was off the plot
         Dim chtC As dotnetCHARTING.WinForms.Chart
         chtC = CType(sender, dotnetCHARTING.WinForms.Chart)
         Dim newSeriesCol As dotnetCHARTING.WinForms.SeriesCollection
@@ -168,11 +171,12 @@ Public Class frmGapGraph
         glob2 = CSng(_double)
 
         ' Orders the two clicked values so Minimum is never above Maximum, whichever way the user
-        ' dragged. Equal values give a zero-height range.
-        If glob < glob2 Then			'Check which is the higher value and set it as the maximum
+        ' dragged. A release off the plot, or a click without a drag, keeps the range.
+        If _value Is Nothing Then			'released off the plot: no zoom
+        ElseIf glob < glob2 Then			'Check which is the higher value and set it as the maximum
             chtGapGraph.YAxis.Minimum = glob	'lower value
             chtGapGraph.YAxis.Maximum = glob2	'higher value
-        Else
+        ElseIf glob2 < glob Then
             chtGapGraph.YAxis.Minimum = glob2	'lower value
             chtGapGraph.YAxis.Maximum = glob	'higher value
         End If
@@ -181,10 +185,13 @@ Public Class frmGapGraph
 
         'adjust the number up-down elements
         'and tell the number up-down elements that there were changes
+        ' The ValueChanged handlers narrow each box's bound to the other box's value. The bounds are
+        ' opened to the full range first, since the new range may lie outside them.
+        nudMaxY.Minimum = nudMinY.Minimum
+        nudMinY.Maximum = nudMaxY.Maximum
         nudMinY.Value = chtGapGraph.YAxis.Minimum
         ' Setting Value raises ValueChanged, but Clicked is still True here, so those handlers
-        ' skip their own redraw. Each Value must lie within that control's Minimum..Maximum or the
-        ' assignment throws.
+        ' skip their own redraw.
         nudMaxY.Value = chtGapGraph.YAxis.Maximum
 
         'delete the marker and the graph
@@ -326,7 +333,7 @@ Public Class frmGapGraph
 
     'saves the size and location once the form was moved
     Private Sub frmGapGraph_Move(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Move
-        If FirstOpen = False Then
+        If FirstOpen = False And Me.WindowState = FormWindowState.Normal Then
             lastSizeGapGraph(0) = Me.Top
             lastSizeGapGraph(1) = Me.Left
             lastSizeGapGraph(2) = Me.Width
@@ -354,7 +361,7 @@ Public Class frmGapGraph
         ' Vertically centred. For example, a height of 400 gives a top of 187.
         cmdResetZoom.Top = Me.Height / 2 - 13
 
-        If FirstOpen = False Then
+        If FirstOpen = False And Me.WindowState = FormWindowState.Normal Then
             lastSizeGapGraph(0) = Me.Top
             lastSizeGapGraph(1) = Me.Left
             lastSizeGapGraph(2) = Me.Width

@@ -36,6 +36,9 @@ Public Class frmGapHist
         Column.Width = 60
 
         dgvGapHist.Columns.Insert(1, Column)
+        For r As Integer = 1 To MaxNoDriver
+            dgvGapHist.Rows(r - 1).Cells(1).Value = Data(r, 1, 4)
+        Next
 
         ' 2012-10-26
         For c As Integer = 2 To LapNo
@@ -70,10 +73,13 @@ Public Class frmGapHist
         Column.Width = 60
 
         ' A column is added only when the newest column's header differs from LapNo and LapNo is
-        ' above 1, so repeated calls for the same lap add nothing.
+        ' above 1, so repeated calls for the same lap add no column. The newest column, lap 1's from
+        ' Load included, then gets the lap's values.
         If CInt(dgvGapHist.Columns(1).HeaderText.ToString) <> LapNo And LapNo > 1 Then
 
             dgvGapHist.Columns.Insert(1, Column)
+        End If
+        If LapNo > 0 Then
             For i As Integer = 1 To MaxNoDriver
 
                 dgvGapHist.Rows(i - 1).Cells(1).Value = Data(i, LapNo, 4)
@@ -83,7 +89,7 @@ Public Class frmGapHist
     End Sub
 
     Private Sub frmGapHist_Move(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Move
-        If FirstOpen = False Then
+        If FirstOpen = False And Me.WindowState = FormWindowState.Normal Then
             lastSizeGapHist(0) = Me.Top
             lastSizeGapHist(1) = Me.Left
             lastSizeGapHist(2) = Me.Width
@@ -97,7 +103,7 @@ Public Class frmGapHist
         dgvGapHist.Width = Me.Width - 40
         dgvGapHist.Height = Me.Height - 50
 
-        If FirstOpen = False Then
+        If FirstOpen = False And Me.WindowState = FormWindowState.Normal Then
             lastSizeGapHist(0) = Me.Top
             lastSizeGapHist(1) = Me.Left
             lastSizeGapHist(2) = Me.Width

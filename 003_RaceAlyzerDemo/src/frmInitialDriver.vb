@@ -55,7 +55,7 @@ Public Class frmInitialDriver
             End If
             If DriverDrawSize(runner) = "" Then DriverDrawSize(runner) = "small"
             ' An unset first stop defaults to the race lap count from the main window.
-            If CalcFirstPitStop(runner) = Nothing Then CalcFirstPitStop(runner) = mdiRaceAlyzer.txtRaceLaps.Text
+            If CalcFirstPitStop(runner) = Nothing Then CalcFirstPitStop(runner) = Val(mdiRaceAlyzer.txtRaceLaps.Text)
             dgvInitialDriver.Rows.Item(runner - 1).Cells("txtDriverName").Value = DriverNames(2, runner)
             dgvInitialDriver.Rows.Item(runner - 1).Cells("txtShortName").Value = DriverNames(1, runner)
             dgvInitialDriver.Rows.Item(runner - 1).Cells("btnInnerColor").Style.BackColor = Color.FromArgb(DriverColors(1, runner))
@@ -82,7 +82,7 @@ Public Class frmInitialDriver
     End Sub
 
     Private Sub frmInitialDriver_Move(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Move
-        If Firstopen = False Then
+        If Firstopen = False And Me.WindowState = FormWindowState.Normal Then
             lastSizeInitialDriver(0) = Me.Top
             lastSizeInitialDriver(1) = Me.Left
             lastSizeInitialDriver(2) = Me.Width
@@ -94,7 +94,7 @@ Public Class frmInitialDriver
     Private Sub frmInitialDriver_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Resize
         dgvInitialDriver.Width = Me.Width - 40
         dgvInitialDriver.Height = Me.Height - 50
-        If Firstopen = False Then
+        If Firstopen = False And Me.WindowState = FormWindowState.Normal Then
             lastSizeInitialDriver(0) = Me.Top
             lastSizeInitialDriver(1) = Me.Left
             lastSizeInitialDriver(2) = Me.Width
@@ -128,7 +128,7 @@ Public Class frmInitialDriver
                     If CarNumberFirstChange = True And CarNumberChange = True Then
                         CarNumberChange = False
                         MsgBox("You are not allowed to change the car number!", MsgBoxStyle.Exclamation)
-                        If LapNo < 2 Then
+                        If LapNo < 1 Then
                             dgvInitialDriver.Rows.Item(e.RowIndex).Cells("txtCarNumber").Value = Data(dataWasIndex, 0, 0)
                         Else
                             dgvInitialDriver.Rows.Item(e.RowIndex).Cells("txtCarNumber").Value = Data(dataWasIndex, LapNo, 0)
@@ -149,9 +149,10 @@ Public Class frmInitialDriver
                 Case 4
                     DriverColors(2, dataWasIndex) = dgvInitialDriver.Rows.Item(e.RowIndex).Cells(4).Style.BackColor.ToArgb
                 Case 5
-                    DriverDrawSize(dataWasIndex) = CStr(dgvInitialDriver.Rows.Item(dataWasIndex - 1).Cells("cmbDriverSize").Value)
+                    DriverDrawSize(dataWasIndex) = CStr(dgvInitialDriver.Rows.Item(e.RowIndex).Cells("cmbDriverSize").Value)
                 Case 6
-                    CalcFirstPitStop(dataWasIndex) = CInt(dgvInitialDriver.Rows.Item(e.RowIndex).Cells("txtFirstPitstop").Value)
+                    ' Val reads an emptied cell or text that is no number as 0, an unset stop.
+                    CalcFirstPitStop(dataWasIndex) = Val(dgvInitialDriver.Rows.Item(e.RowIndex).Cells("txtFirstPitstop").FormattedValue)
             End Select
 
             ' Any edit in the grid also takes the driver count from the combo box, even before

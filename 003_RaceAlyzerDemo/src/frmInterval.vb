@@ -38,6 +38,9 @@ Public Class frmInterval
         ' Inserting right after the frozen driver column pushes older laps right, so the newest
         ' lap comes first.
         dgvInterval.Columns.Insert(1, col)
+        For Driver As Integer = 1 To MaxNoDriver
+            dgvInterval.Rows(Driver - 1).Cells(1).Value = Data(Driver, 1, 5)
+        Next
         For Lap As Integer = 2 To LapNo
             col = New DataGridViewTextBoxColumn
             col.HeaderText = Lap
@@ -59,11 +62,12 @@ Public Class frmInterval
         col.HeaderText = LapNo
         col.DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
         col.Width = 60
-        ' Skips when the newest column already shows LapNo, which avoids a duplicate column; Load
-        ' already adds lap 1.
+        ' Skips the insert when the newest column already shows LapNo, which avoids a duplicate
+        ' column; Load already adds lap 1. That column then gets the lap's final values.
         If CInt(dgvInterval.Columns(1).HeaderText.ToString) <> LapNo And LapNo > 1 Then
             dgvInterval.Columns.Insert(1, col)
-
+        End If
+        If LapNo > 0 Then
             For Driver As Integer = 1 To MaxNoDriver
                 dgvInterval.Rows(Driver - 1).Cells(1).Value = Data(Driver, LapNo, 5)
             Next
@@ -71,7 +75,7 @@ Public Class frmInterval
     End Sub
 
     Private Sub frmInterval_Move(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Move
-        If Not FirstOpen Then
+        If Not FirstOpen And Me.WindowState = FormWindowState.Normal Then
             lastSizeInterval(0) = Me.Top
             lastSizeInterval(1) = Me.Left
             lastSizeInterval(2) = Me.Width
@@ -83,7 +87,7 @@ Public Class frmInterval
     Private Sub frmInterval_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Resize
         dgvInterval.Width = Me.Width - 40
         dgvInterval.Height = Me.Height - 50
-        If Not FirstOpen Then
+        If Not FirstOpen And Me.WindowState = FormWindowState.Normal Then
             lastSizeInterval(0) = Me.Top
             lastSizeInterval(1) = Me.Left
             lastSizeInterval(2) = Me.Width

@@ -76,11 +76,12 @@ Partial Public Class frmIntervalGraph
             ' repaint removes it. It spans from Width/10+15 to Width*9/10. For example, a width of
             ' 877 gives x from 102.7 to 789.3.
             lGraphics.DrawLine(System.Drawing.Pens.Black, CSng(chtIntervalGraph.Width / 10 + 15), globPoint.Y, CSng(chtIntervalGraph.Width - chtIntervalGraph.Width / 10), globPoint.Y)
+            lGraphics.Dispose()
         End If
 
         ' While Clicked is True, the number box handlers skip their redraw and MouseMove draws the
-        ' drag preview.
-        Clicked = True
+        ' drag preview. A press off the plot has no value and starts no drag.
+        Clicked = lNewYValue IsNot Nothing
 
     End Sub
 
@@ -152,11 +153,14 @@ Partial Public Class frmIntervalGraph
                 lGraphics = lGraph.CreateGraphics
                 lGraphics.DrawLine(System.Drawing.Pens.Black, CSng(chtIntervalGraph.Width / 10 + 15), globPoint.Y, CSng(chtIntervalGraph.Width - chtIntervalGraph.Width / 10), globPoint.Y)
                 lGraphics.DrawLine(System.Drawing.Pens.Black, CSng(chtIntervalGraph.Width / 10 + 15), lPoint.Y, CSng(chtIntervalGraph.Width - chtIntervalGraph.Width / 10), lPoint.Y)
+                lGraphics.Dispose()
+                lMouseMoveBrush.Dispose()
             End If
         End If
     End Sub
 
     Private Sub chtIntervalGraph_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles chtIntervalGraph.MouseUp
+        If Clicked = False Then Exit Sub
         Dim lGraph As dotnetCHARTING.WinForms.Chart
         Dim lPoint As System.Drawing.Point
 
@@ -171,19 +175,23 @@ Partial Public Class frmIntervalGraph
         Dim lNewYValuedbl As Double = CDbl(lNewYValue)
         glob2 = lNewYValuedbl
 
-        ' Whichever way the user dragged, the smaller value becomes the minimum. Equal values give
-        ' a zero-height range.
-        If glob < glob2 Then
+        ' Whichever way the user dragged, the smaller value becomes the minimum. A release off the
+        ' plot, or equal values from a click without a drag, keep the range.
+        If lNewYValue Is Nothing Then
+        ElseIf glob < glob2 Then
             chtIntervalGraph.YAxis.Minimum = glob
             chtIntervalGraph.YAxis.Maximum = glob2
-        Else
+        ElseIf glob2 < glob Then
             chtIntervalGraph.YAxis.Minimum = glob2
             chtIntervalGraph.YAxis.Maximum = glob
         End If
         chtIntervalGraph.Focus()
 
         ' Clicked is still True here, so these assignments do not fire the ValueChanged redraw.
-        ' Each value must lie inside that box's Minimum..Maximum.
+        ' Each value must lie inside that box's Minimum..Maximum, so the bounds that the handlers
+        ' narrow are opened first.
+        nudMaxY.Minimum = nudMinY.Minimum
+        nudMinY.Maximum = nudMaxY.Maximum
         nudMinY.Value = chtIntervalGraph.YAxis.Minimum
         nudMaxY.Value = chtIntervalGraph.YAxis.Maximum
 
@@ -314,7 +322,7 @@ Partial Public Class frmIntervalGraph
     End Sub
 
     Private Sub frmIntervalGraph_Move(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Move
-        If FirstOpen = False Then
+        If FirstOpen = False And Me.WindowState = FormWindowState.Normal Then
             lastSizeIntervalGraph(0) = Me.Top
             lastSizeIntervalGraph(1) = Me.Left
             lastSizeIntervalGraph(2) = Me.Width
@@ -337,7 +345,7 @@ Partial Public Class frmIntervalGraph
         ' The reset button is kept near mid-height. For example, a form Height of 400 gives a Top
         ' of 187.
         cmdResetZoom.Top = Me.Height / 2 - 13
-        If FirstOpen = False Then
+        If FirstOpen = False And Me.WindowState = FormWindowState.Normal Then
             lastSizeIntervalGraph(0) = Me.Top
             lastSizeIntervalGraph(1) = Me.Left
             lastSizeIntervalGraph(2) = Me.Width

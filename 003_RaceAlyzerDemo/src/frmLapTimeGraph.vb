@@ -107,8 +107,10 @@ Public Class frmLapTimeGraph
             ' The line runs from width / 10 + 15 to width * 9 / 10, which roughly spans the plot
             ' area.
             g2.DrawLine(Pens.Black, CSng(chtLapTime.Width / 10 + 15), CSng(globPoint.Y), CSng(chtLapTime.Width - chtLapTime.Width / 10), CSng(globPoint.Y))
+            g2.Dispose()
         End If
-        Clicked = True
+        ' A press off the plot has no value and starts no drag.
+        Clicked = Not value Is Nothing
     End Sub
 
     ''' <summary>
@@ -140,14 +142,18 @@ Public Class frmLapTimeGraph
                 g.DrawLine(Pens.Black, CSng(chtLapTime.Width / 10 + 15), CSng(globPoint.Y), CSng(chtLapTime.Width - chtLapTime.Width / 10), CSng(globPoint.Y))
 
                 g.DrawLine(Pens.Black, CSng(chtLapTime.Width / 10 + 15), CSng(location.Y), CSng(chtLapTime.Width - chtLapTime.Width / 10), CSng(location.Y))
+                g.Dispose()
+                br.Dispose()
             End If
         End If
     End Sub
 
     ''' <summary>
-    ''' Ends a drag-zoom: the smaller of the two values becomes the axis minimum.
+    ''' Ends a drag-zoom: the smaller of the two values becomes the axis minimum. A release off the
+    ''' plot, or a click without a drag, keeps the range.
     ''' </summary>
     Private Sub chtLapTime_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles chtLapTime.MouseUp
+        If Not Clicked Then Exit Sub
         Dim chart As Chart = DirectCast(sender, Chart)
         Dim SeriesCollection As SeriesCollection
         SeriesCollection = Me.getLapTimeData
@@ -156,10 +162,11 @@ Public Class frmLapTimeGraph
         Dim value As Object = chart.YAxis.GetValueAtY(locationString)
         Dim valueDouble As Double = Convert.ToDouble(value)
         glob2 = valueDouble
-        If glob < glob2 Then
+        If value Is Nothing Then
+        ElseIf glob < glob2 Then
             chtLapTime.YAxis.Minimum = glob
             chtLapTime.YAxis.Maximum = glob2
-        Else
+        ElseIf glob2 < glob Then
             chtLapTime.YAxis.Minimum = glob2
             chtLapTime.YAxis.Maximum = glob
         End If
@@ -330,9 +337,8 @@ Public Class frmLapTimeGraph
 
                 vsbLapTimeGraph.Enabled = True
 
-                ' This uses the axis limits from before this change. WindowHeight is taken again
-                ' below, once the new limits are set.
-                WindowHeight = chtLapTime.YAxis.Maximum - chtLapTime.YAxis.Minimum
+                ' The new window, which the axis takes below, sets the scroll range.
+                WindowHeight = nudMaxY.Value - nudMinY.Value
                 vsbLapTimeGraph.Minimum = (CSng(nudMinY.Minimum) + WindowHeight) * 10
                 vsbLapTimeGraph.Maximum = nudMaxY.Maximum * 10
                 vsbLapTimeGraph.Value = vsbLapTimeGraph.Maximum - (chtLapTime.YAxis.Maximum * 10 - vsbLapTimeGraph.Minimum)
@@ -351,7 +357,7 @@ Public Class frmLapTimeGraph
     ''' Saves the window bounds and bumps the counter so that Load restores them next time.
     ''' </summary>
     Private Sub frmLapTimeGraph_Move(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Move
-        If FirstOpen = False Then
+        If FirstOpen = False And Me.WindowState = FormWindowState.Normal Then
             lastSizeLapTimeGraph(0) = Me.Top
             lastSizeLapTimeGraph(1) = Me.Left
             lastSizeLapTimeGraph(2) = Me.Width
@@ -379,7 +385,7 @@ Public Class frmLapTimeGraph
         cmdResetZoom.Left = Me.Width - 76
         cmdResetZoom.Top = Me.Height / 2 - 13
 
-        If FirstOpen = False Then
+        If FirstOpen = False And Me.WindowState = FormWindowState.Normal Then
             lastSizeLapTimeGraph(0) = Me.Top
             lastSizeLapTimeGraph(1) = Me.Left
             lastSizeLapTimeGraph(2) = Me.Width

@@ -102,8 +102,8 @@ Public Class frmPitstops
                 Dim value As String
 
                 ' Stops within the last eight laps are left empty. For a 60 lap race only laps
-                ' below 52 appear. CInt throws if the race laps box does not hold a number.
-                If CalcPitStops(pitdriver, p) <> 0 And CalcPitStops(pitdriver, p) < CInt(mdiRaceAlyzer.txtRaceLaps.Text) - 8 Then
+                ' below 52 appear. Val reads a race laps box without a number as 0.
+                If CalcPitStops(pitdriver, p) <> 0 And CalcPitStops(pitdriver, p) < Val(mdiRaceAlyzer.txtRaceLaps.Text) - 8 Then
                     value = "Lap " & CalcPitStops(pitdriver, p) & " Time: " & Format(Math.Round(CalcPitStopTimes(pitdriver, p), 1), "0.0") & " s"
                 Else
                     value = ""
@@ -111,7 +111,7 @@ Public Class frmPitstops
 
                 ' Only the first column gets a status. The retired check runs last, so it wins
                 ' over done.
-                If CalcPitStops(pitdriver, 1) > CInt(mdiRaceAlyzer.txtRaceLaps.Text) - 8 And p < 2 Then value = "done"
+                If CalcPitStops(pitdriver, 1) >= Val(mdiRaceAlyzer.txtRaceLaps.Text) - 8 And p < 2 Then value = "done"
                 If CalcPitStops(pitdriver, 1) = 0 And p < 2 Then value = "retired"
 
                 PointToComma(value)
@@ -129,7 +129,7 @@ Public Class frmPitstops
     ''' bounds.
     ''' </summary>
     Private Sub frmPitstops_Move(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Move
-        If Not FirstOpen Then
+        If Not FirstOpen And Me.WindowState = FormWindowState.Normal Then
             lastSizePitstops(0) = Me.Top
             lastSizePitstops(1) = Me.Left
             lastSizePitstops(2) = Me.Width
@@ -153,7 +153,7 @@ Public Class frmPitstops
         lblCalcPitstops.Left = (Me.Width - 140) / 2 + 120
         WindowUpdate.Left = (Me.Width - 140) / 2 + 35
 
-        If Not FirstOpen Then
+        If Not FirstOpen And Me.WindowState = FormWindowState.Normal Then
             lastSizePitstops(0) = Me.Top
             lastSizePitstops(1) = Me.Left
             lastSizePitstops(2) = Me.Width
@@ -226,15 +226,14 @@ Public Class frmPitstops
             For pitdriver As Integer = 1 To MaxNoDriver
                 Dim value As String = ""
 
-                ' Here the whole race length is the limit. For a 60 lap race, laps up to 59
-                ' appear.
-                If CalcPitStops(pitdriver, p) <> 0 And CalcPitStops(pitdriver, p) < CInt(mdiRaceAlyzer.txtRaceLaps.Text) Then
+                ' As in Load, stops within the last eight laps are left empty.
+                If CalcPitStops(pitdriver, p) <> 0 And CalcPitStops(pitdriver, p) < Val(mdiRaceAlyzer.txtRaceLaps.Text) - 8 Then
                     value = "Lap " & CalcPitStops(pitdriver, p) & " Time: " & Format(Math.Round(CalcPitStopTimes(pitdriver, p), 1), "0.0") & " s"
                 Else
                     value = ""
                 End If
 
-                If CalcPitStops(pitdriver, 1) > CInt(mdiRaceAlyzer.txtRaceLaps.Text) - 8 And p < 2 Then value = "done"
+                If CalcPitStops(pitdriver, 1) >= Val(mdiRaceAlyzer.txtRaceLaps.Text) - 8 And p < 2 Then value = "done"
                 If CalcPitStops(pitdriver, 1) = 0 And p < 2 Then value = "retired"
 
                 PointToComma(value)

@@ -36,6 +36,9 @@ Public Class frmPosition
         colRange.DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
         colRange.Width = 60
         dgvPosition.Columns.Insert(1, colRange)
+        For d As Integer = 1 To MaxNoDriver
+            dgvPosition.Rows(d - 1).Cells(1).Value = Data(d, 1, 2)
+        Next d
 
         ' Each lap column is inserted at index 1, so the newest lap sits next to the driver
         ' column. With LapNo 3 the order is driver, 3, 2, 1.
@@ -63,8 +66,8 @@ Public Class frmPosition
 
     ''' <summary>
     ''' Adds a column for the current lap only when the leftmost lap header differs from LapNo, so
-    ''' repeated calls in the same lap add nothing. This requires Load to have run first, because it
-    ''' reads column 1.
+    ''' repeated calls in the same lap add no column; that column, lap 1's from Load included, then
+    ''' gets the lap's values. This requires Load to have run first, because it reads column 1.
     ''' </summary>
     Sub Fill_Position()
 
@@ -75,6 +78,8 @@ Public Class frmPosition
 
         If CInt(dgvPosition.Columns(1).HeaderText.ToString) <> LapNo And LapNo > 1 Then
             dgvPosition.Columns.Insert(1, colRange3)
+        End If
+        If LapNo > 0 Then
             'einfügen der Zeilen für die Kopfdaten
             For d As Integer = 1 To MaxNoDriver
 
@@ -86,7 +91,7 @@ Public Class frmPosition
     End Sub
 
     Private Sub frmPosition_Move(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Move
-        If Not FirstOpen Then
+        If Not FirstOpen And Me.WindowState = FormWindowState.Normal Then
             lastSizePosition(0) = Me.Top
             lastSizePosition(1) = Me.Left
             lastSizePosition(2) = Me.Width
@@ -101,7 +106,7 @@ Public Class frmPosition
         dgvPosition.Width = Me.Width - 40
         dgvPosition.Height = Me.Height - 50
 
-        If Not FirstOpen Then
+        If Not FirstOpen And Me.WindowState = FormWindowState.Normal Then
             lastSizePosition(0) = Me.Top
             lastSizePosition(1) = Me.Left
             lastSizePosition(2) = Me.Width

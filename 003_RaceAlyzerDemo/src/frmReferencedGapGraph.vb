@@ -71,10 +71,11 @@ Public Class frmReferencedGapGraph
             ' The guide line spans from width/10 + 15 to width - width/10, so a chart 877 wide
             ' gets a line from x 102.7 to 789.3.
             g.DrawLine(Pens.Black, CSng(chtReferencedGapGraph.Width / 10 + 15), globPoint.Y, CSng(chtReferencedGapGraph.Width - chtReferencedGapGraph.Width / 10), globPoint.Y)
-
+            g.Dispose()
         End If
 
-        Clicked = True
+        ' A press off the plot has no value and starts no drag.
+        Clicked = Not yValue Is Nothing
 
 
 
@@ -137,13 +138,15 @@ Public Class frmReferencedGapGraph
                 Dim g As Graphics = pChart.CreateGraphics
                 g.DrawLine(Pens.Black, CSng(chtReferencedGapGraph.Width / 10 + 15), globPoint.Y, CSng(chtReferencedGapGraph.Width - chtReferencedGapGraph.Width / 10), globPoint.Y)
                 g.DrawLine(Pens.Black, CSng(chtReferencedGapGraph.Width / 10 + 15), pt.Y, CSng(chtReferencedGapGraph.Width - chtReferencedGapGraph.Width / 10), pt.Y)
+                g.Dispose()
+                opBrush.Dispose()
             End If
         End If
 
     End Sub
 
     Private Sub chtReferencedGapGraph_MouseUp(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles chtReferencedGapGraph.MouseUp
-
+        If Not Clicked Then Exit Sub
         Dim pChart As dotnetCHARTING.WinForms.Chart = CType(sender, dotnetCHARTING.WinForms.Chart)
 
         Dim pt As Point
@@ -157,11 +160,12 @@ Public Class frmReferencedGapGraph
         glob2 = CSng(yval)
 
         ' The drag can run up or down, so the two ends are ordered before they become minimum and
-        ' maximum.
-        If glob < glob2 Then
+        ' maximum. A release off the plot, or a click without a drag, keeps the range.
+        If yValue Is Nothing Then
+        ElseIf glob < glob2 Then
             chtReferencedGapGraph.YAxis.Minimum = glob
             chtReferencedGapGraph.YAxis.Maximum = glob2
-        Else
+        ElseIf glob2 < glob Then
             chtReferencedGapGraph.YAxis.Minimum = glob2
             chtReferencedGapGraph.YAxis.Maximum = glob
         End If
@@ -169,7 +173,10 @@ Public Class frmReferencedGapGraph
         chtReferencedGapGraph.Focus()
 
         ' Clicked is still True here, so these value changes do not trigger the spin box handlers;
-        ' this handler refreshes the chart itself.
+        ' this handler refreshes the chart itself. The bounds those handlers narrow are opened
+        ' first, since the new range may lie outside them.
+        nudMaxY.Minimum = nudMinY.Minimum
+        nudMinY.Maximum = nudMaxY.Maximum
         nudMinY.Value = chtReferencedGapGraph.YAxis.Minimum
         nudMaxY.Value = chtReferencedGapGraph.YAxis.Maximum
 
@@ -293,7 +300,7 @@ Public Class frmReferencedGapGraph
 
         ' Without this guard, setting the size during Load would be saved as a user placement and
         ' bump the counter.
-        If Not FirstOpen Then
+        If Not FirstOpen And Me.WindowState = FormWindowState.Normal Then
             lastSizeReferencedGapGraph(0) = Me.Top
             lastSizeReferencedGapGraph(1) = Me.Left
             lastSizeReferencedGapGraph(2) = Me.Width
@@ -316,7 +323,7 @@ Public Class frmReferencedGapGraph
         cmdResetZoom.Left = Me.Width - 76
         cmdResetZoom.Top = Me.Height / 2 - 13
 
-        If Not FirstOpen Then
+        If Not FirstOpen And Me.WindowState = FormWindowState.Normal Then
             lastSizeReferencedGapGraph(0) = Me.Top
             lastSizeReferencedGapGraph(1) = Me.Left
             lastSizeReferencedGapGraph(2) = Me.Width

@@ -47,7 +47,7 @@ Public Class frmTimeHistAbs
             dgvTimeHistAbs.Rows(i - 1).Cells("driver").Value = DriverNames(2, i)
             ' Shown as mm:ss.fff with a point whatever the locale, e.g. 83.456 s gives
             ' "01:23.456".
-            dgvTimeHistAbs.Rows(i - 1).Cells("fastest").Value = Format((CSng(Data(i, LapNo, 16)) \ 60), "00") & ":" & Format((Data(i, LapNo, 16) Mod 60), "00.000").Replace(",", ".")
+            dgvTimeHistAbs.Rows(i - 1).Cells("fastest").Value = Format(Int(CSng(Data(i, LapNo, 16)) / 60), "00") & ":" & Format((Data(i, LapNo, 16) Mod 60), "00.000").Replace(",", ".")
             ' A fastest lap of 0 means none is recorded, and such rows get no rank or delta.
             If Data(i, LapNo, 16) > 0 Then
                 k = 1
@@ -78,6 +78,9 @@ Public Class frmTimeHistAbs
         column.DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
         column.Width = 60
         dgvTimeHistAbs.Columns.Insert(4, column)
+        For j = 1 To modGeneral.MaxNoDriver
+            dgvTimeHistAbs.Rows(j - 1).Cells(4).Value = modGeneral.Data(j, 1, 3)
+        Next
         ' the current lap times are added during form load
         For i = 2 To LapNo
             column = New DataGridViewTextBoxColumn
@@ -107,9 +110,11 @@ Public Class frmTimeHistAbs
         column.DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
         column.Width = 60
         ' Skips the insert if column 4 already holds this lap, so repeated calls for the same lap
-        ' add no duplicate. Lap 1 uses the placeholder.
+        ' add no duplicate. Lap 1 uses the placeholder. Column 4 then gets the lap's times.
         If CInt(dgvTimeHistAbs.Columns(4).HeaderText.ToString) <> modGeneral.LapNo And modGeneral.LapNo > 1 Then
             dgvTimeHistAbs.Columns.Insert(4, column)
+        End If
+        If modGeneral.LapNo > 0 Then
             For i = 1 To modGeneral.MaxNoDriver
                 dgvTimeHistAbs.Rows(i - 1).Cells(4).Value = modGeneral.Data(i, modGeneral.LapNo, 3)
             Next
@@ -129,7 +134,7 @@ Public Class frmTimeHistAbs
         For i = 1 To MaxNoDriver
             If Data(i, LapNo, 16) > 0 Then
                 ' the fastest lap of every driver is recorded
-                dgvTimeHistAbs.Rows(i - 1).Cells("fastest").Value = Format((CSng(Data(i, LapNo, 16)) \ 60), "00") & ":" & Format((Data(i, LapNo, 16) Mod 60), "00.000").Replace(",", ".")
+                dgvTimeHistAbs.Rows(i - 1).Cells("fastest").Value = Format(Int(CSng(Data(i, LapNo, 16)) / 60), "00") & ":" & Format((Data(i, LapNo, 16) Mod 60), "00.000").Replace(",", ".")
                 ' the deltas are determined and recorded into the table
                 dgvTimeHistAbs.Rows(i - 1).Cells("delta fastest").Value = Format((Data(i, LapNo, 16) - Fastest), "0.000").Replace(",", ".")
             End If
@@ -137,7 +142,7 @@ Public Class frmTimeHistAbs
     End Sub
 
     Private Sub frmTimeHistAbs_Move(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Move
-        If Not FirstOpen Then
+        If Not FirstOpen And Me.WindowState = FormWindowState.Normal Then
             lastSizeTimeHistAbs(0) = Me.Top
             lastSizeTimeHistAbs(1) = Me.Left
             lastSizeTimeHistAbs(2) = Me.Width
@@ -151,7 +156,7 @@ Public Class frmTimeHistAbs
         ' Keeps the grid 40 px narrower and 50 px shorter than the window.
         dgvTimeHistAbs.Width = Me.Width - 40
         dgvTimeHistAbs.Height = Me.Height - 50
-        If Not FirstOpen Then
+        If Not FirstOpen And Me.WindowState = FormWindowState.Normal Then
             lastSizeTimeHistAbs(0) = Me.Top
             lastSizeTimeHistAbs(1) = Me.Left
             lastSizeTimeHistAbs(2) = Me.Width

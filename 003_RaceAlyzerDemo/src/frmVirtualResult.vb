@@ -25,13 +25,13 @@ Public Class frmVirtualResult
             Me.Width = lastSizeVirtualResult(2)
             Me.Height = lastSizeVirtualResult(3)
         End If
-        ' From here on Move and Resize store the position, since earlier events came from
-        ' restoring it.
+        ' From here on Move and Resize store the position of the window in its normal state, since
+        ' earlier events came from restoring it.
         FirstOpen = False
     End Sub
 
     Private Sub frmVirtualResult_Move(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Move
-        If Not FirstOpen Then
+        If Not FirstOpen And Me.WindowState = FormWindowState.Normal Then
             lastSizeVirtualResult(0) = Me.Top
             lastSizeVirtualResult(1) = Me.Left
             lastSizeVirtualResult(2) = Me.Width
@@ -45,7 +45,7 @@ Public Class frmVirtualResult
         txtVirtualResult.Height = Me.Height - 80
         ' Keeps the 90 px update button about centred.
         WindowUpdate.Left = Me.Width / 2 - 50
-        If Not FirstOpen Then
+        If Not FirstOpen And Me.WindowState = FormWindowState.Normal Then
             lastSizeVirtualResult(0) = Me.Top
             lastSizeVirtualResult(1) = Me.Left
             lastSizeVirtualResult(2) = Me.Width

@@ -419,9 +419,9 @@ Jump:
                         Next
                         PitStopNo(i) = 0
                     Next
-                    sbrStatusBar1.Text = "Running"
                 End If
                 Running = True
+                sbrStatusBar1.Text = "Running"
                 CapturingToolStripMenuItem.Checked = Running
                 tmrCaptureTask.Enabled = True
                 'remove the next line when different capturing
@@ -488,8 +488,8 @@ Jump:
         String1 = InputBox("Define Capture Rate [ms] Note: Values have to be integers bigger than 10", "Capture Rate", Trim(Str(CaptureRate)))
         ' An empty answer, including Cancel, keeps the current rate.
         If String1 = "" Then Exit Sub
-        ' Val gives 0 for text that is not a number, so such input is rejected here. Accepted
-        ' values run from 1 to 6500 ms.
+        ' Text that is not a number is rejected here. Accepted values run from 1 to 6500 ms.
+        If Not IsNumeric(String1) Then GoTo jump
         If Val(String1) < 1 Then GoTo jump
         If Val(String1) > 6500 Then GoTo jump
         CaptureRate = String1

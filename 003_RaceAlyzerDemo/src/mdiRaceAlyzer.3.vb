@@ -54,7 +54,10 @@ Partial Public Class mdiRaceAlyzer
                     MsgBox("Can't find right capture file!" & vbCrLf & "Check capture rate and path!", MsgBoxStyle.Exclamation)
                     Exit Do
                 End If
-                Threading.Thread.Sleep(CaptureRate)
+                ' The next tick, one capture rate later, looks for the same file again; the
+                ' program meanwhile goes on answering.
+                FileID = FileID - 1
+                Exit Sub
             Else
                 Exit Do
             End If
@@ -343,7 +346,8 @@ Partial Public Class mdiRaceAlyzer
         If of1Dlg.ShowDialog(Me) = DialogResult.OK Then LogoFileName = of1Dlg.FileName
 
         If LogoFileName <> vbNullString And Dir(LogoFileName) <> "" Then
-            'Get the file
+            'Get the file; the logo it replaces is released once the new one is in place
+            Dim OldImage As Bitmap = CircuitMiddleImage
             CircuitMiddleImage = Bitmap.FromFile(LogoFileName)
 
             'Resize the file
@@ -369,6 +373,7 @@ Partial Public Class mdiRaceAlyzer
             'Put the file in place
             frmCircuitMap.pbxTeamLogo.Image = CircuitMiddleImage
             frmCircuitMap.pbxTeamLogo.SizeMode = PictureBoxSizeMode.Zoom
+            If OldImage IsNot Nothing Then OldImage.Dispose()
         End If
     End Sub
 
@@ -431,6 +436,7 @@ Partial Public Class mdiRaceAlyzer
         Exit Sub
 ViewSetHandler:
         FileClose(1)
+        MsgBox("The view settings could not be saved!" & vbCrLf & Err.Description, MsgBoxStyle.Exclamation)
     End Sub
     Private Sub mdiRaceAlyzer_Activate(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated
 

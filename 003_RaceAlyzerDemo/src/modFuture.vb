@@ -287,7 +287,7 @@ Module modFuture
 		
 		CalcRemainingLaps()
 		
-		For lap As Integer = 1 To CInt(mdiRaceAlyzer.txtRaceLaps.Text)
+		For lap As Integer = 1 To VB.Val(mdiRaceAlyzer.txtRaceLaps.Text)
 			Dim colLap As New DataGridViewTextBoxColumn
 			colLap.HeaderText = lap
 			colLap.DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight

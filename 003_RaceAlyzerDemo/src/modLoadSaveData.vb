@@ -39,8 +39,8 @@ Module modLoadSaveData
                 ' Save_Driver are cut on load.
                 DriverNames(1, FileNo) = Trim(Mid(Temp, InStr(1, Temp, "=") + 1, 4))
                 ' If a line is missing, Temp is empty, the length here goes negative and Mid
-                ' raises. The handler then ends the load, and the remaining drivers keep their
-                ' previous values.
+                ' raises. The handler then ends the load with a message, and the remaining drivers
+                ' keep their previous values.
                 DriverNames(2, FileNo) = Trim(Mid(Temp, InStr(1, Temp, ";") + 1, C - InStr(1, Temp, ";") - 2))
                 ' The number is read as the three characters after "# ". Save_Driver zero-pads
                 ' numbers to three digits for this.
@@ -67,6 +67,7 @@ Module modLoadSaveData
         End If
 ErrHandler:   ' Error-handling label
         FileClose(1)
+        If Err.Number <> 0 Then MsgBox("Can't read Driver file" & vbCrLf & Err.Description, MsgBoxStyle.Exclamation)
     End Sub
     ''' <summary>
     ''' Reads seven "name = value" lines by position only. The names are ignored, so the order must
@@ -230,8 +231,8 @@ ErrHandler:   ' Error-handling label
         Temp = ""
         If Not EOF(1) Then Temp = LineInput(1)
         Temp = Trim(Mid(Temp, (InStr(1, Temp, "=") + 1)))
-        ' Unlike Val, CBool and CInt raise on empty text. The handler then ends the load, and all
-        ' later settings keep their previous values.
+        ' Unlike Val, CBool and CInt raise on empty text. The handler then ends the load with a
+        ' message, and all later settings keep their previous values.
         Running = CBool(Temp)
 
         ' load rectangle size
@@ -309,6 +310,7 @@ ErrHandler:   ' Error-handling label
         FileClose(1)
 ErrHandler:   ' Error-handling label
         FileClose(1)
+        If Err.Number <> 0 Then MsgBox("Can't read INI file" & vbCrLf & Err.Description, MsgBoxStyle.Exclamation)
     End Sub
     Sub Load_CircuitVector()
         Dim FileNoCircuit As Integer
@@ -338,7 +340,7 @@ ErrHandler:   ' Error-handling label
 
         While Not EOF(FileNoCircuit)
             VectorCircuit = LineInput(FileNoCircuit)
-
+            M = 0
 
             For J = 0 To 3
 
@@ -362,7 +364,7 @@ ErrHandler:   ' Error-handling label
             I = 2
             CircuitVector(K, 2) = Mid(VectorCircuit, (SemiColon(I) + 1), (SemiColon(I + 1) - SemiColon(I) - 1))
             I = 3
-            CircuitVector(K, 3) = Mid(VectorCircuit, (SemiColon(I) + 1), (VectorCircuit.Length - SemiColon(I) - 1))
+            CircuitVector(K, 3) = Mid(VectorCircuit, (SemiColon(I) + 1), (VectorCircuit.Length - SemiColon(I)))
 
             If CircuitVector(K, 1) < XMinimumCircuit Then XMinimumCircuit = CircuitVector(K, 1)
             If CircuitVector(K, 2) < YMinimumCircuit Then YMinimumCircuit = CircuitVector(K, 2)
@@ -378,9 +380,11 @@ ErrHandler:   ' Error-handling label
         Exit Sub
 
 ' On error the bounds and CircuitVector keep whatever was filled so far, and CircuitPointsCounter
-' is left unchanged.
+' counts the points read before it.
 ErrorHandler:
         FileClose(FileNoCircuit)
+        CircuitPointsCounter = K - 1
+        MsgBox("Can't read circuit file" & vbCrLf & Err.Description, MsgBoxStyle.Exclamation)
 
     End Sub
     Sub Save_Driver()
