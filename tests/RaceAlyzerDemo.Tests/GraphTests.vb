@@ -160,6 +160,30 @@ Public Class GraphTests
         Assert.False(referenced.lblNotEnoughLaps.Visible)
     End Sub
 
+    ''' <summary>Presses the mouse at one point of the chart and releases it at another.</summary>
+    Private Shared Sub Drag(ByVal chart As Chart, ByVal from As Point, ByVal [to] As Point)
+        Dim raise As Action(Of String) = Sub(handler) GetType(Control).GetMethod(handler, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(chart, {New MouseEventArgs(MouseButtons.Left, 1, 0, 0, 0)})
+        Cursor.Position = chart.PointToScreen(from)
+        raise("OnMouseDown")
+        Cursor.Position = chart.PointToScreen([to])
+        raise("OnMouseUp")
+    End Sub
+
+    ''' <summary>The point in the middle of the chart's plot whose value lies nearest to y.</summary>
+    Private Shared Function PointAt(ByVal chart As Chart, ByVal y As Double) As Point
+        chart.RefreshChart()
+        Dim best As New Point(chart.Width \ 2, 0)
+        Dim distance As Double = Double.MaxValue
+        For row = 0 To chart.Height - 1
+            Dim value As Object = chart.YAxis.GetValueAtY(best.X & "," & row)
+            If value IsNot Nothing AndAlso Math.Abs(CDbl(value) - y) < distance Then
+                distance = Math.Abs(CDbl(value) - y)
+                best.Y = row
+            End If
+        Next
+        Return best
+    End Function
+
     <Fact>
     Public Sub DraggingOverTheChartZoomsTheYAxis()
         Dim f As frmGapGraph = Open(Of frmGapGraph)("cmbGapGraph")
@@ -170,18 +194,90 @@ Public Class GraphTests
         Dim lower As New Point(chart.Width \ 2, chart.Height \ 2)
         Dim high As Double = CDbl(chart.YAxis.GetValueAtY(upper.X & "," & upper.Y))
         Dim low As Double = CDbl(chart.YAxis.GetValueAtY(lower.X & "," & lower.Y))
-        Dim raise As Func(Of String, Object) = Function(handler) GetType(Control).GetMethod(handler, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(chart, {New MouseEventArgs(MouseButtons.Left, 1, 0, 0, 0)})
 
         ' Pressed on the lower line, released on the upper one: the drag's two values become the range.
-        Cursor.Position = chart.PointToScreen(lower)
-        raise("OnMouseDown")
-        Cursor.Position = chart.PointToScreen(upper)
-        raise("OnMouseUp")
+        Drag(chart, lower, upper)
 
         Assert.True(high > low + 5)
         Assert.Equal(low, chart.YAxis.Minimum, 3)
         Assert.Equal(high, chart.YAxis.Maximum, 3)
         Assert.Equal(chart.YAxis.Minimum, CDbl(f.nudMinY.Value), 3)
         Assert.Equal(chart.YAxis.Maximum, CDbl(f.nudMaxY.Value), 3)
+    End Sub
+
+    ' Editing the boxes narrows each one's bounds to the other's value: here the minimum box may
+    ' not pass 10 while the chart shows -5 to 15. A drag from 14 to 12 is still taken, on both
+    ' charts of the Two Future graph and on the gap graphs. After Reset zoom the Future Interval
+    ' Graph shows -10 to 20 and takes a drag from -8 to -3.
+    <Fact>
+    Public Sub DragZoomOutsideTheBoundsTheBoxesWereNarrowedToIsTaken()
+        Dim twoLeft As New frm2FIntervalgraph, twoRight As New frm2FIntervalgraph
+        Dim charts As New List(Of Tuple(Of Form, Chart))
+        For Each f As Form In {twoLeft, twoRight}
+            Opened.Add(f)
+            f.Show()
+        Next
+        charts.Add(Tuple.Create(Of Form, Chart)(twoLeft, twoLeft.cht2FIntervalGraph1))
+        charts.Add(Tuple.Create(Of Form, Chart)(twoRight, twoRight.cht2FIntervalGraph2))
+        Dim referenced As frmReferencedGapGraph = Open(Of frmReferencedGapGraph)("cmbReferencedGapGraph")
+        charts.Add(Tuple.Create(Of Form, Chart)(referenced, referenced.chtReferencedGapGraph))
+        Dim gap As frmFGapGraph = Open(Of frmFGapGraph)("cmbFGapGraph")
+        charts.Add(Tuple.Create(Of Form, Chart)(gap, gap.chtFGapGraph))
+
+        For Each pair In charts
+            pair.Item1.Size = New Size(900, 500)
+            Dim nudMinY As NumericUpDown = CType(pair.Item1.Controls("nudMinY"), NumericUpDown)
+            Dim nudMaxY As NumericUpDown = CType(pair.Item1.Controls("nudMaxY"), NumericUpDown)
+            nudMaxY.Value = 10
+            nudMinY.Value = -5
+            nudMaxY.Value = 15
+            Assert.Equal(10D, nudMinY.Maximum)
+
+            Drag(pair.Item2, PointAt(pair.Item2, 14), PointAt(pair.Item2, 12))
+
+            Assert.Equal(12, pair.Item2.YAxis.Minimum, 0)
+            Assert.Equal(14, pair.Item2.YAxis.Maximum, 0)
+            Assert.Equal(pair.Item2.YAxis.Minimum, CDbl(nudMinY.Value), 3)
+            Assert.Equal(pair.Item2.YAxis.Maximum, CDbl(nudMaxY.Value), 3)
+        Next
+
+        Dim interval As frmFIntervalGraph = Open(Of frmFIntervalGraph)("cmbFIntervalGraph")
+        interval.cmdResetZoom.PerformClick()
+        Drag(interval.chtFIntervalGraph, PointAt(interval.chtFIntervalGraph, -8), PointAt(interval.chtFIntervalGraph, -3))
+        Assert.Equal(-3, CDbl(interval.nudMaxY.Value), 0)
+        Assert.Equal(-8, interval.chtFIntervalGraph.YAxis.Minimum, 0)
+    End Sub
+
+    ' A click without a drag, and a drag released off the plot, keep the range that was shown.
+    <Fact>
+    Public Sub ClickWithoutDragOrReleaseOffThePlotKeepsTheRange()
+        Dim interval As frmIntervalGraph = Open(Of frmIntervalGraph)("cmbIntervalGraph")
+        Dim lapTime As frmLapTimeGraph = Open(Of frmLapTimeGraph)("cmbLapTime")
+        Dim two As New frm2FIntervalgraph
+        Opened.Add(two)
+        two.Show()
+        For Each chart As Chart In {interval.chtIntervalGraph, lapTime.chtLapTime, two.cht2FIntervalGraph1}
+            Dim range As Double() = {chart.YAxis.Minimum, chart.YAxis.Maximum}
+            Dim middle As Point = PointAt(chart, (range(0) + range(1)) / 2)
+
+            Drag(chart, middle, middle)
+            Assert.Equal(range, {chart.YAxis.Minimum, chart.YAxis.Maximum})
+
+            Drag(chart, middle, New Point(middle.X, 1))
+            Assert.Equal(range, {chart.YAxis.Minimum, chart.YAxis.Maximum})
+        Next
+    End Sub
+
+    ' With the maximum at 100, the minimum lowered from 0 to -10 widens the window to 110; the
+    ' scroll bar at its bottom then shows -20 to 90, the lowest window the minimum box allows.
+    <Fact>
+    Public Sub ScrollingAfterTheMinimumIsLoweredStopsAtItsFloor()
+        Dim f As frmFLapTimeGraph = Open(Of frmFLapTimeGraph)("cmbLapTime")
+        f.nudMaxY.Value = 100
+        f.nudMinY.Value = -10
+        f.vsbFLapTimeGraph.Value = f.vsbFLapTimeGraph.Maximum
+        GetType(ScrollBar).GetMethod("OnScroll", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(f.vsbFLapTimeGraph, {New ScrollEventArgs(ScrollEventType.EndScroll, f.vsbFLapTimeGraph.Value)})
+
+        Assert.Equal({-20D, 90D}, {f.nudMinY.Value, f.nudMaxY.Value})
     End Sub
 End Class

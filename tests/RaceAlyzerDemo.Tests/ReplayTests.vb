@@ -56,13 +56,17 @@ Public Class ReplayTests
         TexReader(Path.Combine(Here, "Data", "Replay", Name))
     End Sub
 
+    Private Shared Function Child(ByVal Name As String) As Form
+        For Each Open As Form In Main.MdiChildren
+            If Open.Name = Name Then Return Open
+        Next
+        Return Nothing
+    End Function
+
     Private Shared Function PositionTable() As DataGridView
         ShowWithoutStartUp(Main)
         Main.PositionToolStripButton.PerformClick()
-        For Each Child As Form In Main.MdiChildren
-            If Child.Name = "Position" Then Return CType(Child, frmPosition).dgvPosition
-        Next
-        Return Nothing
+        Return CType(Child("Position"), frmPosition).dgvPosition
     End Function
 
     <Fact>
@@ -112,6 +116,58 @@ Public Class ReplayTests
         Assert.Equal("2", Table.Columns(1).HeaderText)
         Assert.Equal(New Object() {1L, 2L, 4L, 3L}, New Object() {Table.Rows(0).Cells(1).Value, Table.Rows(1).Cells(1).Value, Table.Rows(2).Cells(1).Value, Table.Rows(3).Cells(1).Value})
         Assert.True(File.Exists(Path.Combine(Work, "DataArrayL2.txt")))
+    End Sub
+
+    ' Lap 1 shows in a table opened before it once it ends, and in tables opened later from their
+    ' Load. A fastest lap of 119.6 s shows as 01:59.600, 179.7 s as 02:59.700.
+    <Fact>
+    Public Sub LapOneShowsInTablesOpenedBeforeOrAfterIt()
+        Read("First.txt")
+        Dim Position As DataGridView = PositionTable()
+        Read("First.txt")
+        Read("Second.txt")
+        modGeneral.Data(1, 2, 16) = 119.6
+        Main.IntervalToolStripButton.PerformClick()
+        Main.TimeHistAbsToolStripButton.PerformClick()
+        Dim Interval As DataGridView = CType(Child("Interval"), frmInterval).dgvInterval
+        Dim TimeHistAbs As frmTimeHistAbs = CType(Child("Time Hist Abs"), frmTimeHistAbs)
+        Dim Times As DataGridView = TimeHistAbs.dgvTimeHistAbs
+
+        Assert.Equal("1", Position.Columns(1).HeaderText)
+        Assert.Equal(New Object() {1L, 2L}, New Object() {Position.Rows(0).Cells(1).Value, Position.Rows(1).Cells(1).Value})
+        Assert.Equal("1", Interval.Columns(2).HeaderText)
+        Assert.Equal("2.345", Interval.Rows(1).Cells(2).Value)
+        Assert.Equal("1", Times.Columns(5).HeaderText)
+        Assert.Equal("1:31.877", Times.Rows(1).Cells(5).Value)
+        Assert.Equal("01:59.600", Times.Rows(0).Cells("fastest").Value)
+
+        modGeneral.Data(1, 2, 16) = 179.7
+        TimeHistAbs.Fill_TimeHistAbs()
+        Assert.Equal("02:59.700", Times.Rows(0).Cells("fastest").Value)
+    End Sub
+
+    ' A next capture file not written yet is looked for again on the next tick: the tick returns
+    ' at once and capture goes on, and the file is read once it is there.
+    <Fact>
+    Public Sub MissingNextFileIsLookedForAgainOnTheNextTick()
+        CaptureDirectory = Work
+        CaptureRate = "20"
+        FourtyTimesTryingIfNewCaptureFile = 0
+        Running = True
+        Main.tmrCaptureTask.Enabled = True
+        Dim Tick As Action = Sub() CloseMessageBoxes(Sub() GetType(mdiRaceAlyzer).GetMethod("tmrCaptureTask_Tick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(Main, {Main.tmrCaptureTask, EventArgs.Empty}))
+
+        Tick()
+        Tick()
+        Assert.True(Running And Main.tmrCaptureTask.Enabled)
+        Assert.Equal(150L, FileID)
+        Assert.Equal(2, FourtyTimesTryingIfNewCaptureFile)
+
+        File.Copy(Path.Combine(Here, "Data", "Replay", "First.txt"), Path.Combine(Work, "Capture00151.txt"))
+        Tick()
+        Assert.Equal(151L, FileID)
+        Assert.Equal(0, FourtyTimesTryingIfNewCaptureFile)
+        Assert.Equal(New Integer() {3, 8, 11, 27}, New Integer() {VectorInitialDriverNo(1), VectorInitialDriverNo(2), VectorInitialDriverNo(3), VectorInitialDriverNo(4)})
     End Sub
 
     <Fact>

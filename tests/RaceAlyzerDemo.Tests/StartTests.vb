@@ -21,22 +21,6 @@ Public Class StartTests
         CloseMessageBoxes(AddressOf Load_Ini)
     End Sub
 
-    ' A wrong or missing file ends in a MsgBox; this closes it as a user would.
-    Private Shared Sub CloseMessageBoxes(ByVal Action As Action)
-        Dim Closer As New Timer With {.Interval = 200}
-        AddHandler Closer.Tick, Sub()
-                                    For Each Open As Form In Application.OpenForms
-                                        If Open.GetType().Name.Contains("MessageBox") Then Open.Close() : Exit For
-                                    Next
-                                End Sub
-        Closer.Start()
-        Try
-            Action()
-        Finally
-            Closer.Dispose()
-        End Try
-    End Sub
-
 #Region "Shipped settings"
 
     <Fact>

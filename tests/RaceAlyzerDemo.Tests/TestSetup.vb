@@ -8,4 +8,20 @@ Friend Module TestWindows
         RemoveHandler Main.Load, CType([Delegate].CreateDelegate(GetType(EventHandler), Main, "mdiRaceAlyzer_Load"), EventHandler)
         Main.Show()
     End Sub
+
+    ' A wrong or missing file ends in a MsgBox; this closes it as a user would.
+    Friend Sub CloseMessageBoxes(ByVal Action As Action)
+        Dim Closer As New Timer With {.Interval = 200}
+        AddHandler Closer.Tick, Sub()
+                                    For Each Open As Form In Application.OpenForms
+                                        If Open.GetType().Name.Contains("MessageBox") Then Open.Close() : Exit For
+                                    Next
+                                End Sub
+        Closer.Start()
+        Try
+            Action()
+        Finally
+            Closer.Dispose()
+        End Try
+    End Sub
 End Module
