@@ -79,10 +79,8 @@ Public Class CircuitMapTests
         Assert.Equal(120, CDbl(x(1, 2)), 0)
     End Sub
 
-    <Fact>
-    Public Sub Circuit_SectionFollowsColumns11To15()
-        Dim f = NewRace()
-        ' The demo's 60-point oval, S1 at point 20 and S2 at point 40.
+    ' The demo's 60-point oval, S1 at point 20 and S2 at point 40.
+    Private Shared Sub Oval()
         For k As Integer = 0 To 59
             CircuitVector(k, 1) = 1 + Math.Round(600 * Math.Sin(2 * Math.PI * k / 60))
             CircuitVector(k, 2) = 1 + Math.Round(300 * (1 - Math.Cos(2 * Math.PI * k / 60)))
@@ -90,6 +88,12 @@ Public Class CircuitMapTests
         CircuitPointsCounter = 59
         PosS1_Circuit = 20
         PosS2_Circuit = 40
+    End Sub
+
+    <Fact>
+    Public Sub Circuit_SectionFollowsColumns11To15()
+        Dim f = NewRace()
+        Oval()
         Dim PointNo = CType(Field(f, "PointNo"), Integer())
 
         f.CalibrateAndCalculate_Circuit(1)
@@ -111,6 +115,34 @@ Public Class CircuitMapTests
         modGeneral.Data(1, 2, 13) = "40,020"
         f.CalibrateAndCalculate_Circuit(1)
         Assert.Equal(2, PointNo(1))
+    End Sub
+
+    ' Two cars on point 1, as at the start: the second is drawn 3 points back, over the line on
+    ' point 58.
+    <Fact>
+    Public Sub Circuit_CarsOnOnePointStackBackOverTheLine()
+        Dim f = NewRace()
+        Oval()
+        f.CalibrateAndCalculate_Circuit(1)
+        Dim y = f.CalibrateAndCalculate_Circuit(2)
+
+        Assert.Equal(1, CType(Field(f, "PointNo"), Integer())(2))
+        Assert.Equal(CInt(CircuitVector(58, 1) / CSng(Field(f, "ZoomFactor"))) + CInt(Field(f, "ShiftFactorX")), CSng(y(1)))
+        Assert.Equal(-CInt(CircuitVector(58, 2) / CSng(Field(f, "ZoomFactor"))) + CInt(Field(f, "ShiftFactorY")), CSng(y(2)))
+    End Sub
+
+    ' A vertical track segment at S1 gets its mark across it, as any other.
+    <Fact>
+    Public Sub Circuit_VerticalSegmentAtASectorMarkIsDrawn()
+        Dim f = NewRace()
+        Oval()
+        CircuitVector(PosS1_Circuit + 1, 1) = CircuitVector(PosS1_Circuit, 1)
+        XMinimumCircuit = -599 : XMaximumCircuit = 601 : YMinimumCircuit = 1 : YMaximumCircuit = 601
+        CircuitBackImage = New Bitmap(800, 600)
+
+        GetType(frmCircuitMap).GetMethod("DrawCar_Circuit", System.Reflection.BindingFlags.NonPublic Or System.Reflection.BindingFlags.Instance).Invoke(f, {1, 100.0F, 100.0F, 0.0F, 0.0F})
+
+        Assert.Same(CircuitBackBuffer, f.pnlCircuit.BackgroundImage)
     End Sub
 
 End Class

@@ -128,6 +128,16 @@ Public Class FutureTests
         Assert.EndsWith(" *", TextVirtualResult.Split({vbNewLine}, StringSplitOptions.None)(0))
     End Sub
 
+    ' An empty race laps box counts as no laps: the Calibrate window still opens with every driver.
+    <Fact>
+    Public Sub CalibrateOpensWithAnEmptyRaceLapsBox()
+        Main.txtRaceLaps.Text = ""
+        Using calibrate As New frmCalibrate
+            calibrate.Show()
+            Assert.Equal("Driver 3", calibrate.dgvCalcPitstops.Rows(2).Cells(0).Value)
+        End Using
+    End Sub
+
     <Fact>
     Public Sub FutureTablesShowEveryLapAfterUpdate()
         Using lapTimes As New frmFLapTimeTable, gaps As New frmFGapTable

@@ -182,6 +182,44 @@ Public Class MainWindowTests
         Assert.Null(Application.OpenForms("frmLoadHoleRace"))
     End Sub
 
+    ' A rate that is no number is refused and asked for again; Cancel then keeps the old rate.
+    <Fact>
+    Public Sub CaptureRateThatIsNoNumberIsAskedForAgain()
+        CaptureRate = "1000"
+        Main.tmrCaptureTask.Interval = 1000
+        Dim shown As Form = WhileModal(Main.DefineCaptureRateToolStripMenuItem,
+                                       Sub(prompt)
+                                           Dim box As TextBox = Nothing
+                                           For Each c As Control In prompt.Controls
+                                               If TypeOf c Is TextBox Then box = CType(c, TextBox)
+                                           Next
+                                           box.Text = "100abc"
+                                           prompt.AcceptButton.PerformClick()
+                                       End Sub,
+                                       Sub(message) message.Close(),
+                                       Sub(prompt) prompt.Close())
+        Assert.NotNull(shown)
+        Assert.Equal({"1000", "1000"}, {CaptureRate, CStr(Main.tmrCaptureTask.Interval)})
+    End Sub
+
+    ' Minimized or maximized, a window keeps the bounds it had in its normal state for the next
+    ' open.
+    <Fact>
+    Public Sub MinimizedOrMaximizedWindowKeepsItsNormalBounds()
+        ShowWithoutStartUp(Main)
+        Try
+            Main.VirtualResultToolStripButton.PerformClick()
+            Dim window As Form = Main.MdiChildren(0)
+            window.Bounds = New Rectangle(30, 40, 400, 300)
+            For Each state As FormWindowState In {FormWindowState.Maximized, FormWindowState.Minimized}
+                window.WindowState = state
+                Assert.Equal({30, 40, 400, 300}, {lastSizeVirtualResult(1), lastSizeVirtualResult(0), lastSizeVirtualResult(2), lastSizeVirtualResult(3)})
+            Next
+        Finally
+            Main.Close()
+        End Try
+    End Sub
+
     <Fact>
     Public Sub CancelledOpenKeepsTheWindows()
         Main.PositionToolStripButton.PerformClick()
@@ -216,17 +254,20 @@ Public Class MainWindowTests
         Throw New ArgumentException(name)
     End Function
 
-    ' Clicks the item and answers the first modal form it shows; a failing answer closes it.
-    Private Function WhileModal(clicked As ToolStripItem, answer As Action(Of Form)) As Form
+    ' Clicks the item and answers the modal forms it shows, one answer each in turn; a failing
+    ' answer closes its form. Returns the first form shown.
+    Private Function WhileModal(clicked As ToolStripItem, ParamArray answers() As Action(Of Form)) As Form
         Dim shown As Form = Nothing
+        Dim answered As Integer = 0
         Dim timer As New Timer With {.Interval = 200}
         AddHandler timer.Tick, Sub()
                                    For Each f As Form In Application.OpenForms
                                        If f.Modal AndAlso f.Visible Then
-                                           timer.Stop()
-                                           shown = f
+                                           If answered = answers.Length - 1 Then timer.Stop()
+                                           If shown Is Nothing Then shown = f
+                                           answered += 1
                                            Try
-                                               answer(f)
+                                               answers(answered - 1)(f)
                                            Catch
                                                f.Close()
                                            End Try

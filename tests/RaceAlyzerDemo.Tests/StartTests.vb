@@ -100,6 +100,16 @@ Public Class StartTests
             Next
             Assert.Equal(8, CalcFirstPitStop(2))
             Assert.Equal(8, CInt(Window.dgvInitialDriver.Rows(1).Cells("txtFirstPitstop").Value))
+
+            ' Sorted by name, the first row is no longer slot 1: the size picked there is its own
+            ' driver's. A first stop that is no number is read as 0, an unset stop.
+            Window.dgvInitialDriver.Sort(New RowsByName())
+            Dim First As DataGridViewRow = Window.dgvInitialDriver.Rows(0)
+            Assert.NotEqual(1, CInt(First.Tag))
+            First.Cells("cmbDriverSize").Value = "big"
+            Assert.Equal("big", DriverDrawSize(CInt(First.Tag)))
+            First.Cells("txtFirstPitstop").Value = "abc"
+            Assert.Equal(0, CalcFirstPitStop(CInt(First.Tag)))
         Finally
             Main.Close()
             ' The changed first stop must not reach later tests.
@@ -119,6 +129,17 @@ Public Class StartTests
         Assert.Equal(521.0F, CircuitVector(PosS1_Circuit, 1))
         Assert.NotEqual(CircuitVector(PosS2_Circuit, 1), CircuitVector(PosS2_Circuit + 1, 1))
         Assert.Equal({-599.0F, 601.0F, 1.0F, 601.0F}, {XMinimumCircuit, XMaximumCircuit, YMinimumCircuit, YMaximumCircuit})
+
+        ' Codes of one character: every line is read whole.
+        CircuitFileName = Path.Combine(Path.GetTempPath(), "StartTests" & Guid.NewGuid().ToString("N") & ".txt")
+        File.WriteAllText(CircuitFileName, "short codes" & vbLf & "index;x;y;code" & vbLf & "0;1;1;0" & vbLf & "1;64;3;0" & vbLf & "2;126;8;1" & vbLf)
+        Try
+            CloseMessageBoxes(AddressOf Load_CircuitVector)
+        Finally
+            File.Delete(CircuitFileName)
+        End Try
+        Assert.Equal(2, CircuitPointsCounter)
+        Assert.Equal({64.0F, 3.0F, 0.0F, 126.0F, 8.0F, 1.0F}, {CircuitVector(1, 1), CircuitVector(1, 2), CircuitVector(1, 3), CircuitVector(2, 1), CircuitVector(2, 2), CircuitVector(2, 3)})
     End Sub
 
     <Theory>
@@ -150,6 +171,14 @@ Public Class StartTests
         Assert.Equal("15", Main.txtRaceLaps.Text)
         Assert.Equal("MOR", DriverNames(1, 1))
     End Sub
+
+    ' Descending driver names, as a click on that column's header sorts them.
+    Private Class RowsByName
+        Implements IComparer
+        Public Function Compare(ByVal x As Object, ByVal y As Object) As Integer Implements IComparer.Compare
+            Return String.Compare(CStr(CType(y, DataGridViewRow).Cells("txtDriverName").Value), CStr(CType(x, DataGridViewRow).Cells("txtDriverName").Value))
+        End Function
+    End Class
 
 #End Region
 
