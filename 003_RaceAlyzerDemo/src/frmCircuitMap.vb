@@ -305,9 +305,11 @@ Public Class frmCircuitMap
         ' Str puts a leading space before positive numbers, and Trim removes it.
         lblLapBack.Text = "L " & Trim(Str(LapNo)) & " / " & mdiRaceAlyzer.txtRaceLaps.Text
         pnlCircuit.BackgroundImage = CircuitBackBuffer
-        ' The buffer it replaces is no longer shown.
+        ' The buffer it replaces is no longer shown. FontDriverName may stay with the label.
         GraphicsLapNo.Dispose()
         If OldBuffer IsNot Nothing Then OldBuffer.Dispose()
+        PenLapNo.Dispose() : PenCarSurround1.Dispose() : PenCarSurround2.Dispose() : PenCircleLine1.Dispose() : PenCircleLine2.Dispose() : PenCircleLine3.Dispose()
+        FontLapNo.Dispose() : PenCarText.Dispose()
         pnlCircuit.Show()
         LapTime_Acc = 0
     End Sub 'DrawCar_Circle
@@ -927,9 +929,11 @@ Public Class frmCircuitMap
         End If
         lblLapBack.Text = "L " & Trim(Str(LapNo)) & " / " & mdiRaceAlyzer.txtRaceLaps.Text
         pnlCircuit.BackgroundImage = CircuitBackBuffer
-        ' The buffer it replaces is no longer shown.
+        ' The buffer it replaces is no longer shown. The car fonts may stay with the label.
         GraphicsLapNo.Dispose()
         If OldBuffer IsNot Nothing Then OldBuffer.Dispose()
+        PenCircleLine1.Dispose() : PenCircleLine2.Dispose() : PenLines1.Dispose() : PenLines2.Dispose() : PenLines3.Dispose() : PenLines4.Dispose()
+        FontLapNo.Dispose()
     End Sub 'DrawCar_Circuit
 
     Private Sub calculate_ShiftAndZoomFactor()
