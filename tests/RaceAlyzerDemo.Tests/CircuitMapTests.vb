@@ -131,6 +131,12 @@ Public Class CircuitMapTests
         Assert.Equal(-CInt(CircuitVector(58, 2) / CSng(Field(f, "ZoomFactor"))) + CInt(Field(f, "ShiftFactorY")), CSng(y(2)))
     End Sub
 
+    ' Draws the track with driver 1 off the picture.
+    Private Shared Sub DrawTrack(ByVal f As frmCircuitMap)
+        CircuitBackImage = New Bitmap(800, 600)
+        GetType(frmCircuitMap).GetMethod("DrawCar_Circuit", System.Reflection.BindingFlags.NonPublic Or System.Reflection.BindingFlags.Instance).Invoke(f, {1, -50.0F, -50.0F, 0.0F, 0.0F})
+    End Sub
+
     ' A vertical track segment at S1 gets its mark across it, as any other.
     <Fact>
     Public Sub Circuit_VerticalSegmentAtASectorMarkIsDrawn()
@@ -138,11 +144,26 @@ Public Class CircuitMapTests
         Oval()
         CircuitVector(PosS1_Circuit + 1, 1) = CircuitVector(PosS1_Circuit, 1)
         XMinimumCircuit = -599 : XMaximumCircuit = 601 : YMinimumCircuit = 1 : YMaximumCircuit = 601
-        CircuitBackImage = New Bitmap(800, 600)
 
-        GetType(frmCircuitMap).GetMethod("DrawCar_Circuit", System.Reflection.BindingFlags.NonPublic Or System.Reflection.BindingFlags.Instance).Invoke(f, {1, 100.0F, 100.0F, 0.0F, 0.0F})
+        DrawTrack(f)
 
         Assert.Same(CircuitBackBuffer, f.pnlCircuit.BackgroundImage)
+    End Sub
+
+    ' The oval 300 units up: the outline closes on its own first points, and no line runs down to
+    ' the place of (0, 0).
+    <Fact>
+    Public Sub Circuit_OutlineClosesOnItsOwnPoints()
+        Dim f = NewRace()
+        Oval()
+        For k As Integer = 0 To 59
+            CircuitVector(k, 2) += 300
+        Next
+        XMinimumCircuit = -599 : XMaximumCircuit = 601 : YMinimumCircuit = 301 : YMaximumCircuit = 901
+
+        DrawTrack(f)
+
+        Assert.Equal(0, CircuitBackBuffer.GetPixel(CInt(Field(f, "ShiftFactorX")), CInt(Field(f, "ShiftFactorY"))).A)
     End Sub
 
 End Class
