@@ -819,6 +819,7 @@ Public Class frmCircuitMap
         Dim FontCarText1 As New System.Drawing.Font("Arial", 12, FontStyle.Bold)
         Dim FontCarText2 As New System.Drawing.Font("Arial", 12, FontStyle.Regular)
         Dim s As Integer
+        Dim s2, s3 As Integer
         Dim PenLines1 As New System.Drawing.Pen(System.Drawing.Brushes.White)
         Dim ModulS2_0, ModulS2_1 As Single
         Dim ModulS3_1, ModulS3_0 As Single
@@ -855,12 +856,14 @@ Public Class frmCircuitMap
             ' axis ends the outline there. Past the last point the lines go on from point 0, since
             ' the track is a loop.
             Do Until CircuitVector(s, 1) = 0 Or CircuitVector(s, 2) = 0
+                s2 = (s + 2) Mod (CircuitPointsCounter + 1)
+                s3 = (s + 3) Mod (CircuitPointsCounter + 1)
                 ' Both white lines come before both black ones, so a white line never covers the
                 ' black centre of a neighbouring segment.
-                GraphicsLapNo.DrawLine(PenLines4, CInt(CircuitVector(s, 1) / ZoomFactor) + ShiftFactorX, -CInt(CircuitVector(s, 2) / ZoomFactor) + ShiftFactorY, CInt(CircuitVector((s + 2) Mod (CircuitPointsCounter + 1), 1) / ZoomFactor) + ShiftFactorX, -CInt(CircuitVector((s + 2) Mod (CircuitPointsCounter + 1), 2) / ZoomFactor) + ShiftFactorY)
-                GraphicsLapNo.DrawLine(PenLines4, CInt(CircuitVector(s, 1) / ZoomFactor) + ShiftFactorX, -CInt(CircuitVector(s, 2) / ZoomFactor) + ShiftFactorY, CInt(CircuitVector((s + 3) Mod (CircuitPointsCounter + 1), 1) / ZoomFactor) + ShiftFactorX, -CInt(CircuitVector((s + 3) Mod (CircuitPointsCounter + 1), 2) / ZoomFactor) + ShiftFactorY)
-                GraphicsLapNo.DrawLine(PenLines3, CInt(CircuitVector(s, 1) / ZoomFactor) + ShiftFactorX, -CInt(CircuitVector(s, 2) / ZoomFactor) + ShiftFactorY, CInt(CircuitVector((s + 2) Mod (CircuitPointsCounter + 1), 1) / ZoomFactor) + ShiftFactorX, -CInt(CircuitVector((s + 2) Mod (CircuitPointsCounter + 1), 2) / ZoomFactor) + ShiftFactorY)
-                GraphicsLapNo.DrawLine(PenLines3, CInt(CircuitVector(s, 1) / ZoomFactor) + ShiftFactorX, -CInt(CircuitVector(s, 2) / ZoomFactor) + ShiftFactorY, CInt(CircuitVector((s + 3) Mod (CircuitPointsCounter + 1), 1) / ZoomFactor) + ShiftFactorX, -CInt(CircuitVector((s + 3) Mod (CircuitPointsCounter + 1), 2) / ZoomFactor) + ShiftFactorY)
+                GraphicsLapNo.DrawLine(PenLines4, CInt(CircuitVector(s, 1) / ZoomFactor) + ShiftFactorX, -CInt(CircuitVector(s, 2) / ZoomFactor) + ShiftFactorY, CInt(CircuitVector(s2, 1) / ZoomFactor) + ShiftFactorX, -CInt(CircuitVector(s2, 2) / ZoomFactor) + ShiftFactorY)
+                GraphicsLapNo.DrawLine(PenLines4, CInt(CircuitVector(s, 1) / ZoomFactor) + ShiftFactorX, -CInt(CircuitVector(s, 2) / ZoomFactor) + ShiftFactorY, CInt(CircuitVector(s3, 1) / ZoomFactor) + ShiftFactorX, -CInt(CircuitVector(s3, 2) / ZoomFactor) + ShiftFactorY)
+                GraphicsLapNo.DrawLine(PenLines3, CInt(CircuitVector(s, 1) / ZoomFactor) + ShiftFactorX, -CInt(CircuitVector(s, 2) / ZoomFactor) + ShiftFactorY, CInt(CircuitVector(s2, 1) / ZoomFactor) + ShiftFactorX, -CInt(CircuitVector(s2, 2) / ZoomFactor) + ShiftFactorY)
+                GraphicsLapNo.DrawLine(PenLines3, CInt(CircuitVector(s, 1) / ZoomFactor) + ShiftFactorX, -CInt(CircuitVector(s, 2) / ZoomFactor) + ShiftFactorY, CInt(CircuitVector(s3, 1) / ZoomFactor) + ShiftFactorX, -CInt(CircuitVector(s3, 2) / ZoomFactor) + ShiftFactorY)
                 s += 1
             Loop
 
