@@ -8,7 +8,7 @@ namespace MivaVio
     /// Coclass wrapper: members run in the COM object through the runtime, so C# bodies are never
     /// present, and the DispId must match the type library.
     /// </summary>
-    [ComImport, ClassInterface((short) 0), Guid("CFA0AC01-8B6E-11CE-840F-00AA0042CB33"), TypeLibType((short) 2)]
+    [ComImport, ClassInterface(ClassInterfaceType.None), Guid("CFA0AC01-8B6E-11CE-840F-00AA0042CB33"), TypeLibType(TypeLibTypeFlags.FCanCreate)]
     public class PrintInformationClass : IVcPrintInformation, PrintInformation
     {
         /// <summary>

@@ -7,7 +7,7 @@ namespace MivaVio
     /// <summary>
     /// Coclass for a series; its members are dispatched by DispId into the COM object.
     /// </summary>
-    [ComImport, Guid("0AA0FE21-912A-11CE-86B3-444553540000"), ClassInterface((short) 0), TypeLibType((short) 2)]
+    [ComImport, Guid("0AA0FE21-912A-11CE-86B3-444553540000"), ClassInterface(ClassInterfaceType.None), TypeLibType(TypeLibTypeFlags.FCanCreate)]
     public class SeriesClass : IVcSeries, Series
     {
         [MethodImpl(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime), DispId(0x10)]

@@ -8,7 +8,7 @@ namespace MivaVio
     /// <summary>
     /// DefaultMember makes _Text the member used when the object is accessed without a name.
     /// </summary>
-    [ComImport, Guid("C82141A1-7571-11CE-840F-00AA0042CB33"), ClassInterface((short) 0), TypeLibType((short) 2), DefaultMember("_Text")]
+    [ComImport, Guid("C82141A1-7571-11CE-840F-00AA0042CB33"), ClassInterface(ClassInterfaceType.None), TypeLibType(TypeLibTypeFlags.FCanCreate), DefaultMember("_Text")]
     public class TitleClass : IVcTitle, Title
     {
         /// <summary>

@@ -4,7 +4,7 @@ namespace MivaVio
     using System.Runtime.CompilerServices;
     using System.Runtime.InteropServices;
 
-    [ComImport, ClassInterface((short) 0), TypeLibType((short) 2), Guid("21645F63-90F0-11CE-86B3-444553540000")]
+    [ComImport, ClassInterface(ClassInterfaceType.None), TypeLibType(TypeLibTypeFlags.FCanCreate), Guid("21645F63-90F0-11CE-86B3-444553540000")]
     public class View3dClass : IVcView3d, View3d
     {
         /// <summary>

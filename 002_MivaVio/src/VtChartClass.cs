@@ -8,7 +8,7 @@ namespace MivaVio
     /// Wraps the chart control and raises events from _DVtChartEvents; the double null ends the
     /// source-interface list that ComSourceInterfaces expects.
     /// </summary>
-    [ComImport, Guid("5A721580-5AF0-11CE-8384-0020AF2337F2"), TypeLibType((short) 38), ComSourceInterfaces("MivaVio._DVtChartEvents\0\0"), ClassInterface((short) 0)]
+    [ComImport, Guid("5A721580-5AF0-11CE-8384-0020AF2337F2"), TypeLibType((short) 38), ComSourceInterfaces("MivaVio._DVtChartEvents\0\0"), ClassInterface(ClassInterfaceType.None)]
     public class VtChartClass : _DVtChart, VtChart, _DVtChartEvents_Event
     {
         [MethodImpl(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime), DispId(0x3f)]

@@ -7,7 +7,7 @@ namespace MivaVio
     /// <summary>
     /// Colour coclass; Set writes all three channels in one call.
     /// </summary>
-    [ComImport, Guid("9BA79C61-7403-11CE-840F-00AA0042CB33"), TypeLibType((short) 2), ClassInterface((short) 0)]
+    [ComImport, Guid("9BA79C61-7403-11CE-840F-00AA0042CB33"), TypeLibType(TypeLibTypeFlags.FCanCreate), ClassInterface(ClassInterfaceType.None)]
     public class VtColorClass : IVcColor, VtColor
     {
         /// <summary>

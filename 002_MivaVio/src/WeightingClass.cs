@@ -4,7 +4,7 @@ namespace MivaVio
     using System.Runtime.CompilerServices;
     using System.Runtime.InteropServices;
 
-    [ComImport, TypeLibType((short) 2), Guid("508D02E7-90FC-11CE-86B3-444553540000"), ClassInterface((short) 0)]
+    [ComImport, TypeLibType(TypeLibTypeFlags.FCanCreate), Guid("508D02E7-90FC-11CE-86B3-444553540000"), ClassInterface(ClassInterfaceType.None)]
     public class WeightingClass : IVcWeighting, Weighting
     {
         /// <summary>

@@ -8,8 +8,8 @@ namespace MivaVio {
     /// this GUID, and every call is forwarded to it rather than run in managed code.
     /// </summary>
     [Guid("5A693221-CFEF-11CE-8410-00AA0042CB33")]
-    [TypeLibType(((short)(2)))]
-    [ClassInterface(((short)(0)))]
+    [TypeLibType(TypeLibTypeFlags.FCanCreate)]
+    [ClassInterface(ClassInterfaceType.None)]
     [ComImport()]
     public class AttributesClass : IVcAttributes, Attributes {
         
@@ -30,8 +30,8 @@ namespace MivaVio {
     }
     
     [Guid("EBF97E21-731F-11CE-840F-00AA0042CB33")]
-    [ClassInterface(((short)(0)))]
-    [TypeLibType(((short)(2)))]
+    [ClassInterface(ClassInterfaceType.None)]
+    [TypeLibType(TypeLibTypeFlags.FCanCreate)]
     [ComImport()]
     public class CoorClass : IVcCoor, Coor {
         
@@ -41,8 +41,8 @@ namespace MivaVio {
     }
     
     [Guid("177BF2A1-7350-11CE-840F-00AA0042CB33")]
-    [TypeLibType(((short)(2)))]
-    [ClassInterface(((short)(0)))]
+    [TypeLibType(TypeLibTypeFlags.FCanCreate)]
+    [ClassInterface(ClassInterfaceType.None)]
     [ComImport()]
     public class Coor3Class : IVcCoor3, Coor3 {
         
@@ -56,8 +56,8 @@ namespace MivaVio {
     /// columns or label levels from this wrapper.
     /// </summary>
     [Guid("6CB603A1-8F70-11CE-840F-00AA0042CB33")]
-    [TypeLibType(((short)(2)))]
-    [ClassInterface(((short)(0)))]
+    [TypeLibType(TypeLibTypeFlags.FCanCreate)]
+    [ClassInterface(ClassInterfaceType.None)]
     [ComImport()]
     public class DataGridClass : IVcDataGrid, DataGrid {
         
@@ -176,8 +176,8 @@ namespace MivaVio {
     }
     
     [Guid("2F6DD6A5-95E5-11CE-86B3-444553540000")]
-    [TypeLibType(((short)(2)))]
-    [ClassInterface(((short)(0)))]
+    [TypeLibType(TypeLibTypeFlags.FCanCreate)]
+    [ClassInterface(ClassInterfaceType.None)]
     [ComImport()]
     public class DataPointClass : IVcDataPoint, DataPoint {
         
@@ -191,26 +191,26 @@ namespace MivaVio {
     }
     
     [Guid("C20E5261-B06F-11CE-840F-00AA0042CB33")]
-    [TypeLibType(((short)(2)))]
-    [ClassInterface(((short)(0)))]
+    [TypeLibType(TypeLibTypeFlags.FCanCreate)]
+    [ClassInterface(ClassInterfaceType.None)]
     [ComImport()]
     public class DataPointsClass : IVcDataPoints, DataPoints {
         
         /// <summary>
-        /// TypeLibFunc 64 hides this member from browsers, but it is still the default member at
-        /// DispId 0 and is used for indexed access to a single point.
+        /// TypeLibFuncFlags.FHidden hides this member from browsers, but it is still the default
+        /// member at DispId 0 and is used for indexed access to a single point.
         /// </summary>
         [DispId(0)]
         [System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.PreserveSig | System.Runtime.CompilerServices.MethodImplOptions.InternalCall)]
         [System.Runtime.CompilerServices.SpecialName()]
-        [TypeLibFunc(((short)(64)))]
+        [TypeLibFunc(TypeLibFuncFlags.FHidden)]
         [return: MarshalAs(UnmanagedType.IDispatch)]
         public virtual extern object get__Item(short DataPoint);
     }
     
     [Guid("508D02E3-90FC-11CE-86B3-444553540000")]
-    [TypeLibType(((short)(2)))]
-    [ClassInterface(((short)(0)))]
+    [TypeLibType(TypeLibTypeFlags.FCanCreate)]
+    [ClassInterface(ClassInterfaceType.None)]
     [ComImport()]
     public class DoughnutClass : IVcDoughnut, Doughnut {
         
@@ -229,8 +229,8 @@ namespace MivaVio {
     /// </summary>
     [Guid("2F6DD6A3-95E5-11CE-86B3-444553540000")]
     [DefaultMember("_Text")]
-    [TypeLibType(((short)(2)))]
-    [ClassInterface(((short)(0)))]
+    [TypeLibType(TypeLibTypeFlags.FCanCreate)]
+    [ClassInterface(ClassInterfaceType.None)]
     [ComImport()]
     public class DataPointLabelClass : IVcDataPointLabel, DataPointLabel {
         
@@ -248,8 +248,8 @@ namespace MivaVio {
     
     [Guid("4F053F01-8396-11CE-BECC-00AA0042CB33")]
     [DefaultMember("_Text")]
-    [TypeLibType(((short)(2)))]
-    [ClassInterface(((short)(0)))]
+    [TypeLibType(TypeLibTypeFlags.FCanCreate)]
+    [ClassInterface(ClassInterfaceType.None)]
     [ComImport()]
     public class FootnoteClass : IVcFootnote, Footnote {
         

@@ -5,10 +5,10 @@ namespace MivaVio
     using System.Runtime.InteropServices;
 
     /// <summary>
-    /// InterfaceType 2 makes this a dispatch-only interface, so calls are bound by DispId and the
-    /// member order here does not matter.
+    /// InterfaceIsIDispatch makes this a dispatch-only interface, so calls are bound by DispId and
+    /// the member order here does not matter.
     /// </summary>
-    [ComImport, Guid("5A721581-5AF0-11CE-8384-0020AF2337F2"), TypeLibType((short) 4112), InterfaceType((short) 2)]
+    [ComImport, Guid("5A721581-5AF0-11CE-8384-0020AF2337F2"), TypeLibType(TypeLibTypeFlags.FHidden | TypeLibTypeFlags.FDispatchable), InterfaceType(ComInterfaceType.InterfaceIsIDispatch)]
     public interface _DVtChart
     {
         /// <summary>

@@ -3,13 +3,13 @@ namespace MivaVio {
     
     
     /// <summary>
-    /// Dispatch-only interface (InterfaceType 2): calls go through IDispatch by DispId, so each
+    /// Dispatch-only interface (InterfaceIsIDispatch): calls go through IDispatch by DispId, so each
     /// DispId must match the component and the method order in this file does not matter.
     /// </summary>
     [ComImport()]
     [Guid("5A693220-CFEF-11CE-8410-00AA0042CB33")]
-    [TypeLibType(((short)(4112)))]
-    [InterfaceType(((short)(2)))]
+    [TypeLibType(TypeLibTypeFlags.FHidden | TypeLibTypeFlags.FDispatchable)]
+    [InterfaceType(ComInterfaceType.InterfaceIsIDispatch)]
     public interface IVcAttributes {
         
         /// <summary>
@@ -34,8 +34,8 @@ namespace MivaVio {
     
     [ComImport()]
     [Guid("9BA79C60-7403-11CE-840F-00AA0042CB33")]
-    [TypeLibType(((short)(4112)))]
-    [InterfaceType(((short)(2)))]
+    [TypeLibType(TypeLibTypeFlags.FHidden | TypeLibTypeFlags.FDispatchable)]
+    [InterfaceType(ComInterfaceType.InterfaceIsIDispatch)]
     public interface IVcColor {
         
         /// <summary>
@@ -49,8 +49,8 @@ namespace MivaVio {
     
     [ComImport()]
     [Guid("EBF97E20-731F-11CE-840F-00AA0042CB33")]
-    [TypeLibType(((short)(4112)))]
-    [InterfaceType(((short)(2)))]
+    [TypeLibType(TypeLibTypeFlags.FHidden | TypeLibTypeFlags.FDispatchable)]
+    [InterfaceType(ComInterfaceType.InterfaceIsIDispatch)]
     public interface IVcCoor {
         
         [DispId(3)]
@@ -60,8 +60,8 @@ namespace MivaVio {
     
     [ComImport()]
     [Guid("177BF2A0-7350-11CE-840F-00AA0042CB33")]
-    [TypeLibType(((short)(4112)))]
-    [InterfaceType(((short)(2)))]
+    [TypeLibType(TypeLibTypeFlags.FHidden | TypeLibTypeFlags.FDispatchable)]
+    [InterfaceType(ComInterfaceType.InterfaceIsIDispatch)]
     public interface IVcCoor3 {
         
         [DispId(4)]
@@ -71,8 +71,8 @@ namespace MivaVio {
     
     [ComImport()]
     [Guid("6CB603A0-8F70-11CE-840F-00AA0042CB33")]
-    [TypeLibType(((short)(4112)))]
-    [InterfaceType(((short)(2)))]
+    [TypeLibType(TypeLibTypeFlags.FHidden | TypeLibTypeFlags.FDispatchable)]
+    [InterfaceType(ComInterfaceType.InterfaceIsIDispatch)]
     public interface IVcDataGrid {
         
         [DispId(5)]
@@ -165,8 +165,8 @@ namespace MivaVio {
     
     [ComImport()]
     [Guid("2F6DD6A4-95E5-11CE-86B3-444553540000")]
-    [TypeLibType(((short)(4112)))]
-    [InterfaceType(((short)(2)))]
+    [TypeLibType(TypeLibTypeFlags.FHidden | TypeLibTypeFlags.FDispatchable)]
+    [InterfaceType(ComInterfaceType.InterfaceIsIDispatch)]
     public interface IVcDataPoint {
         
         [DispId(7)]
@@ -180,8 +180,8 @@ namespace MivaVio {
     
     [ComImport()]
     [Guid("2F6DD6A2-95E5-11CE-86B3-444553540000")]
-    [TypeLibType(((short)(4112)))]
-    [InterfaceType(((short)(2)))]
+    [TypeLibType(TypeLibTypeFlags.FHidden | TypeLibTypeFlags.FDispatchable)]
+    [InterfaceType(ComInterfaceType.InterfaceIsIDispatch)]
     public interface IVcDataPointLabel {
         
         [DispId(13)]
@@ -195,22 +195,22 @@ namespace MivaVio {
     
     [ComImport()]
     [Guid("C20E5260-B06F-11CE-840F-00AA0042CB33")]
-    [TypeLibType(((short)(4112)))]
-    [InterfaceType(((short)(2)))]
+    [TypeLibType(TypeLibTypeFlags.FHidden | TypeLibTypeFlags.FDispatchable)]
+    [InterfaceType(ComInterfaceType.InterfaceIsIDispatch)]
     public interface IVcDataPoints {
         
         [DispId(0)]
         [System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.PreserveSig | System.Runtime.CompilerServices.MethodImplOptions.InternalCall)]
         [System.Runtime.CompilerServices.SpecialName()]
-        [TypeLibFunc(((short)(64)))]
+        [TypeLibFunc(TypeLibFuncFlags.FHidden)]
         [return: MarshalAs(UnmanagedType.IDispatch)]
         object get__Item(short DataPoint);
     }
     
     [ComImport()]
     [Guid("508D02E2-90FC-11CE-86B3-444553540000")]
-    [TypeLibType(((short)(4112)))]
-    [InterfaceType(((short)(2)))]
+    [TypeLibType(TypeLibTypeFlags.FHidden | TypeLibTypeFlags.FDispatchable)]
+    [InterfaceType(ComInterfaceType.InterfaceIsIDispatch)]
     public interface IVcDoughnut {
         
         [DispId(3)]
@@ -220,8 +220,8 @@ namespace MivaVio {
     
     [ComImport()]
     [Guid("4F053F00-8396-11CE-BECC-00AA0042CB33")]
-    [TypeLibType(((short)(4112)))]
-    [InterfaceType(((short)(2)))]
+    [TypeLibType(TypeLibTypeFlags.FHidden | TypeLibTypeFlags.FDispatchable)]
+    [InterfaceType(ComInterfaceType.InterfaceIsIDispatch)]
     public interface IVcFootnote {
         
         [DispId(7)]
@@ -231,8 +231,8 @@ namespace MivaVio {
     
     [ComImport()]
     [Guid("CFA0AC00-8B6E-11CE-840F-00AA0042CB33")]
-    [TypeLibType(((short)(4112)))]
-    [InterfaceType(((short)(2)))]
+    [TypeLibType(TypeLibTypeFlags.FHidden | TypeLibTypeFlags.FDispatchable)]
+    [InterfaceType(ComInterfaceType.InterfaceIsIDispatch)]
     public interface IVcPrintInformation {
         
         [DispId(11)]
@@ -242,8 +242,8 @@ namespace MivaVio {
     
     [ComImport()]
     [Guid("0AA0FE20-912A-11CE-86B3-444553540000")]
-    [TypeLibType(((short)(4112)))]
-    [InterfaceType(((short)(2)))]
+    [TypeLibType(TypeLibTypeFlags.FHidden | TypeLibTypeFlags.FDispatchable)]
+    [InterfaceType(ComInterfaceType.InterfaceIsIDispatch)]
     public interface IVcSeries {
         
         [DispId(16)]
@@ -258,8 +258,8 @@ namespace MivaVio {
     
     [ComImport()]
     [Guid("C82141A0-7571-11CE-840F-00AA0042CB33")]
-    [TypeLibType(((short)(4112)))]
-    [InterfaceType(((short)(2)))]
+    [TypeLibType(TypeLibTypeFlags.FHidden | TypeLibTypeFlags.FDispatchable)]
+    [InterfaceType(ComInterfaceType.InterfaceIsIDispatch)]
     public interface IVcTitle {
         
         [DispId(7)]
@@ -269,8 +269,8 @@ namespace MivaVio {
     
     [ComImport()]
     [Guid("21645F62-90F0-11CE-86B3-444553540000")]
-    [TypeLibType(((short)(4112)))]
-    [InterfaceType(((short)(2)))]
+    [TypeLibType(TypeLibTypeFlags.FHidden | TypeLibTypeFlags.FDispatchable)]
+    [InterfaceType(ComInterfaceType.InterfaceIsIDispatch)]
     public interface IVcView3d {
         
         [DispId(4)]
@@ -280,8 +280,8 @@ namespace MivaVio {
     
     [ComImport()]
     [Guid("508D02E6-90FC-11CE-86B3-444553540000")]
-    [TypeLibType(((short)(4112)))]
-    [InterfaceType(((short)(2)))]
+    [TypeLibType(TypeLibTypeFlags.FHidden | TypeLibTypeFlags.FDispatchable)]
+    [InterfaceType(ComInterfaceType.InterfaceIsIDispatch)]
     public interface IVcWeighting {
         
         [DispId(3)]
