@@ -72,37 +72,37 @@ namespace MivaVio
 
 		//implementation
 
-		public void ChartSelected(ref short a, ref short b)
+		public void ChartSelected(ref short mouseFlags, ref short cancel)
 		{
 			// The field is checked before the call because invoking a null delegate throws
 			// NullReferenceException. An exception thrown by a handler leaves this method and
 			// reaches the caller, which COM interop sees as a failed HRESULT.
 			if (m_ChartSelectedDelegate != null)
-				m_ChartSelectedDelegate (ref a, ref b);
+				m_ChartSelectedDelegate (ref mouseFlags, ref cancel);
 		}
 
-		public void TitleSelected(ref short a, ref short b)
+		public void TitleSelected(ref short mouseFlags, ref short cancel)
 		{
 			if (m_TitleSelectedDelegate != null)
-				m_TitleSelectedDelegate (ref a, ref b);
+				m_TitleSelectedDelegate (ref mouseFlags, ref cancel);
 		}
 
-		public void FootnoteSelected(ref short a, ref short b)
+		public void FootnoteSelected(ref short mouseFlags, ref short cancel)
 		{
 			if (m_FootnoteSelectedDelegate != null)
-				m_FootnoteSelectedDelegate (ref a, ref b);
+				m_FootnoteSelectedDelegate (ref mouseFlags, ref cancel);
 		}
 
-		public void LegendSelected(ref short a, ref short b)
+		public void LegendSelected(ref short mouseFlags, ref short cancel)
 		{
 			if (m_LegendSelectedDelegate != null)
-				m_LegendSelectedDelegate (ref a, ref b);
+				m_LegendSelectedDelegate (ref mouseFlags, ref cancel);
 		}
 
-		public void PlotSelected(ref short a, ref short b)
+		public void PlotSelected(ref short mouseFlags, ref short cancel)
 		{
 			if (m_PlotSelectedDelegate != null)
-				m_PlotSelectedDelegate (ref a, ref b);
+				m_PlotSelectedDelegate (ref mouseFlags, ref cancel);
 		}
 
 		/// <summary>
@@ -110,122 +110,122 @@ namespace MivaVio
 		/// this method. With several combined handlers, each later handler sees the values left by
 		/// the earlier ones.
 		/// </summary>
-		public void AxisSelected(ref short a, ref short b, ref short c, ref short d)
+		public void AxisSelected(ref short axisId, ref short axisIndex, ref short mouseFlags, ref short cancel)
 		{
 			if (m_AxisSelectedDelegate != null)
-				m_AxisSelectedDelegate (ref a, ref b, ref c, ref d);
+				m_AxisSelectedDelegate (ref axisId, ref axisIndex, ref mouseFlags, ref cancel);
 		}
 
 		/// <summary>
 		/// Carries six indices. Their order must match the delegate signature exactly, because
 		/// swapping two shorts still compiles but delivers wrong values.
 		/// </summary>
-		public void AxisLabelSelected(ref short a, ref short b, ref short c, ref short d, ref short e, ref short f)
+		public void AxisLabelSelected(ref short axisId, ref short axisIndex, ref short labelSetIndex, ref short labelIndex, ref short mouseFlags, ref short cancel)
 		{
 			if (m_AxisLabelSelectedDelegate != null)
-				m_AxisLabelSelectedDelegate (ref a, ref b, ref c, ref d, ref e, ref f);
+				m_AxisLabelSelectedDelegate (ref axisId, ref axisIndex, ref labelSetIndex, ref labelIndex, ref mouseFlags, ref cancel);
 		}
 
-		public void AxisTitleSelected(ref short a, ref short b, ref short c, ref short d)
+		public void AxisTitleSelected(ref short axisId, ref short axisIndex, ref short mouseFlags, ref short cancel)
 		{
 			if (m_AxisTitleSelectedDelegate != null)
-				m_AxisTitleSelectedDelegate (ref a, ref b, ref c, ref d);
+				m_AxisTitleSelectedDelegate (ref axisId, ref axisIndex, ref mouseFlags, ref cancel);
 		}
 
-		public void PointSelected(ref short a, ref short b, ref short c, ref short d)
+		public void PointSelected(ref short series, ref short dataPoint, ref short mouseFlags, ref short cancel)
 		{
 			if (m_PointSelectedDelegate != null)
-				m_PointSelectedDelegate (ref a, ref b, ref c, ref d);
+				m_PointSelectedDelegate (ref series, ref dataPoint, ref mouseFlags, ref cancel);
 		}
 
-		public void PointLabelSelected(ref short a, ref short b, ref short c, ref short d)
+		public void PointLabelSelected(ref short series, ref short dataPoint, ref short mouseFlags, ref short cancel)
 		{
 			if (m_PointLabelSelectedDelegate != null)
-				m_PointLabelSelectedDelegate (ref a, ref b, ref c, ref d);
+				m_PointLabelSelectedDelegate (ref series, ref dataPoint, ref mouseFlags, ref cancel);
 		}
 
-		public void SeriesSelected(ref short a, ref short b, ref short c)
+		public void SeriesSelected(ref short series, ref short mouseFlags, ref short cancel)
 		{
 			if (m_SeriesSelectedDelegate != null)
-				m_SeriesSelectedDelegate (ref a, ref b, ref c);
+				m_SeriesSelectedDelegate (ref series, ref mouseFlags, ref cancel);
 		}
 
-		public void SeriesLabelSelected(ref short a, ref short b, ref short c)
+		public void SeriesLabelSelected(ref short series, ref short mouseFlags, ref short cancel)
 		{
 			if (m_SeriesLabelSelectedDelegate != null)
-				m_SeriesLabelSelectedDelegate (ref a, ref b, ref c);
+				m_SeriesLabelSelectedDelegate (ref series, ref mouseFlags, ref cancel);
 		}
 
-		public void ChartActivated(ref short a, ref short b)
+		public void ChartActivated(ref short mouseFlags, ref short cancel)
 		{
 			if (m_ChartActivatedDelegate != null)
-				m_ChartActivatedDelegate (ref a, ref b);
+				m_ChartActivatedDelegate (ref mouseFlags, ref cancel);
 		}
 
-		public void TitleActivated(ref short a, ref short b)
+		public void TitleActivated(ref short mouseFlags, ref short cancel)
 		{
 			if (m_TitleActivatedDelegate != null)
-				m_TitleActivatedDelegate (ref a, ref b);
+				m_TitleActivatedDelegate (ref mouseFlags, ref cancel);
 		}
 
-		public void FootnoteActivated(ref short a, ref short b)
+		public void FootnoteActivated(ref short mouseFlags, ref short cancel)
 		{
 			if (m_FootnoteActivatedDelegate != null)
-				m_FootnoteActivatedDelegate (ref a, ref b);
+				m_FootnoteActivatedDelegate (ref mouseFlags, ref cancel);
 		}
 
-		public void LegendActivated(ref short a, ref short b)
+		public void LegendActivated(ref short mouseFlags, ref short cancel)
 		{
 			if (m_LegendActivatedDelegate != null)
-				m_LegendActivatedDelegate (ref a, ref b);
+				m_LegendActivatedDelegate (ref mouseFlags, ref cancel);
 		}
 
-		public void PlotActivated(ref short a, ref short b)
+		public void PlotActivated(ref short mouseFlags, ref short cancel)
 		{
 			if (m_PlotActivatedDelegate != null)
-				m_PlotActivatedDelegate (ref a, ref b);
+				m_PlotActivatedDelegate (ref mouseFlags, ref cancel);
 		}
 
-		public void AxisActivated(ref short a, ref short b, ref short c, ref short d)
+		public void AxisActivated(ref short axisId, ref short axisIndex, ref short mouseFlags, ref short cancel)
 		{
 			if (m_AxisActivatedDelegate != null)
-				m_AxisActivatedDelegate (ref a, ref b, ref c, ref d);
+				m_AxisActivatedDelegate (ref axisId, ref axisIndex, ref mouseFlags, ref cancel);
 		}
 
-		public void AxisLabelActivated(ref short a, ref short b, ref short c, ref short d, ref short e, ref short f)
+		public void AxisLabelActivated(ref short axisId, ref short axisIndex, ref short labelSetIndex, ref short labelIndex, ref short mouseFlags, ref short cancel)
 		{
 			if (m_AxisLabelActivatedDelegate != null)
-				m_AxisLabelActivatedDelegate (ref a, ref b, ref c, ref d, ref e, ref f);
+				m_AxisLabelActivatedDelegate (ref axisId, ref axisIndex, ref labelSetIndex, ref labelIndex, ref mouseFlags, ref cancel);
 		}
 
-		public void AxisTitleActivated(ref short a, ref short b, ref short c, ref short d)
+		public void AxisTitleActivated(ref short axisId, ref short axisIndex, ref short mouseFlags, ref short cancel)
 		{
 			if (m_AxisTitleActivatedDelegate != null)
-				m_AxisTitleActivatedDelegate (ref a, ref b, ref c, ref d);
+				m_AxisTitleActivatedDelegate (ref axisId, ref axisIndex, ref mouseFlags, ref cancel);
 		}
 
-		public void PointActivated(ref short a, ref short b, ref short c, ref short d)
+		public void PointActivated(ref short series, ref short dataPoint, ref short mouseFlags, ref short cancel)
 		{
 			if (m_PointActivatedDelegate != null)
-				m_PointActivatedDelegate (ref a, ref b, ref c, ref d);
+				m_PointActivatedDelegate (ref series, ref dataPoint, ref mouseFlags, ref cancel);
 		}
 
-		public void PointLabelActivated(ref short a, ref short b, ref short c, ref short d)
+		public void PointLabelActivated(ref short series, ref short dataPoint, ref short mouseFlags, ref short cancel)
 		{
 			if (m_PointLabelActivatedDelegate != null)
-				m_PointLabelActivatedDelegate (ref a, ref b, ref c, ref d);
+				m_PointLabelActivatedDelegate (ref series, ref dataPoint, ref mouseFlags, ref cancel);
 		}
 
-		public void SeriesActivated(ref short a, ref short b, ref short c)
+		public void SeriesActivated(ref short series, ref short mouseFlags, ref short cancel)
 		{
 			if (m_SeriesActivatedDelegate != null)
-				m_SeriesActivatedDelegate (ref a, ref b, ref c);
+				m_SeriesActivatedDelegate (ref series, ref mouseFlags, ref cancel);
 		}
 
-		public void SeriesLabelActivated(ref short a, ref short b, ref short c)
+		public void SeriesLabelActivated(ref short series, ref short mouseFlags, ref short cancel)
 		{
 			if (m_SeriesLabelActivatedDelegate != null)
-				m_SeriesLabelActivatedDelegate (ref a, ref b, ref c);
+				m_SeriesLabelActivatedDelegate (ref series, ref mouseFlags, ref cancel);
 		}
 
 		/// <summary>
@@ -244,29 +244,29 @@ namespace MivaVio
 		}
 
 		/// <summary>
-		/// Only the first argument is by reference. A handler can change a but not b, since writes
-		/// to b stay local to the call.
+		/// Only the first argument is by reference. A handler can change keyCode but not shift, since
+		/// writes to shift stay local to the call.
 		/// </summary>
-		public void KeyDown(ref short a, short b)
+		public void KeyDown(ref short keyCode, short shift)
 		{
 			if (m_KeyDownDelegate != null)
-				m_KeyDownDelegate (ref a, b);
+				m_KeyDownDelegate (ref keyCode, shift);
 		}
 
 		/// <summary>
 		/// The single argument is by reference, so a handler may overwrite it before control
 		/// returns to the caller.
 		/// </summary>
-		public void KeyPress(ref short a)
+		public void KeyPress(ref short keyAscii)
 		{
 			if (m_KeyPressDelegate != null)
-				m_KeyPressDelegate (ref a);
+				m_KeyPressDelegate (ref keyAscii);
 		}
 
-		public void KeyUp(ref short a, short b)
+		public void KeyUp(ref short keyCode, short shift)
 		{
 			if (m_KeyUpDelegate != null)
-				m_KeyUpDelegate (ref a, b);
+				m_KeyUpDelegate (ref keyCode, shift);
 		}
 
 		/// <summary>
@@ -274,26 +274,26 @@ namespace MivaVio
 		/// caller. The first two are short and the last two are int, and the delegate must keep
 		/// that split.
 		/// </summary>
-		public void MouseDown(short a, short b, int c, int d)
+		public void MouseDown(short button, short shift, int x, int y)
 		{
 			if (m_MouseDownDelegate != null)
-				m_MouseDownDelegate (a, b, c, d);
+				m_MouseDownDelegate (button, shift, x, y);
 		}
 
 		/// <summary>
 		/// Follows the same by-value, short-short-int-int pattern as MouseDown. It can fire many
 		/// times in a row, so its handler runs on every call.
 		/// </summary>
-		public void MouseMove(short a, short b, int c, int d)
+		public void MouseMove(short button, short shift, int x, int y)
 		{
 			if (m_MouseMoveDelegate != null)
-				m_MouseMoveDelegate (a, b, c, d);
+				m_MouseMoveDelegate (button, shift, x, y);
 		}
 
-		public void MouseUp(short a, short b, int c, int d)
+		public void MouseUp(short button, short shift, int x, int y)
 		{
 			if (m_MouseUpDelegate != null)
-				m_MouseUpDelegate (a, b, c, d);
+				m_MouseUpDelegate (button, shift, x, y);
 		}
 
 		/// <summary>
@@ -305,93 +305,93 @@ namespace MivaVio
 				m_ApplyChangesDelegate ();
 		}
 
-		public void AxisUpdated(ref short a, ref short b, ref short c)
+		public void AxisUpdated(ref short axisId, ref short axisIndex, ref short updateFlags)
 		{
 			if (m_AxisUpdatedDelegate != null)
-				m_AxisUpdatedDelegate (ref a, ref b, ref c);
+				m_AxisUpdatedDelegate (ref axisId, ref axisIndex, ref updateFlags);
 		}
 
 		/// <summary>
 		/// Takes five by-reference indices, one fewer than AxisLabelSelected and
 		/// AxisLabelActivated. The delegate type has to match this count.
 		/// </summary>
-		public void AxisLabelUpdated(ref short a, ref short b, ref short c, ref short d, ref short e)
+		public void AxisLabelUpdated(ref short axisId, ref short axisIndex, ref short labelSetIndex, ref short labelIndex, ref short updateFlags)
 		{
 			if (m_AxisLabelUpdatedDelegate != null)
-				m_AxisLabelUpdatedDelegate (ref a, ref b, ref c, ref d, ref e);
+				m_AxisLabelUpdatedDelegate (ref axisId, ref axisIndex, ref labelSetIndex, ref labelIndex, ref updateFlags);
 		}
 
-		public void AxisTitleUpdated(ref short a, ref short b, ref short c)
+		public void AxisTitleUpdated(ref short axisId, ref short axisIndex, ref short updateFlags)
 		{
 			if (m_AxisTitleUpdatedDelegate != null)
-				m_AxisTitleUpdatedDelegate (ref a, ref b, ref c);
+				m_AxisTitleUpdatedDelegate (ref axisId, ref axisIndex, ref updateFlags);
 		}
 
 		/// <summary>
 		/// The single argument is by reference, the same as the other one-argument Updated events.
 		/// </summary>
-		public void ChartUpdated(ref short a)
+		public void ChartUpdated(ref short updateFlags)
 		{
 			if (m_ChartUpdatedDelegate != null)
-				m_ChartUpdatedDelegate (ref a);
+				m_ChartUpdatedDelegate (ref updateFlags);
 		}
 
-		public void FootnoteUpdated(ref short a)
+		public void FootnoteUpdated(ref short updateFlags)
 		{
 			if (m_FootnoteUpdatedDelegate != null)
-				m_FootnoteUpdatedDelegate (ref a);
+				m_FootnoteUpdatedDelegate (ref updateFlags);
 		}
 
-		public void LegendUpdated(ref short a)
+		public void LegendUpdated(ref short updateFlags)
 		{
 			if (m_LegendUpdatedDelegate != null)
-				m_LegendUpdatedDelegate (ref a);
+				m_LegendUpdatedDelegate (ref updateFlags);
 		}
 
-		public void PlotUpdated(ref short a)
+		public void PlotUpdated(ref short updateFlags)
 		{
 			if (m_PlotUpdatedDelegate != null)
-				m_PlotUpdatedDelegate (ref a);
+				m_PlotUpdatedDelegate (ref updateFlags);
 		}
 
-		public void PointUpdated(ref short a, ref short b, ref short c)
+		public void PointUpdated(ref short series, ref short dataPoint, ref short updateFlags)
 		{
 			if (m_PointUpdatedDelegate != null)
-				m_PointUpdatedDelegate (ref a, ref b, ref c);
+				m_PointUpdatedDelegate (ref series, ref dataPoint, ref updateFlags);
 		}
 
-		public void PointLabelUpdated(ref short a, ref short b, ref short c)
+		public void PointLabelUpdated(ref short series, ref short dataPoint, ref short updateFlags)
 		{
 			if (m_PointLabelUpdatedDelegate != null)
-				m_PointLabelUpdatedDelegate (ref a, ref b, ref c);
+				m_PointLabelUpdatedDelegate (ref series, ref dataPoint, ref updateFlags);
 		}
 
-		public void SeriesUpdated(ref short a, ref short b)
+		public void SeriesUpdated(ref short series, ref short updateFlags)
 		{
 			if (m_SeriesUpdatedDelegate != null)
-				m_SeriesUpdatedDelegate (ref a, ref b);
+				m_SeriesUpdatedDelegate (ref series, ref updateFlags);
 		}
 
-		public void SeriesLabelUpdated(ref short a, ref short b)
+		public void SeriesLabelUpdated(ref short series, ref short updateFlags)
 		{
 			if (m_SeriesLabelUpdatedDelegate != null)
-				m_SeriesLabelUpdatedDelegate (ref a, ref b);
+				m_SeriesLabelUpdatedDelegate (ref series, ref updateFlags);
 		}
 
-		public void TitleUpdated(ref short a)
+		public void TitleUpdated(ref short updateFlags)
 		{
 			if (m_TitleUpdatedDelegate != null)
-				m_TitleUpdatedDelegate (ref a);
+				m_TitleUpdatedDelegate (ref updateFlags);
 		}
 
 		/// <summary>
 		/// Takes six by-reference arguments. Any change a handler makes is seen by the caller once
 		/// the call returns.
 		/// </summary>
-		public void DataUpdated(ref short a, ref short b, ref short c, ref short d, ref short e, ref short f)
+		public void DataUpdated(ref short row, ref short column, ref short labelRow, ref short labelColumn, ref short labelSetIndex, ref short updateFlags)
 		{
 			if (m_DataUpdatedDelegate != null)
-				m_DataUpdatedDelegate (ref a, ref b, ref c, ref d, ref e, ref f);
+				m_DataUpdatedDelegate (ref row, ref column, ref labelRow, ref labelColumn, ref labelSetIndex, ref updateFlags);
 		}
 
 		/// <summary>
