@@ -14,7 +14,7 @@ namespace MivaVio
         /// <summary>
         /// Copy count is passed as a short, so values above 32767 cannot be expressed here.
         /// </summary>
-        [MethodImpl(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime), DispId(0xb)]
+        [MethodImpl(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime), DispId(11)]
         public virtual extern void PrintCopies(short NumberCopies);
     }
 }

@@ -13,7 +13,7 @@ namespace MivaVio
         VtChStatsMaximum = 2,
         VtChStatsMean = 4,
         VtChStatsMinimum = 1,
-        VtChStatsRegression = 0x10,
+        VtChStatsRegression = 16,
         VtChStatsStddev = 8
     }
 }

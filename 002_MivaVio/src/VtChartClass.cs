@@ -11,10 +11,10 @@ namespace MivaVio
     [ComImport, Guid("5A721580-5AF0-11CE-8384-0020AF2337F2"), TypeLibType((short) 38), ComSourceInterfaces("MivaVio._DVtChartEvents\0\0"), ClassInterface(ClassInterfaceType.None)]
     public class VtChartClass : _DVtChart, VtChart, _DVtChartEvents_Event
     {
-        [MethodImpl(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime), DispId(0x3f)]
+        [MethodImpl(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime), DispId(63)]
         public virtual extern void ActivateFormatMenu(int X, int Y);
 
-        [MethodImpl(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime), DispId(0x33)]
+        [MethodImpl(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime), DispId(51)]
         public virtual extern void ActivateSelectionDialog();
 
         /// <summary>
@@ -28,69 +28,69 @@ namespace MivaVio
         /// The cell range bounds are shorts, so rows and columns past 32767 cannot be addressed;
         /// the array is marshalled as a VARIANT.
         /// </summary>
-        [MethodImpl(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime), DispId(0x41)]
+        [MethodImpl(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime), DispId(65)]
         public virtual extern void CopyDataFromArray(short Top, short Left, short Bottom, short Right, [MarshalAs(UnmanagedType.Struct)] object Array);
 
         /// <summary>
         /// Same range and VARIANT rules as the copy-in method; the object passed is the
         /// destination.
         /// </summary>
-        [DispId(0x42), MethodImpl(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime)]
+        [DispId(66), MethodImpl(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime)]
         public virtual extern void CopyDataToArray(short Top, short Left, short Bottom, short Right, [MarshalAs(UnmanagedType.Struct)] object Array);
 
         /// <summary>
         /// The DC is passed as a 32-bit int handle, so it must fit in 32 bits.
         /// </summary>
-        [DispId(0x43), MethodImpl(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime)]
+        [DispId(67), MethodImpl(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime)]
         public virtual extern void Draw([ComAliasName("StdType.OLE_HANDLE")] int hDC, short hDCType, int Top, int Left, int Bottom, int Right, bool Layout, bool Stretch);
 
-        [MethodImpl(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime), DispId(0x45)]
+        [MethodImpl(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime), DispId(69)]
         public virtual extern void EditChartData();
 
-        [DispId(0x32), MethodImpl(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime)]
+        [DispId(50), MethodImpl(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime)]
         public virtual extern void EditCopy();
 
-        [DispId(0x31), MethodImpl(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime)]
+        [DispId(49), MethodImpl(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime)]
         public virtual extern void EditPaste();
 
         /// <summary>
         /// Both values come back through ref parameters, so the caller supplies the variables.
         /// </summary>
-        [DispId(0x3a), MethodImpl(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime)]
+        [DispId(58), MethodImpl(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime)]
         public virtual extern void GetDLLVersion(ref short major, ref short minor);
 
         /// <summary>
         /// Handle, width and height are outputs through ref parameters; the handle is a 32-bit int.
         /// </summary>
-        [MethodImpl(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime), DispId(0x40)]
+        [MethodImpl(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime), DispId(64)]
         public virtual extern void GetMetafile(short options, [ComAliasName("StdType.OLE_HANDLE")] ref int Handle, ref int Width, ref int Height);
 
         /// <summary>
         /// Five outputs: the part code and up to four indices that identify it.
         /// </summary>
-        [DispId(0x39), MethodImpl(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime)]
+        [DispId(57), MethodImpl(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime)]
         public virtual extern void GetSelectedPart(ref short part, ref short index1, ref short index2, ref short index3, ref short index4);
 
-        [DispId(0x34), MethodImpl(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime)]
+        [DispId(52), MethodImpl(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime)]
         public virtual extern void Layout();
 
         /// <summary>
         /// Pixel coordinates come back as shorts, so positions past 32767 cannot be represented.
         /// </summary>
-        [DispId(0x49), MethodImpl(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime)]
+        [DispId(73), MethodImpl(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime)]
         public virtual extern void PointToPixel(double xPoint, double yPoint, double zPoint, ref short xPixel, ref short yPixel);
 
-        [MethodImpl(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime), DispId(0x37)]
+        [MethodImpl(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime), DispId(55)]
         public virtual extern void PrintChart();
 
-        [DispId(0x36), MethodImpl(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime)]
+        [DispId(54), MethodImpl(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime)]
         public virtual extern void PrintSetupDialog();
 
         /// <summary>
         /// The blob handle is a 32-bit int, and the reserved byte count must match the count used
         /// when writing.
         /// </summary>
-        [DispId(0x47), MethodImpl(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime)]
+        [DispId(71), MethodImpl(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime)]
         public virtual extern void ReadFromBlob([ComAliasName("StdType.OLE_HANDLE")] int hBlob, short nReservedBytes);
 
         /// <summary>
@@ -106,33 +106,33 @@ namespace MivaVio
         /// Takes the same five values that GetSelectedPart returns, so a selection can be read and
         /// then set again.
         /// </summary>
-        [MethodImpl(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime), DispId(0x38)]
+        [MethodImpl(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime), DispId(56)]
         public virtual extern void SelectPart(short part, short index1, short index2, short index3, short index4);
 
-        [MethodImpl(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime), DispId(0x35)]
+        [MethodImpl(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime), DispId(53)]
         public virtual extern void ToDefaults();
 
         /// <summary>
         /// Input is in twips, not pixels; the outputs are a part code and four indices, the same
         /// shape as GetSelectedPart.
         /// </summary>
-        [MethodImpl(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime), DispId(0x3b)]
+        [MethodImpl(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime), DispId(59)]
         public virtual extern void TwipsToChartPart(int xVal, int yVal, ref short part, ref short index1, ref short index2, ref short index3, ref short index4);
 
-        [DispId(0x44), MethodImpl(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime)]
+        [DispId(68), MethodImpl(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime)]
         public virtual extern void UseWizard();
 
-        [MethodImpl(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime), DispId(0x3d)]
+        [MethodImpl(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime), DispId(61)]
         public virtual extern void WritePictureToFile([MarshalAs(UnmanagedType.BStr)] string FileName, short pictureType, short options);
 
         /// <summary>
         /// The blob handle comes back through a ref parameter; pass the same reserved byte count to
         /// ReadFromBlob.
         /// </summary>
-        [DispId(0x48), MethodImpl(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime)]
+        [DispId(72), MethodImpl(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime)]
         public virtual extern void WriteToBlob([ComAliasName("StdType.OLE_HANDLE")] ref int phBlob, short nReservedBytes);
 
-        [DispId(0x3e), MethodImpl(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime)]
+        [DispId(62), MethodImpl(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime)]
         public virtual extern void WriteToFile([MarshalAs(UnmanagedType.BStr)] string FileName);
     }
 }
