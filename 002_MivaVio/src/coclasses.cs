@@ -138,7 +138,7 @@ namespace MivaVio {
         [DispId(24)]
         [System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.PreserveSig | System.Runtime.CompilerServices.MethodImplOptions.InternalCall)]
         [System.Runtime.CompilerServices.SpecialName()]
-        public virtual extern void set_RowLabel(short Row, short LabelIndex, [MarshalAs(UnmanagedType.BStr)] string p2);
+        public virtual extern void set_RowLabel(short Row, short LabelIndex, [MarshalAs(UnmanagedType.BStr)] string RowLabel);
         
         [DispId(16)]
         [System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.PreserveSig | System.Runtime.CompilerServices.MethodImplOptions.InternalCall)]

@@ -140,7 +140,7 @@ namespace MivaVio {
         [DispId(24)]
         [System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.PreserveSig | System.Runtime.CompilerServices.MethodImplOptions.InternalCall)]
         [System.Runtime.CompilerServices.SpecialName()]
-        void set_RowLabel(short Row, short LabelIndex, [MarshalAs(UnmanagedType.BStr)] string p2);
+        void set_RowLabel(short Row, short LabelIndex, [MarshalAs(UnmanagedType.BStr)] string RowLabel);
         
         [DispId(16)]
         [System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.PreserveSig | System.Runtime.CompilerServices.MethodImplOptions.InternalCall)]
