@@ -800,16 +800,12 @@ namespace AxMivaVio
         /// </summary>
         public virtual void Click()
         {
-            System.EventArgs e = new System.EventArgs();
-            
-            parent.RaiseOnClickEvent(parent, e);
+            parent.RaiseOnClickEvent(parent, new System.EventArgs());
         }
         
         public virtual void DblClick()
         {
-            System.EventArgs e = new System.EventArgs();
-            
-            parent.RaiseOnDblClick(parent, e);
+            parent.RaiseOnDblClick(parent, new System.EventArgs());
         }
         
         /// <summary>
@@ -854,23 +850,17 @@ namespace AxMivaVio
         /// </summary>
         public virtual void MouseDown(short button, short shift, int x, int y)
         {
-            _DVtChartEvents_MouseDownEvent e = new _DVtChartEvents_MouseDownEvent(button,shift,x,y);
-            
-            parent.RaiseOnMouseDownEvent(parent, e);
+            parent.RaiseOnMouseDownEvent(parent, new _DVtChartEvents_MouseDownEvent(button,shift,x,y));
         }
         
         public virtual void MouseMove(short button, short shift, int x, int y)
         {
-            _DVtChartEvents_MouseMoveEvent e = new _DVtChartEvents_MouseMoveEvent(button,shift,x,y);
-            
-            parent.RaiseOnMouseMoveEvent(parent, e);
+            parent.RaiseOnMouseMoveEvent(parent, new _DVtChartEvents_MouseMoveEvent(button,shift,x,y));
         }
         
         public virtual void MouseUp(short button, short shift, int x, int y)
         {
-            _DVtChartEvents_MouseUpEvent e = new _DVtChartEvents_MouseUpEvent(button,shift,x,y);
-            
-            parent.RaiseOnMouseUpEvent(parent, e);
+            parent.RaiseOnMouseUpEvent(parent, new _DVtChartEvents_MouseUpEvent(button,shift,x,y));
         }
         
         /// <summary>
@@ -878,9 +868,7 @@ namespace AxMivaVio
         /// </summary>
         public virtual void ApplyChanges()
         {
-            System.EventArgs e = new System.EventArgs();
-            
-            parent.RaiseOnApplyChanges(parent, e);
+            parent.RaiseOnApplyChanges(parent, new System.EventArgs());
         }
         
         /// <summary>
@@ -1032,9 +1020,7 @@ namespace AxMivaVio
         /// </summary>
         public virtual void DonePainting()
         {
-            System.EventArgs e = new System.EventArgs();
-            
-            parent.RaiseOnDonePainting(parent, e);
+            parent.RaiseOnDonePainting(parent, new System.EventArgs());
         }
     }
 }
