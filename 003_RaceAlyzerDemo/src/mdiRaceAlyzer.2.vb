@@ -33,17 +33,14 @@ Partial Public Class mdiRaceAlyzer
         Dim frmFReferencedGapGraph As frmFReferencedGapGraph
         Dim frm2FIntervalGraph As frm2FIntervalgraph
         Dim frmCalibrate As frmCalibrate
-        Dim Fam() As Integer
         If FName = "" Or Dir(FName) = "" Then Exit Sub
         'closing all
         For I = 1 To Me.MdiChildren.Length
             Me.MdiChildren(0).Close()
         Next
-        ' FileClose takes an array of file numbers. Closing #1 first means FileOpen(1, ...) does
-        ' not fail on a handle left open by an earlier load or save.
-        ReDim Fam(0)
-        Fam(0) = 1
-        FileClose(Fam)
+        ' Closing #1 first means FileOpen(1, ...) does not fail on a handle left open by an earlier
+        ' load or save.
+        FileClose(1)
         FileOpen(1, FName, OpenMode.Input)
         'readfile
         ErrorLd = ""
@@ -51,9 +48,7 @@ Partial Public Class mdiRaceAlyzer
         ' Only files whose first line is exactly this header are read. Anything else is closed and
         ' ignored, and the windows already closed stay closed.
         If Trim(ErrorLd) <> "[mdiChildren settings]" Then
-            ReDim Fam(0)
-            Fam(0) = 1
-            FileClose(Fam)
+            FileClose(1)
             Exit Sub
         End If
         I = 1
@@ -179,16 +174,12 @@ Partial Public Class mdiRaceAlyzer
             MdiChildren(I - 1).Width = CInt(Trim(Mid(ErrorLd, DDummy + 1, dummy - DDummy - 1)))
             I += 1
         Loop Until I > 20
-        ReDim Fam(0)
-        Fam(0) = 1
-        FileClose(Fam)
+        FileClose(1)
         Exit Sub
 ' Any error, including a bad number in CInt, lands here. Windows opened so far stay open and file
 ' #1 is closed.
 Jump:
-        ReDim Fam(0)
-        Fam(0) = 1
-        FileClose(Fam)
+        FileClose(1)
     End Sub
 
     Private Sub SaveAsToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SaveAsToolStripMenuItem.Click
@@ -199,12 +190,9 @@ Jump:
         FolderDlg.Filter = ("View Setting files (*.set)|*.set|all files (*.*)|*.*")
         FolderDlg.FileName = "ViewSettings"
         Dim path As String
-        Dim Fam() As Integer
         If FolderDlg.ShowDialog(Me) = DialogResult.OK Then
             path = FolderDlg.FileName
-            ReDim Fam(0)
-            Fam(0) = 1
-            FileClose(Fam)
+            FileClose(1)
             ' Output mode replaces an existing file with the same name.
             FileOpen(1, path, OpenMode.Output)
             PrintLine(1, "[mdiChildren settings]")
@@ -214,15 +202,11 @@ Jump:
                 ' line.
                 PrintLine(1, MdiChildren(I - 1).Name & ": " & MdiChildren(I - 1).Top & " !" & MdiChildren(I - 1).Left & " §" & MdiChildren(I - 1).Height & " $" & MdiChildren(I - 1).Width & ";")
             Next
-            ReDim Fam(0)
-            Fam(0) = 1
-            FileClose(Fam)
+            FileClose(1)
         End If
         Exit Sub
 Jump:
-        ReDim Fam(0)
-        Fam(0) = 1
-        FileClose(Fam)
+        FileClose(1)
     End Sub
 
     Private Sub ExitToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ExitToolStripMenuItem.Click
