@@ -156,10 +156,10 @@ Partial Public Class mdiRaceAlyzer
 
         If MdiChildren.Length = 0 Or SearchDone = False Then
 
-            Dim NewMDIchildWinsow6 As New frmLapTimeGraph
-            NewMDIchildWinsow6.MdiParent = Me
-            NewMDIchildWinsow6.Text = "Lap Time Graph"
-            NewMDIchildWinsow6.Name = "Lap Time Graph"
+            Dim NewMDIchildWindow As New frmLapTimeGraph
+            NewMDIchildWindow.MdiParent = Me
+            NewMDIchildWindow.Text = "Lap Time Graph"
+            NewMDIchildWindow.Name = "Lap Time Graph"
 
             SearchIndex = MdiChildren.Length - 1
 
@@ -179,78 +179,63 @@ Partial Public Class mdiRaceAlyzer
 
     Private Sub UpdateToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles UpdateToolStripMenuItem.Click
         Dim l_count As Int32
-        Dim Temp As Int32
 
         For l_count = 1 To MdiChildren.Length
 
             If MdiChildren(l_count - 1).Name = "Lap Time Graph" Then
-                Temp = l_count - 1
-                CType(MdiChildren(Temp), frmLapTimeGraph).WindowUpdate.PerformClick()
+                CType(MdiChildren(l_count - 1), frmLapTimeGraph).WindowUpdate.PerformClick()
             End If
 
             If MdiChildren(l_count - 1).Name = "Gap Graph" Then
-                Temp = l_count - 1
-                CType(MdiChildren(Temp), frmGapGraph).WindowUpdate.PerformClick()
+                CType(MdiChildren(l_count - 1), frmGapGraph).WindowUpdate.PerformClick()
             End If
 
             If MdiChildren(l_count - 1).Name = "Future Lap Time Graph" Then
-                Temp = l_count - 1
-                CType(MdiChildren(Temp), frmFLapTimeGraph).WindowUpdate.PerformClick()
+                CType(MdiChildren(l_count - 1), frmFLapTimeGraph).WindowUpdate.PerformClick()
             End If
 
             If MdiChildren(l_count - 1).Name = "Pitstops" Then
-                Temp = l_count - 1
-                CType(MdiChildren(Temp), frmPitstops).WindowUpdate.PerformClick()
+                CType(MdiChildren(l_count - 1), frmPitstops).WindowUpdate.PerformClick()
             End If
 
             If MdiChildren(l_count - 1).Name = "Calibrate" Then
-                Temp = l_count - 1
-                CType(MdiChildren(Temp), frmCalibrate).WindowUpdate.PerformClick()
+                CType(MdiChildren(l_count - 1), frmCalibrate).WindowUpdate.PerformClick()
             End If
 
             If MdiChildren(l_count - 1).Name = "Future Gap Graph" Then
-                Temp = l_count - 1
-                CType(MdiChildren(Temp), frmFGapGraph).WindowUpdate.PerformClick()
+                CType(MdiChildren(l_count - 1), frmFGapGraph).WindowUpdate.PerformClick()
             End If
 
             If MdiChildren(l_count - 1).Name = "Virtual Result" Then
-                Temp = l_count - 1
-                CType(MdiChildren(Temp), frmVirtualResult).WindowUpdate.PerformClick()
+                CType(MdiChildren(l_count - 1), frmVirtualResult).WindowUpdate.PerformClick()
             End If
 
             If MdiChildren(l_count - 1).Name = "Future Lap Time Table" Then
-                Temp = l_count - 1
-                CType(MdiChildren(Temp), frmFLapTimeTable).WindowUpdate.PerformClick()
+                CType(MdiChildren(l_count - 1), frmFLapTimeTable).WindowUpdate.PerformClick()
             End If
 
             If MdiChildren(l_count - 1).Name = "Future Gap Table" Then
-                Temp = l_count - 1
-                CType(MdiChildren(Temp), frmFGapTable).WindowUpdate.PerformClick()
+                CType(MdiChildren(l_count - 1), frmFGapTable).WindowUpdate.PerformClick()
             End If
 
             If MdiChildren(l_count - 1).Name = "Interval Graph" Then
-                Temp = l_count - 1
-                CType(MdiChildren(Temp), frmIntervalGraph).WindowUpdate.PerformClick()
+                CType(MdiChildren(l_count - 1), frmIntervalGraph).WindowUpdate.PerformClick()
             End If
 
             If MdiChildren(l_count - 1).Name = "Referenced Gap Graph" Then
-                Temp = l_count - 1
-                CType(MdiChildren(Temp), frmReferencedGapGraph).WindowUpdate.PerformClick()
+                CType(MdiChildren(l_count - 1), frmReferencedGapGraph).WindowUpdate.PerformClick()
             End If
 
             If MdiChildren(l_count - 1).Name = "Future Interval Graph" Then
-                Temp = l_count - 1
-                CType(MdiChildren(Temp), frmFIntervalGraph).WindowUpdate.PerformClick()
+                CType(MdiChildren(l_count - 1), frmFIntervalGraph).WindowUpdate.PerformClick()
             End If
 
             If MdiChildren(l_count - 1).Name = "Future Referenced Gap Graph" Then
-                Temp = l_count - 1
-                CType(MdiChildren(Temp), frmFReferencedGapGraph).WindowUpdate.PerformClick()
+                CType(MdiChildren(l_count - 1), frmFReferencedGapGraph).WindowUpdate.PerformClick()
             End If
 
             If MdiChildren(l_count - 1).Name = "Two Future Referenced Gap Graph" Then
-                Temp = l_count - 1
-                CType(MdiChildren(Temp), frm2FIntervalgraph).WindowUpdate.PerformClick()
+                CType(MdiChildren(l_count - 1), frm2FIntervalgraph).WindowUpdate.PerformClick()
             End If
         Next l_count
     End Sub
@@ -275,10 +260,10 @@ Partial Public Class mdiRaceAlyzer
 
         If MdiChildren.Length = 0 Or SearchDone = False Then
 
-            Dim NewMDIchildWinsow6 As New frmTimeHistAbs
-            NewMDIchildWinsow6.MdiParent = Me
-            NewMDIchildWinsow6.Text = "Time Hist Abs"
-            NewMDIchildWinsow6.Name = "Time Hist Abs"
+            Dim NewMDIchildWindow As New frmTimeHistAbs
+            NewMDIchildWindow.MdiParent = Me
+            NewMDIchildWindow.Text = "Time Hist Abs"
+            NewMDIchildWindow.Name = "Time Hist Abs"
 
             SearchIndex = MdiChildren.Length - 1
 
@@ -323,10 +308,10 @@ Partial Public Class mdiRaceAlyzer
 
         If MdiChildren.Length = 0 Or SearchDone = False Then
 
-            Dim NewMDIchildWinsow6 As New frmInitialDriver
-            NewMDIchildWinsow6.MdiParent = Me
-            NewMDIchildWinsow6.Text = "Initial Driver"
-            NewMDIchildWinsow6.Name = "Initial Driver"
+            Dim NewMDIchildWindow As New frmInitialDriver
+            NewMDIchildWindow.MdiParent = Me
+            NewMDIchildWindow.Text = "Initial Driver"
+            NewMDIchildWindow.Name = "Initial Driver"
 
             SearchIndex = MdiChildren.Length - 1
 
@@ -340,7 +325,6 @@ Partial Public Class mdiRaceAlyzer
 
     Private Sub DefineTeamLogoToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DefineTeamLogoToolStripMenuItem.Click
         Dim of1Dlg As New OpenFileDialog
-        Dim temp As Integer
         of1Dlg.InitialDirectory = MainDirectory
         of1Dlg.Filter = "Pictures (*.jpg, *.bmp, *.png, *.tif)|*.jpg; *.bmp; *.png; *.tif|All files (*.*)|*.*"
         If of1Dlg.ShowDialog(Me) = DialogResult.OK Then LogoFileName = of1Dlg.FileName
@@ -353,8 +337,7 @@ Partial Public Class mdiRaceAlyzer
             'Resize the file
             If CircuitMiddleImage.Height > 135 Then
                 frmCircuitMap.pbxTeamLogo.Height = 135
-                temp = CircuitMiddleImage.Width / CircuitMiddleImage.Height * 135
-                frmCircuitMap.pbxTeamLogo.Width = temp
+                frmCircuitMap.pbxTeamLogo.Width = CircuitMiddleImage.Width / CircuitMiddleImage.Height * 135
             Else
                 frmCircuitMap.pbxTeamLogo.Height = CircuitMiddleImage.Height
                 frmCircuitMap.pbxTeamLogo.Width = CircuitMiddleImage.Width
@@ -362,8 +345,7 @@ Partial Public Class mdiRaceAlyzer
 
             If frmCircuitMap.pbxTeamLogo.Width > 135 Then
                 frmCircuitMap.pbxTeamLogo.Width = 135
-                temp = CircuitMiddleImage.Height / CircuitMiddleImage.Width * 135
-                frmCircuitMap.pbxTeamLogo.Height = temp
+                frmCircuitMap.pbxTeamLogo.Height = CircuitMiddleImage.Height / CircuitMiddleImage.Width * 135
             End If
 
             'Fit the file
@@ -485,10 +467,10 @@ ViewSetHandler:
 
         If MdiChildren.Length = 0 Or SearchDone = False Then
 
-            Dim NewMDIchildWinsow6 As New frmGapHist
-            NewMDIchildWinsow6.MdiParent = Me
-            NewMDIchildWinsow6.Text = "Gap Hist"
-            NewMDIchildWinsow6.Name = "Gap Hist"
+            Dim NewMDIchildWindow As New frmGapHist
+            NewMDIchildWindow.MdiParent = Me
+            NewMDIchildWindow.Text = "Gap Hist"
+            NewMDIchildWindow.Name = "Gap Hist"
 
             SearchIndex = MdiChildren.Length - 1
 
@@ -518,10 +500,10 @@ ViewSetHandler:
 
         If MdiChildren.Length = 0 Or SearchDone = False Then
 
-            Dim NewMDIchildWinsow6 As New frmInterval
-            NewMDIchildWinsow6.MdiParent = Me
-            NewMDIchildWinsow6.Text = "Interval"
-            NewMDIchildWinsow6.Name = "Interval"
+            Dim NewMDIchildWindow As New frmInterval
+            NewMDIchildWindow.MdiParent = Me
+            NewMDIchildWindow.Text = "Interval"
+            NewMDIchildWindow.Name = "Interval"
 
             SearchIndex = MdiChildren.Length - 1
 
@@ -551,10 +533,10 @@ ViewSetHandler:
 
         If MdiChildren.Length = 0 Or SearchDone = False Then
 
-            Dim NewMDIchildWinsow6 As New frmPosition
-            NewMDIchildWinsow6.MdiParent = Me
-            NewMDIchildWinsow6.Text = "Position"
-            NewMDIchildWinsow6.Name = "Position"
+            Dim NewMDIchildWindow As New frmPosition
+            NewMDIchildWindow.MdiParent = Me
+            NewMDIchildWindow.Text = "Position"
+            NewMDIchildWindow.Name = "Position"
 
             SearchIndex = MdiChildren.Length - 1
 
@@ -583,10 +565,10 @@ ViewSetHandler:
 
         If MdiChildren.Length = 0 Or SearchDone = False Then
 
-            Dim NewMDIchildWinsow6 As New frmGapGraph
-            NewMDIchildWinsow6.MdiParent = Me
-            NewMDIchildWinsow6.Text = "Gap Graph"
-            NewMDIchildWinsow6.Name = "Gap Graph"
+            Dim NewMDIchildWindow As New frmGapGraph
+            NewMDIchildWindow.MdiParent = Me
+            NewMDIchildWindow.Text = "Gap Graph"
+            NewMDIchildWindow.Name = "Gap Graph"
 
             SearchIndex = MdiChildren.Length - 1
 
@@ -621,10 +603,10 @@ ViewSetHandler:
 
         If MdiChildren.Length = 0 Or SearchDone = False Then
 
-            Dim NewMDIchildWinsow6 As New frmFLapTimeGraph
-            NewMDIchildWinsow6.MdiParent = Me
-            NewMDIchildWinsow6.Text = "Future Lap Time Graph"
-            NewMDIchildWinsow6.Name = "Future Lap Time Graph"
+            Dim NewMDIchildWindow As New frmFLapTimeGraph
+            NewMDIchildWindow.MdiParent = Me
+            NewMDIchildWindow.Text = "Future Lap Time Graph"
+            NewMDIchildWindow.Name = "Future Lap Time Graph"
 
             SearchIndex = MdiChildren.Length - 1
 
@@ -671,10 +653,10 @@ ViewSetHandler:
         If MdiChildren.Length = 0 Or SearchDone = False Then
 
 
-            Dim NewMDIchildWinsow6 As New frmPitstops
-            NewMDIchildWinsow6.MdiParent = Me
-            NewMDIchildWinsow6.Text = "Pitstops"
-            NewMDIchildWinsow6.Name = "Pitstops"
+            Dim NewMDIchildWindow As New frmPitstops
+            NewMDIchildWindow.MdiParent = Me
+            NewMDIchildWindow.Text = "Pitstops"
+            NewMDIchildWindow.Name = "Pitstops"
 
             SearchIndex = MdiChildren.Length - 1
 
@@ -709,10 +691,10 @@ ViewSetHandler:
         If MdiChildren.Length = 0 Or SearchDone = False Then
 
 
-            Dim NewMDIchildWinsow6 As New frmVirtualResult
-            NewMDIchildWinsow6.MdiParent = Me
-            NewMDIchildWinsow6.Text = "Virtual Result"
-            NewMDIchildWinsow6.Name = "Virtual Result"
+            Dim NewMDIchildWindow As New frmVirtualResult
+            NewMDIchildWindow.MdiParent = Me
+            NewMDIchildWindow.Text = "Virtual Result"
+            NewMDIchildWindow.Name = "Virtual Result"
 
             SearchIndex = MdiChildren.Length - 1
 
@@ -744,10 +726,10 @@ ViewSetHandler:
 
         If MdiChildren.Length = 0 Or SearchDone = False Then
 
-            Dim NewMDIchildWinsow6 As New frmIntervalGraph
-            NewMDIchildWinsow6.MdiParent = Me
-            NewMDIchildWinsow6.Text = "Interval Graph"
-            NewMDIchildWinsow6.Name = "Interval Graph"
+            Dim NewMDIchildWindow As New frmIntervalGraph
+            NewMDIchildWindow.MdiParent = Me
+            NewMDIchildWindow.Text = "Interval Graph"
+            NewMDIchildWindow.Name = "Interval Graph"
 
             SearchIndex = MdiChildren.Length - 1
 
@@ -776,10 +758,10 @@ ViewSetHandler:
 
         If MdiChildren.Length = 0 Or SearchDone = False Then
 
-            Dim NewMDIchildWinsow6 As New frmReferencedGapGraph
-            NewMDIchildWinsow6.MdiParent = Me
-            NewMDIchildWinsow6.Text = "Referenced Gap Graph"
-            NewMDIchildWinsow6.Name = "Referenced Gap Graph"
+            Dim NewMDIchildWindow As New frmReferencedGapGraph
+            NewMDIchildWindow.MdiParent = Me
+            NewMDIchildWindow.Text = "Referenced Gap Graph"
+            NewMDIchildWindow.Name = "Referenced Gap Graph"
 
             SearchIndex = MdiChildren.Length - 1
 
@@ -808,10 +790,10 @@ ViewSetHandler:
 
         If MdiChildren.Length = 0 Or SearchDone = False Then
 
-            Dim NewMDIchildWinsow6 As New frmFIntervalGraph
-            NewMDIchildWinsow6.MdiParent = Me
-            NewMDIchildWinsow6.Text = "Future Interval Graph"
-            NewMDIchildWinsow6.Name = "Future Interval Graph"
+            Dim NewMDIchildWindow As New frmFIntervalGraph
+            NewMDIchildWindow.MdiParent = Me
+            NewMDIchildWindow.Text = "Future Interval Graph"
+            NewMDIchildWindow.Name = "Future Interval Graph"
 
             SearchIndex = MdiChildren.Length - 1
 
@@ -840,10 +822,10 @@ ViewSetHandler:
 
         If MdiChildren.Length = 0 Or SearchDone = False Then
 
-            Dim NewMDIchildWinsow6 As New frmFReferencedGapGraph
-            NewMDIchildWinsow6.MdiParent = Me
-            NewMDIchildWinsow6.Text = "Future Referenced Gap Graph"
-            NewMDIchildWinsow6.Name = "Future Referenced Gap Graph"
+            Dim NewMDIchildWindow As New frmFReferencedGapGraph
+            NewMDIchildWindow.MdiParent = Me
+            NewMDIchildWindow.Text = "Future Referenced Gap Graph"
+            NewMDIchildWindow.Name = "Future Referenced Gap Graph"
 
             SearchIndex = MdiChildren.Length - 1
 
@@ -872,10 +854,10 @@ ViewSetHandler:
 
         If MdiChildren.Length = 0 Or SearchDone = False Then
 
-            Dim NewMDIchildWinsow6 As New frm2FIntervalgraph
-            NewMDIchildWinsow6.MdiParent = Me
-            NewMDIchildWinsow6.Text = "Two Future Referenced Gap Graph"
-            NewMDIchildWinsow6.Name = "Two Future Referenced Gap Graph"
+            Dim NewMDIchildWindow As New frm2FIntervalgraph
+            NewMDIchildWindow.MdiParent = Me
+            NewMDIchildWindow.Text = "Two Future Referenced Gap Graph"
+            NewMDIchildWindow.Name = "Two Future Referenced Gap Graph"
 
             SearchIndex = MdiChildren.Length - 1
 
@@ -904,10 +886,10 @@ ViewSetHandler:
 
         If MdiChildren.Length = 0 Or SearchDone = False Then
 
-            Dim NewMDIchildWinsow6 As New frmFLapTimeTable
-            NewMDIchildWinsow6.MdiParent = Me
-            NewMDIchildWinsow6.Text = "Future Lap Time Table"
-            NewMDIchildWinsow6.Name = "Future Lap Time Table"
+            Dim NewMDIchildWindow As New frmFLapTimeTable
+            NewMDIchildWindow.MdiParent = Me
+            NewMDIchildWindow.Text = "Future Lap Time Table"
+            NewMDIchildWindow.Name = "Future Lap Time Table"
 
             SearchIndex = MdiChildren.Length - 1
 
@@ -936,10 +918,10 @@ ViewSetHandler:
 
         If MdiChildren.Length = 0 Or SearchDone = False Then
 
-            Dim NewMDIchildWinsow6 As New frmFGapTable
-            NewMDIchildWinsow6.MdiParent = Me
-            NewMDIchildWinsow6.Text = "Future Gap Table"
-            NewMDIchildWinsow6.Name = "Future Gap Table"
+            Dim NewMDIchildWindow As New frmFGapTable
+            NewMDIchildWindow.MdiParent = Me
+            NewMDIchildWindow.Text = "Future Gap Table"
+            NewMDIchildWindow.Name = "Future Gap Table"
 
             SearchIndex = MdiChildren.Length - 1
 
@@ -968,10 +950,10 @@ ViewSetHandler:
 
         If MdiChildren.Length = 0 Or SearchDone = False Then
 
-            Dim NewMDIchildWinsow6 As New frmFGapGraph
-            NewMDIchildWinsow6.MdiParent = Me
-            NewMDIchildWinsow6.Text = "Future Gap Graph"
-            NewMDIchildWinsow6.Name = "Future Gap Graph"
+            Dim NewMDIchildWindow As New frmFGapGraph
+            NewMDIchildWindow.MdiParent = Me
+            NewMDIchildWindow.Text = "Future Gap Graph"
+            NewMDIchildWindow.Name = "Future Gap Graph"
 
             SearchIndex = MdiChildren.Length - 1
 
@@ -1000,10 +982,10 @@ ViewSetHandler:
 
         If MdiChildren.Length = 0 Or SearchDone = False Then
 
-            Dim NewMDIchildWinsow6 As New frmCalibrate
-            NewMDIchildWinsow6.MdiParent = Me
-            NewMDIchildWinsow6.Text = "Calibrate"
-            NewMDIchildWinsow6.Name = "Calibrate"
+            Dim NewMDIchildWindow As New frmCalibrate
+            NewMDIchildWindow.MdiParent = Me
+            NewMDIchildWindow.Text = "Calibrate"
+            NewMDIchildWindow.Name = "Calibrate"
 
             SearchIndex = MdiChildren.Length - 1
 
