@@ -1,4 +1,4 @@
-' Issue 7: the circuit map window follows the race, around the circle or along the track.
+' The circuit map window follows the race, around the circle or along the track.
 Public Class CircuitMapTests
 
     ' The window keeps the cars' state in private fields; the tests read and set them there.

@@ -2,8 +2,8 @@ Imports System.Globalization
 Imports System.Reflection
 Imports dotnetCHARTING.WinForms
 
-' The graph windows' data functions (issue 5) on a race state set up here: three drivers, driver 1
-' leads; driver 2's gap on lap 2 was rebuilt with a decimal comma and on lap 3 he is lapped ("1L");
+' The graph windows' data functions on a race state set up here: three drivers, driver 1 leads;
+' driver 2's gap on lap 2 was rebuilt with a decimal comma and on lap 3 he is lapped ("1L");
 ' driver 3 has no gap and no interval on lap 2. The windows are shown, as their Load fills the
 ' combo boxes; box 1 holds driver 2, box 2 driver 3, box 3 driver 1, boxes 4 and 5 stay empty.
 Public Class GraphTests

@@ -1,8 +1,8 @@
 Imports System.IO
 
-' The main window's items (issue 8), clicked on the program's own main window. The window is not
-' shown, so its Load (start-up messages, settings files) does not run; dialogs are modal and are
-' answered by a timer that runs inside their message loop, as a user would.
+' The main window's items, clicked on the program's own main window. Its Load (start-up messages,
+' settings files) does not run; dialogs are modal and are answered by a timer that runs inside
+' their message loop, as a user would.
 Public Class MainWindowTests
     Implements IDisposable
 
