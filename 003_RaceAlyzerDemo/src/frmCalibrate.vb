@@ -18,14 +18,14 @@ Public Class frmCalibrate
     ''' Every activation rebuilds both grids, so the six predicted columns from Load are replaced by
     ''' one calibrated column.
     ''' </summary>
-    Private Sub frmPitstops_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated
+    Private Sub frmCalibrate_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated
 
         'fetch update
         WindowUpdate.PerformClick()
 
     End Sub
 
-    Private Sub frmPitstops_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmCalibrate_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         'size and location
         If lastSizeCalibrate(4) = 0 Then
@@ -140,7 +140,7 @@ Public Class frmCalibrate
             lastSizeCalibrate(4) = lastSizeCalibrate(4) + 1
         End If
     End Sub
-    Private Sub frmPitstops_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Resize
+    Private Sub frmCalibrate_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Resize
         ' Each grid gets half the width left after a 140 margin. At width 700 both grids are 280
         ' wide, the calculated grid starts at 400 and the button at 315.
         dgvRealPitstops.Width = (Me.Width - 140) / 2

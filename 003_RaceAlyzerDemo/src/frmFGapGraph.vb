@@ -50,7 +50,7 @@ Public Class frmFGapGraph
     End Function
 
    
-    Private Sub chtGapGraph_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles chtFGapGraph.MouseDown
+    Private Sub chtFGapGraph_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles chtFGapGraph.MouseDown
         Dim chart As dotnetCHARTING.WinForms.Chart = DirectCast(sender, dotnetCHARTING.WinForms.Chart)
         Dim mousepoint As Point = chart.PointToClient(Cursor.Position)
 
@@ -223,7 +223,7 @@ Public Class frmFGapGraph
         nudMaxY.Maximum = glob_max
 
         ' All five boxes get the same list in DriverNames order, so box index i stands for driver
-        ' i + 1. cmdGapNextTo relies on this mapping.
+        ' i + 1. cmdFGapNextTo relies on this mapping.
         For counter = 1 To 5 '--- goes through the gap graph combo boxes
             Dim counter2 As Integer
             For counter2 = 1 To MaxNoDriver '--- adds all the record on the gap graph combo boxes
@@ -344,7 +344,7 @@ Public Class frmFGapGraph
         lastSizeFGapGraph(4) = lastSizeFGapGraph(4) + 1
     End Sub
 
-    Private Sub cmdGapNextTo_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdFGapNextTo.Click
+    Private Sub cmdFGapNextTo_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdFGapNextTo.Click
 
         Dim counter As Long
         Dim counter2 As Long

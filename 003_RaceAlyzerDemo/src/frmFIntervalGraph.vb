@@ -240,7 +240,7 @@ Public Class frmFIntervalGraph
             Dim i As Integer
             For i = 1 To MaxNoDriver
                 ' Names are read up to the first empty one, so list index k is driver k + 1.
-                ' cmdIntervalNextTo_Click relies on this.
+                ' cmdFIntervalNextTo_Click relies on this.
                 If DriverNames(2, i) = Nothing Then Exit For
                 CType(Me.Controls("cmbFIntervalGraph" & z.ToString), ComboBox).Items.Add(DriverNames(2, i))
             Next
@@ -345,7 +345,7 @@ Public Class frmFIntervalGraph
         End If
     End Sub
 
-    Private Sub cmdIntervalNextTo_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdFIntervalNextTo.Click
+    Private Sub cmdFIntervalNextTo_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdFIntervalNextTo.Click
         Dim h, i As Long
         Dim x As Integer
         Dim SearchTime(4) As Integer

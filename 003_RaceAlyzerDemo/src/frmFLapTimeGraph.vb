@@ -90,7 +90,7 @@ Public Class frmFLapTimeGraph
         Return dataSC   'return the value
     End Function
 
-    Private Sub chtLapTime_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles chtFLapTime.MouseDown
+    Private Sub chtFLapTime_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles chtFLapTime.MouseDown
         Dim c As dotnetCHARTING.WinForms.Chart = CType(sender, dotnetCHARTING.WinForms.Chart)
         Dim MyPointerValY As Object
         Dim MyPointerValX As Object
@@ -114,7 +114,7 @@ Public Class frmFLapTimeGraph
         Clicked = Not MyPointerValY Is Nothing    'a press off the plot starts no drag
 
     End Sub
-    Private Sub chtLapTime_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles chtFLapTime.MouseMove
+    Private Sub chtFLapTime_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles chtFLapTime.MouseMove
         Dim c As dotnetCHARTING.WinForms.Chart = CType(sender, dotnetCHARTING.WinForms.Chart)
         Dim dblValueY As Double
         Dim point As Point = c.PointToClient(Cursor.Position)
@@ -141,7 +141,7 @@ Public Class frmFLapTimeGraph
 
         End If  'if clicked
     End Sub
-    Private Sub chtLapTime_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles chtFLapTime.MouseUp
+    Private Sub chtFLapTime_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles chtFLapTime.MouseUp
         If Not Clicked Then Exit Sub
         Dim c As dotnetCHARTING.WinForms.Chart = CType(sender, dotnetCHARTING.WinForms.Chart)
         Dim dsc As dotnetCHARTING.WinForms.SeriesCollection = getLapTimeData()

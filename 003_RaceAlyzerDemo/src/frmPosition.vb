@@ -4,7 +4,7 @@ Public Class frmPosition
     ''' Stays True until Load finishes, so bounds set during Load are not saved by Move and Resize.
     ''' </summary>
     Dim FirstOpen As Boolean = True
-    Private Sub frmGapHist_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmPosition_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' Zero in slot 4 means no move or resize has been recorded, so the size is taken from the
         ' parent window.
         If lastSizePosition(4) = 0 Then

@@ -310,7 +310,7 @@ Public Class frmReferencedGapGraph
 
     End Sub
 
-    Private Sub frmGapGraph_Resize(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Resize
+    Private Sub frmReferencedGapGraph_Resize(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Resize
 
         chtReferencedGapGraph.Width = Me.Width - 85
         chtReferencedGapGraph.Height = Me.Height - 80
