@@ -219,7 +219,7 @@ Public Class frmCalibrate
             Next
         Next
         'calculated
-        Dim timeDiff As Single
+        Dim FuelAdded As Single
         For c As Integer = 1 To 1
             'add columns
             PitstopColumn = New DataGridViewTextBoxColumn
@@ -233,9 +233,9 @@ Public Class frmCalibrate
                     ' Fuel added equals stop time minus drive-through time, times flow rate.
                     ' Divided by fuel per lap, this gives laps of range. Example: a 30.0 s stop,
                     ' 20 s drive-through, 2 per s flow and 3 per lap give 20 fuel, about 6.7 laps,
-                    ' so a last stop on lap 15 predicts about lap 21.7.
-                    timeDiff = (PitStopTimes(r, PitStopNo(r)) - DriveThrough) * FuelFlowRate
-                    CalibratePitStops(r, c) = PitStops(r, PitStopNo(r)) + (timeDiff / FuelLap)
+                    ' so a last stop on lap 15 predicts lap 22 (21.7 rounded).
+                    FuelAdded = (PitStopTimes(r, PitStopNo(r)) - DriveThrough) * FuelFlowRate
+                    CalibratePitStops(r, c) = PitStops(r, PitStopNo(r)) + (FuelAdded / FuelLap)
                     PitstopEntry = "Lap " & CalibratePitStops(r, c)
                     PointToComma(PitstopEntry)
                     dgvCalcPitstops.Rows(r - 1).Cells(c).Value = PitstopEntry

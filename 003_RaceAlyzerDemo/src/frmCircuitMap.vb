@@ -120,7 +120,7 @@ Public Class frmCircuitMap
         Dim FontLapNo As New System.Drawing.Font("Arial", CInt(CircleDiam / 17))
         Dim PenCarSurround1 As New System.Drawing.Pen(System.Drawing.Brushes.White)
         Dim PenCarSurround2 As New System.Drawing.Pen(System.Drawing.Brushes.Black)
-        Dim PenCarText As New System.Drawing.Font("Arial", CInt(CircleDiam / 19))
+        Dim FontCarText As New System.Drawing.Font("Arial", CInt(CircleDiam / 19))
         Dim GraphicsLapNo As System.Drawing.Graphics
         Dim LapTime_Acc As Double
         Dim PenCircleLine1 As New System.Drawing.Pen(System.Drawing.Brushes.White)
@@ -147,7 +147,7 @@ Public Class frmCircuitMap
             GraphicsLapNo.DrawEllipse(PenCircleLine2, CircleMidX + CInt(CircleDiam / 117.5) - 5, CircleMidY + CInt(CircleDiam / 117.5) - 5, CInt(CircleDiam - CircleDiam / 58.75), CInt(CircleDiam - CircleDiam / 58.75))
             GraphicsLapNo.DrawEllipse(PenCircleLine3, CircleMidX + CInt(CircleDiam / 58.75) - 5, CircleMidY + CInt(CircleDiam / 58.75) - 5, CInt(CircleDiam - CircleDiam / 29.375), CInt(CircleDiam - CircleDiam / 29.375))
             GraphicsLapNo.DrawEllipse(PenCircleLine3, CircleMidX - 5, CircleMidY - 5, CircleDiam, CircleDiam)
-            GraphicsLapNo.DrawString("S/F", PenCarText, System.Drawing.Brushes.Black, CInt(CircleMidX + CircleDiam / 2 - CircleDiam / 23), CInt(CircleMidY - CircleDiam / 18 + CircleDiam / 8.5))
+            GraphicsLapNo.DrawString("S/F", FontCarText, System.Drawing.Brushes.Black, CInt(CircleMidX + CircleDiam / 2 - CircleDiam / 23), CInt(CircleMidY - CircleDiam / 18 + CircleDiam / 8.5))
             GraphicsLapNo.DrawLine(PenCarSurround1, CInt(CircleMidX + CircleDiam / 2), CInt(CircleMidY + CircleDiam / 18), CInt(CircleMidX + CircleDiam / 2), CInt(CircleMidY - CircleDiam / 18 + CircleDiam / 58.75))
         End If
 
@@ -222,7 +222,7 @@ Public Class frmCircuitMap
                 GraphicsLapNo.DrawEllipse(PenCircleLine3, CircleMidX - 5, CircleMidY - 5, CircleDiam, CircleDiam)
             End If
 
-            GraphicsLapNo.DrawString("S/F", PenCarText, System.Drawing.Brushes.Black, CInt(CircleMidX + CircleDiam / 2 - CircleDiam / 23), CInt(CircleMidY - CircleDiam / 18 + CircleDiam / 8.5))
+            GraphicsLapNo.DrawString("S/F", FontCarText, System.Drawing.Brushes.Black, CInt(CircleMidX + CircleDiam / 2 - CircleDiam / 23), CInt(CircleMidY - CircleDiam / 18 + CircleDiam / 8.5))
             GraphicsLapNo.DrawLine(PenCarSurround1, CInt(CircleMidX + CircleDiam / 2), CInt(CircleMidY + CircleDiam / 18), CInt(CircleMidX + CircleDiam / 2), CInt(CircleMidY - CircleDiam / 18 + CircleDiam / 58.75))
 
             ' Indexes 1 to 4 of PosS*_Circle are the line ends and 5 to 6 are the label position.
@@ -309,7 +309,7 @@ Public Class frmCircuitMap
         GraphicsLapNo.Dispose()
         If OldBuffer IsNot Nothing Then OldBuffer.Dispose()
         PenLapNo.Dispose() : PenCarSurround1.Dispose() : PenCarSurround2.Dispose() : PenCircleLine1.Dispose() : PenCircleLine2.Dispose() : PenCircleLine3.Dispose()
-        FontLapNo.Dispose() : PenCarText.Dispose()
+        FontLapNo.Dispose() : FontCarText.Dispose()
         pnlCircuit.Show()
         LapTime_Acc = 0
     End Sub 'DrawCar_Circle
@@ -418,7 +418,7 @@ Public Class frmCircuitMap
 
         Rem **** ADJUSTMENT !
         cXS = CircuitVector(PointNo(DriverNo), 1) - CircuitVector(PointNo(DriverNo) + 1, 1) 'Difference x
-        ' This is the unit vector from the current point to the next one, so a point must exist
+        ' This is the unit vector from the next point to the current one, so a point must exist
         ' after PointNo. Example: differences 3 and 4 give ModulCS 0.2, mChange 0.6 and mOrtho
         ' 0.8.
         cYS = CircuitVector(PointNo(DriverNo), 2) - CircuitVector(PointNo(DriverNo) + 1, 2) 'Diff. y
@@ -462,8 +462,6 @@ Public Class frmCircuitMap
         End If
 
 
-        Dim CircuitCalibrateChange As Single
-        Dim CircuitCalibrateOrtho As Single
         Select Case Step_Idicator
             Case 1
                 StepNoS3(DriverNo) = Nothing
@@ -584,14 +582,11 @@ Public Class frmCircuitMap
                 End If
         End Select
 
-        CircuitCalibrateChange = CircuitVector(PointNo(DriverNo), 1)
-        CircuitCalibrateOrtho = CircuitVector(PointNo(DriverNo), 2)
-
         'Shift and zoom factor of all circuit coordinates.
-        y(1) = CInt(CircuitCalibrateChange / ZoomFactor) + ShiftFactorX
+        y(1) = CInt(CircuitVector(PointNo(DriverNo), 1) / ZoomFactor) + ShiftFactorX
         ' Circuit y is negated because screen y grows downward. Example: zoom 10 and shift 200 put
         ' circuit y 500 at screen y 150.
-        y(2) = -(CInt(CircuitCalibrateOrtho / ZoomFactor)) + ShiftFactorY 'Minus because clokwise y-coordinate give peak. (+) down
+        y(2) = -(CInt(CircuitVector(PointNo(DriverNo), 2) / ZoomFactor)) + ShiftFactorY 'Minus because clokwise y-coordinate give peak. (+) down
 
         'Cars with the same position
         Dim DriverNoHelp As Integer
@@ -811,7 +806,7 @@ Public Class frmCircuitMap
     Private Sub DrawCar_Circuit(ByVal DriverNo As Integer, ByVal XPosDriver As Single, ByVal YPosDriver As Single, ByVal deltaXPosDriverName As Single, ByVal deltaYPosDriverName As Single)
 
         Dim GraphicsLapNo As System.Drawing.Graphics
-        Dim LapTime_Acc As Integer
+        Dim CarSize As Integer
         Dim PenCircleLine1 As New System.Drawing.Pen(System.Drawing.Brushes.White)
         Dim PenCircleLine2 As New System.Drawing.Pen(System.Drawing.Brushes.Black)
         Dim FontLapNo As New System.Drawing.Font("Arial", 12)
@@ -902,20 +897,20 @@ Public Class frmCircuitMap
         End If
         PenCircleLine2.Color = System.Drawing.Color.FromArgb(DriverColors(2, DriverNo))
         PenCircleLine1.Color = System.Drawing.Color.FromArgb(DriverColors(1, DriverNo))
-        ' LapTime_Acc serves here as the car diameter: 10 px for "small", 15 px otherwise.
+        ' The car diameter is 10 px for "small", 15 px otherwise.
         If DriverDrawSize(DriverNo) = "small" Then
-            LapTime_Acc = 10
+            CarSize = 10
             FontCarText = FontCarText2
         Else
-            LapTime_Acc = 15
+            CarSize = 15
             FontCarText = FontCarText1
         End If
         PenCircleLine2.Color = System.Drawing.Color.FromArgb(DriverColors(2, DriverNo))
         PenCircleLine1.Color = System.Drawing.Color.FromArgb(DriverColors(1, DriverNo))
 
         'Print driver on position of circuit map.
-        GraphicsLapNo.FillEllipse(PenCircleLine1.Brush, New System.Drawing.Rectangle(XPosDriver - CInt(LapTime_Acc / 2), YPosDriver - CInt(LapTime_Acc / 2), LapTime_Acc, LapTime_Acc))
-        GraphicsLapNo.DrawEllipse(PenCircleLine2, New System.Drawing.Rectangle(XPosDriver - CInt(LapTime_Acc / 2), YPosDriver - CInt(LapTime_Acc / 2), LapTime_Acc, LapTime_Acc))
+        GraphicsLapNo.FillEllipse(PenCircleLine1.Brush, New System.Drawing.Rectangle(XPosDriver - CInt(CarSize / 2), YPosDriver - CInt(CarSize / 2), CarSize, CarSize))
+        GraphicsLapNo.DrawEllipse(PenCircleLine2, New System.Drawing.Rectangle(XPosDriver - CInt(CarSize / 2), YPosDriver - CInt(CarSize / 2), CarSize, CarSize))
 
         'Print driver name on driver position (of circuit map).
         Dim deltaXPosDriverNameTotal, deltaYPosDriverNameTotal As Single
@@ -925,10 +920,10 @@ Public Class frmCircuitMap
         lblDriverNameLength.Font = FontCarText
         deltaXPosDriverNameTotal = (lblDriverNameLength.Width / 4) * deltaXPosDriverName - (lblDriverNameLength.Width / 3.5)
         deltaYPosDriverNameTotal = (lblDriverNameLength.Height / 4) * deltaYPosDriverName - (lblDriverNameLength.Height / 3.5)
-        GraphicsLapNo.DrawString(DriverNames(1, DriverNo), FontCarText, PenCircleLine1.Brush, CInt(XPosDriver + deltaXPosDriverName * LapTime_Acc * 0.8 + deltaXPosDriverNameTotal), CInt(YPosDriver + deltaYPosDriverName * LapTime_Acc * 0.8 + deltaYPosDriverNameTotal))
+        GraphicsLapNo.DrawString(DriverNames(1, DriverNo), FontCarText, PenCircleLine1.Brush, CInt(XPosDriver + deltaXPosDriverName * CarSize * 0.8 + deltaXPosDriverNameTotal), CInt(YPosDriver + deltaYPosDriverName * CarSize * 0.8 + deltaYPosDriverNameTotal))
         ' A box is drawn around the name when column 2 for this lap holds 1.
         If Data(DriverNo, LapNo, 2) = 1 Then
-            GraphicsLapNo.DrawRectangle(System.Drawing.Pens.Black, CInt(XPosDriver + deltaXPosDriverName * LapTime_Acc * 0.8 + deltaXPosDriverNameTotal), CInt(YPosDriver + deltaYPosDriverName * LapTime_Acc * 0.8 + deltaYPosDriverNameTotal), CInt(lblDriverNameLength.Width * 0.7), CInt(lblDriverNameLength.Height * 0.7))
+            GraphicsLapNo.DrawRectangle(System.Drawing.Pens.Black, CInt(XPosDriver + deltaXPosDriverName * CarSize * 0.8 + deltaXPosDriverNameTotal), CInt(YPosDriver + deltaYPosDriverName * CarSize * 0.8 + deltaYPosDriverNameTotal), CInt(lblDriverNameLength.Width * 0.7), CInt(lblDriverNameLength.Height * 0.7))
         End If
         lblLapBack.Text = "L " & Trim(Str(LapNo)) & " / " & mdiRaceAlyzer.txtRaceLaps.Text
         pnlCircuit.BackgroundImage = CircuitBackBuffer
@@ -951,20 +946,20 @@ Public Class frmCircuitMap
         ' seventh of the height.
         If (XMaximumCircuit - XMinimumCircuit) > (YMaximumCircuit - YMinimumCircuit) Then
             ZoomShiftDiff = pnlCircuit.Width / 6
-            ZoomFactor = CSng((XMaximumCircuit - XMinimumCircuit) / (pnlCircuit.Width - ZoomShiftDiff))
+            ZoomFactor = (XMaximumCircuit - XMinimumCircuit) / (pnlCircuit.Width - ZoomShiftDiff)
         Else
             ZoomShiftDiff = pnlCircuit.Height / 7
-            ZoomFactor = CSng((YMaximumCircuit - YMinimumCircuit) / (pnlCircuit.Height - ZoomShiftDiff))
+            ZoomFactor = (YMaximumCircuit - YMinimumCircuit) / (pnlCircuit.Height - ZoomShiftDiff)
         End If
 
         ' When the panel's shape, with width weighted by 1.2, disagrees with the circuit's, the
         ' other axis is fitted instead.
         If HLMoutVLMout < CircuitView And (XMaximumCircuit - XMinimumCircuit) > (YMaximumCircuit - YMinimumCircuit) Then
             ZoomShiftDiff = pnlCircuit.Height / 7
-            ZoomFactor = CSng((YMaximumCircuit - YMinimumCircuit) / (pnlCircuit.Height - ZoomShiftDiff))
+            ZoomFactor = (YMaximumCircuit - YMinimumCircuit) / (pnlCircuit.Height - ZoomShiftDiff)
         ElseIf HLMoutVLMout > CircuitView And (XMaximumCircuit - XMinimumCircuit) < (YMaximumCircuit - YMinimumCircuit) Then
             ZoomShiftDiff = pnlCircuit.Width / 6
-            ZoomFactor = CSng((XMaximumCircuit - XMinimumCircuit) / (pnlCircuit.Width - ZoomShiftDiff))
+            ZoomFactor = (XMaximumCircuit - XMinimumCircuit) / (pnlCircuit.Width - ZoomShiftDiff)
         End If
 
         ' With zero extents the zoom would be 0, and every later division by it would fail.
