@@ -20,7 +20,7 @@ Module modFuture
 		Dim D As Single
 		Dim J(MaxNoLaps) As Integer
 		Dim NoPoints As Integer
-		Dim ClimaxLap As Single
+		Dim Offset As Single
 		
 		' With three laps or fewer, the slope defaults to 0 and the offset to 90.
 		If LapNo <= 3 Then
@@ -48,23 +48,23 @@ Module modFuture
 			Next i
 			
 			sekyi = 0
-			ClimaxLap = 0
+			Offset = 0
 			D = 0
 			For i = PitstopForSlope + 2 To LapNo
 				sekyi = sekyi + ((LapNo - PitstopForSlope - 1) * i - SekxiSum) * Data2(InternalDriverNo, i, 3)
-				ClimaxLap = ClimaxLap + (-i * SekxiSum + Sekxi) * Data2(InternalDriverNo, i, 3)
+				Offset = Offset + (-i * SekxiSum + Sekxi) * Data2(InternalDriverNo, i, 3)
 			Next i
 			D = (Sekxi * (LapNo - PitstopForSlope - 1)) - SekxiSum ^ 2
 			
 			sekyi = sekyi / D
-			ClimaxLap = ClimaxLap / D
+			Offset = Offset / D
 			'Doorschuif
-			ClimaxLap = ClimaxLap + PitstopForSlope * sekyi
+			Offset = Offset + PitstopForSlope * sekyi
 			
 			NoPoints = 0
 			For i = PitstopForSlope + 2 To LapNo
 				' Keeps laps below the first line and within 6 of the fastest lap.
-				If (Data2(InternalDriverNo, i, 3) <> 0) And (Data2(InternalDriverNo, i, 3) - (sekyi * (i - PitstopForSlope) + ClimaxLap)) < 0 And (Data2(InternalDriverNo, i, 3) < tmp2 + 6) Then
+				If (Data2(InternalDriverNo, i, 3) <> 0) And (Data2(InternalDriverNo, i, 3) - (sekyi * (i - PitstopForSlope) + Offset)) < 0 And (Data2(InternalDriverNo, i, 3) < tmp2 + 6) Then
 					tmp(NoPoints) = i
 					NoPoints = NoPoints + 1
 				End If
@@ -78,16 +78,16 @@ Module modFuture
 			' With fewer than two laps kept, m and K keep their previous values.
 			If NoPoints >= 2 Then
 				sekyi = 0
-				ClimaxLap = 0
+				Offset = 0
 				D = 0
 				For i = 0 To NoPoints - 1
 					sekyi = sekyi + ((NoPoints * tmp(i)) - SekxiSum) * Data2(InternalDriverNo, tmp(i), 3)
-					ClimaxLap = ClimaxLap + ((-tmp(i)) * SekxiSum + Sekxi) * Data2(InternalDriverNo, tmp(i), 3)
+					Offset = Offset + ((-tmp(i)) * SekxiSum + Sekxi) * Data2(InternalDriverNo, tmp(i), 3)
 				Next i
 				D = (Sekxi * NoPoints) - SekxiSum ^ 2
 				
 				m(InternalDriverNo - 1) = sekyi / D
-				K(InternalDriverNo - 1) = ClimaxLap / D
+				K(InternalDriverNo - 1) = Offset / D
 				
 				'Doorschuif
 				K(InternalDriverNo - 1) = K(InternalDriverNo - 1) + PitstopForSlope * m(InternalDriverNo - 1)

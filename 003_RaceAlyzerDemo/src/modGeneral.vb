@@ -160,7 +160,7 @@ Module modGeneral
 		Dim Sign As String = ""
 		Dim Status As String
 		Dim HelpCounter As Integer
-		Dim TmpNo As Object
+		Dim GapAhead As Object
 		Dim HelpPos2 As Integer
 		Dim HelpEnd As Long
 		Dim Start As Integer
@@ -329,29 +329,29 @@ Module modGeneral
 						' shows the old lap plus one.
 						If Val(HelpString) > LapNo Then
 
-							For hhh = 1 To mdiRaceAlyzer.MdiChildren.Length
+							For ChildNo = 1 To mdiRaceAlyzer.MdiChildren.Length
 
-								If (mdiRaceAlyzer.MdiChildren(hhh - 1).Name = "Time Hist Abs") Then
+								If (mdiRaceAlyzer.MdiChildren(ChildNo - 1).Name = "Time Hist Abs") Then
 
-									CType(mdiRaceAlyzer.MdiChildren(hhh - 1), frmTimeHistAbs).Fill_TimeHistAbs()
-
-								End If
-
-								If (mdiRaceAlyzer.MdiChildren(hhh - 1).Name = "Gap Hist") Then
-
-									CType(mdiRaceAlyzer.MdiChildren(hhh - 1), frmGapHist).Fill_GapHist()
+									CType(mdiRaceAlyzer.MdiChildren(ChildNo - 1), frmTimeHistAbs).Fill_TimeHistAbs()
 
 								End If
 
-								If (mdiRaceAlyzer.MdiChildren(hhh - 1).Name = "Interval") Then
+								If (mdiRaceAlyzer.MdiChildren(ChildNo - 1).Name = "Gap Hist") Then
 
-									CType(mdiRaceAlyzer.MdiChildren(hhh - 1), frmInterval).Fill_Interval()
+									CType(mdiRaceAlyzer.MdiChildren(ChildNo - 1), frmGapHist).Fill_GapHist()
 
 								End If
 
-								If (mdiRaceAlyzer.MdiChildren(hhh - 1).Name = "Position") Then
+								If (mdiRaceAlyzer.MdiChildren(ChildNo - 1).Name = "Interval") Then
 
-									CType(mdiRaceAlyzer.MdiChildren(hhh - 1), frmPosition).Fill_Position()
+									CType(mdiRaceAlyzer.MdiChildren(ChildNo - 1), frmInterval).Fill_Interval()
+
+								End If
+
+								If (mdiRaceAlyzer.MdiChildren(ChildNo - 1).Name = "Position") Then
+
+									CType(mdiRaceAlyzer.MdiChildren(ChildNo - 1), frmPosition).Fill_Position()
 
 								End If
 
@@ -476,7 +476,7 @@ Module modGeneral
 
 				' Gap is module-wide, so here it still carries the car ahead's gap from the
 				' previous line.
-				TmpNo = Gap
+				GapAhead = Gap
 
 				If Position > 1 And n > 2 Then
 
@@ -521,10 +521,10 @@ Module modGeneral
 				End If
 
 				' When this car is a lap or more behind ("L") but the car ahead and the interval
-				' are in seconds, the gap is rebuilt. TmpNo still holds the previous line's gap,
+				' are in seconds, the gap is rebuilt. GapAhead still holds the previous line's gap,
 				' so ahead 12.3 plus interval 1.5 gives 13.8.
-				If (InStr(1, Gap, "L") > 0) And (InStr(1, TmpNo, "L") = 0) And (InStr(1, Interval, "L") = 0) Then
-					Gap = Val(TmpNo) + Val(Interval)
+				If (InStr(1, Gap, "L") > 0) And (InStr(1, GapAhead, "L") = 0) And (InStr(1, Interval, "L") = 0) Then
+					Gap = Val(GapAhead) + Val(Interval)
 				End If
 
 				LapTime = ""

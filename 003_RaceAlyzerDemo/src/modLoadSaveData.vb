@@ -2,7 +2,7 @@ Module modLoadSaveData
     Sub Load_Driver()
         On Error GoTo ErrHandler
 
-        Dim FileNo, C As Integer, Temp As Object, I, K, J As Integer
+        Dim DriverIndex, C As Integer, Temp As Object, I, K, J As Integer
 
         If Dir(MainDirectory + "\SetupDemo\" + "Driver.set") = vbNullString Then
             MsgBox("Can't find Driver file", MsgBoxStyle.Exclamation)
@@ -29,7 +29,7 @@ Module modLoadSaveData
 
             ' The loop reads MaxNoDriver + 1 lines, so Load_Ini must have set MaxNoDriver before
             ' this runs.
-            For FileNo = 0 To MaxNoDriver
+            For DriverIndex = 0 To MaxNoDriver
                 Temp = ""
                 If Not EOF(1) Then Temp = LineInput(1)
 
@@ -37,31 +37,31 @@ Module modLoadSaveData
                 C = InStr(1, Temp, "!")  ' find position of "!" in temp and set C equal to it
                 ' The short name is the four characters after "=". Longer names saved by
                 ' Save_Driver are cut on load.
-                DriverNames(1, FileNo) = Trim(Mid(Temp, InStr(1, Temp, "=") + 1, 4))
+                DriverNames(1, DriverIndex) = Trim(Mid(Temp, InStr(1, Temp, "=") + 1, 4))
                 ' If a line is missing, Temp is empty, the length here goes negative and Mid
                 ' raises. The handler then ends the load with a message, and the remaining drivers
                 ' keep their previous values.
-                DriverNames(2, FileNo) = Trim(Mid(Temp, InStr(1, Temp, ";") + 1, C - InStr(1, Temp, ";") - 2))
+                DriverNames(2, DriverIndex) = Trim(Mid(Temp, InStr(1, Temp, ";") + 1, C - InStr(1, Temp, ";") - 2))
                 ' The number is read as the three characters after "# ". Save_Driver zero-pads
                 ' numbers to three digits for this.
-                DriverNumbers(FileNo) = CInt(Trim(Mid(Temp, InStr(1, Temp, "#") + 2, 3)))
+                DriverNumbers(DriverIndex) = CInt(Trim(Mid(Temp, InStr(1, Temp, "#") + 2, 3)))
 
-                If FileNo <= MaxNoDriver Then
-                    Data(FileNo, 0, 1) = DriverNames(1, FileNo)
-                    Data(FileNo, 0, 0) = DriverNumbers(FileNo)
+                If DriverIndex <= MaxNoDriver Then
+                    Data(DriverIndex, 0, 1) = DriverNames(1, DriverIndex)
+                    Data(DriverIndex, 0, 0) = DriverNumbers(DriverIndex)
                 End If
 
 
                 ' get driver colors from temp 
-                DriverColors(1, FileNo) = Convert.ToInt32(Trim(Mid(Temp, InStr(1, Temp, "!") + 1, 8)), 16)
-                DriverColors(2, FileNo) = Convert.ToInt32(Trim(Mid(Temp, InStr(1, Temp, "§") + 1, 8)), 16)
+                DriverColors(1, DriverIndex) = Convert.ToInt32(Trim(Mid(Temp, InStr(1, Temp, "!") + 1, 8)), 16)
+                DriverColors(2, DriverIndex) = Convert.ToInt32(Trim(Mid(Temp, InStr(1, Temp, "§") + 1, 8)), 16)
                 ' get driver drawsize from temp 
-                DriverDrawSize(FileNo) = Trim(Mid(Temp, InStr(1, Temp, "$") + 1, 5))
+                DriverDrawSize(DriverIndex) = Trim(Mid(Temp, InStr(1, Temp, "$") + 1, 5))
 
                 ' get first pit stop from temp
-                CalcFirstPitStop(FileNo) = CInt(Trim(Mid(Temp, InStr(1, Temp, "%") + 1, 2)))
+                CalcFirstPitStop(DriverIndex) = CInt(Trim(Mid(Temp, InStr(1, Temp, "%") + 1, 2)))
 
-            Next FileNo
+            Next DriverIndex
 
             FileClose(1)
         End If
@@ -265,7 +265,7 @@ ErrHandler:   ' Error-handling label
         Temp = Trim(Mid(Temp, (InStr(1, Temp, "=") + 1)))
         LapNo = Val(Trim(Temp))
 
-        ' load "would I like a little help to get started?" question
+        ' load HelpFirstCapturing, the count of lines read since capturing first started
         Temp = ""
         If Not EOF(1) Then Temp = LineInput(1)
         Temp = Trim(Mid(Temp, (InStr(1, Temp, "=") + 1)))
@@ -513,8 +513,8 @@ ErrHandler:   ' Error-handling label
         For K = 0 To MaxNoDriver
 
             For J = 0 To LapNo
-                    ' Only columns 0, 2 to 6, 10 and 16 are written, nine lines per driver per
-                    ' lap. With MaxNoDriver 22 and LapNo 4 the file gets 1 + 23 + 23*5*9 = 1059
+                    ' Only columns 0, 2 to 6, 10 and 16 are written, eight lines per driver per
+                    ' lap. With MaxNoDriver 22 and LapNo 4 the file gets 1 + 23 + 23*5*8 = 944
                     ' lines.
                     For I = 0 To 16              '        a12345a7a8a9a10a11a12a13a14a15a16
                     If I = 0 Or (I >= 2 And I <= 6) Or I = 10 Or I = 16 Then
