@@ -62,11 +62,11 @@ Public Class frmFReferencedGapGraph
 
         Dim pChart As dotnetCHARTING.WinForms.Chart = CType(sender, dotnetCHARTING.WinForms.Chart)
         Dim pt As Point = pChart.PointToClient(Cursor.Position)
-        Dim strTest As String = pt.X.ToString() + "," + pt.Y.ToString()
+        Dim strPoint As String = pt.X.ToString() + "," + pt.Y.ToString()
         Dim yValue, xValue As Object
         Dim yval, xval As Double
-        yValue = CObj(pChart.YAxis.GetValueAtY(strTest))
-        xValue = CObj(pChart.XAxis.GetValueAtX(strTest))
+        yValue = pChart.YAxis.GetValueAtY(strPoint)
+        xValue = pChart.XAxis.GetValueAtX(strPoint)
         yval = CDbl(yValue)
         xval = CDbl(xValue)
         ' Saved as one end of the zoom range; MouseUp supplies the other end.
@@ -90,7 +90,7 @@ Public Class frmFReferencedGapGraph
 
     Private Sub chtFReferencedGapGraph_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles chtFReferencedGapGraph.Load
         Dim sets As dotnetCHARTING.WinForms.SeriesCollection
-        Dim strLogKey As String = ""
+        Dim strTitle As String = ""
 
         chtFReferencedGapGraph.Application = "YOUR_DOTNETCHARTING_LICENSE_KEY"
         chtFReferencedGapGraph.Type = dotnetCHARTING.WinForms.ChartType.Combo
@@ -111,7 +111,7 @@ Public Class frmFReferencedGapGraph
         chtFReferencedGapGraph.LegendBox.Visible = True
         chtFReferencedGapGraph.LegendBox.Orientation = dotnetCHARTING.WinForms.Orientation.TopBottom
         chtFReferencedGapGraph.ChartAreaSpacing = 0
-        chtFReferencedGapGraph.ChartArea.Label.Text = strLogKey
+        chtFReferencedGapGraph.ChartArea.Label.Text = strTitle
         sets = getFReferencedGapGraphData()
         chtFReferencedGapGraph.SeriesCollection.Add(sets)
         chtFReferencedGapGraph.XAxis.TimeScaleLabels.RangeMode = dotnetCHARTING.WinForms.TimeScaleLabelRangeMode.CoverScaleBreaks
@@ -128,10 +128,10 @@ Public Class frmFReferencedGapGraph
 
         Dim pChart As dotnetCHARTING.WinForms.Chart = CType(sender, dotnetCHARTING.WinForms.Chart)
         Dim pt As Point = pChart.PointToClient(Cursor.Position)
-        Dim strTest As String = pt.X.ToString() + "," + pt.Y.ToString()
+        Dim strPoint As String = pt.X.ToString() + "," + pt.Y.ToString()
         Dim yValue As Object
         Dim yval As Double
-        yValue = CObj(pChart.YAxis.GetValueAtY(strTest))
+        yValue = pChart.YAxis.GetValueAtY(strPoint)
         yval = CDbl(yValue)
         chtFReferencedGapGraph.Cursor = Cursors.HSplit
 
@@ -159,10 +159,10 @@ Public Class frmFReferencedGapGraph
         Dim pt As Point
         Dim sets As dotnetCHARTING.WinForms.SeriesCollection = getFReferencedGapGraphData()
         pt = pChart.PointToClient(Cursor.Position)
-        Dim strTest As String = pt.X.ToString() + "," + pt.Y.ToString()
+        Dim strPoint As String = pt.X.ToString() + "," + pt.Y.ToString()
         Dim yValue As Object
         Dim yval As Double
-        yValue = CObj(pChart.YAxis.GetValueAtY(strTest))
+        yValue = pChart.YAxis.GetValueAtY(strPoint)
         yval = CDbl(yValue)
         glob2 = CSng(yval)
 
@@ -344,7 +344,7 @@ Public Class frmFReferencedGapGraph
 
     Private Sub cmdFReferencedGapNextTo_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdFReferencedGapNextTo.Click
         Dim x As Long
-        Dim driverxx(4) As Integer
+        Dim positions(4) As Integer
         Dim ii As Long
         Dim currPos As Integer
 
@@ -361,26 +361,26 @@ Public Class frmFReferencedGapGraph
         ' 1 gives 2, 3, 4, 5; position 2 gives 1, 3, 4, 5; position 7 gives 5, 6, 8, 9.
         If currPos = 1 Then
             For x = 1 To 4
-                driverxx(x) = x + 1
+                positions(x) = x + 1
             Next x
         ElseIf currPos = 2 Then
-            driverxx(1) = 1
-            driverxx(2) = 3
-            driverxx(3) = 4
-            driverxx(4) = 5
+            positions(1) = 1
+            positions(2) = 3
+            positions(3) = 4
+            positions(4) = 5
         Else
-            driverxx(1) = currPos - 2
-            driverxx(2) = currPos - 1
-            driverxx(3) = currPos + 1
-            driverxx(4) = currPos + 2
+            positions(1) = currPos - 2
+            positions(2) = currPos - 1
+            positions(3) = currPos + 1
+            positions(4) = currPos + 2
         End If
         For x = 2 To 5
             ' Cleared first so a box stays empty when no driver holds that position, as near the
             ' back of the field.
             CType(Controls("cmbFReferencedGapGraph" & x.ToString), ComboBox).SelectedIndex = -1
             For ii = 1 To MaxNoDriver
-                ' Box x shows the driver at position driverxx(x - 1).
-                If CInt(Data(ii, LapNo, 2)) = driverxx(x - 1) Then CType(Controls("cmbFReferencedGapGraph" & x.ToString), ComboBox).SelectedIndex = ii - 1
+                ' Box x shows the driver at position positions(x - 1).
+                If CInt(Data(ii, LapNo, 2)) = positions(x - 1) Then CType(Controls("cmbFReferencedGapGraph" & x.ToString), ComboBox).SelectedIndex = ii - 1
             Next ii
         Next x
         WindowUpdate.PerformClick()

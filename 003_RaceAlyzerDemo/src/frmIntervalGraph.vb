@@ -86,7 +86,7 @@ Partial Public Class frmIntervalGraph
     End Sub
 
     Private Sub chtIntervalGraph_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles chtIntervalGraph.Load
-        Dim seriesTest As dotnetCHARTING.WinForms.SeriesCollection
+        Dim seriesNeu As dotnetCHARTING.WinForms.SeriesCollection
 
         Dim title As String = ""
 
@@ -112,8 +112,8 @@ Partial Public Class frmIntervalGraph
         chtIntervalGraph.ChartAreaSpacing = 0
 
         chtIntervalGraph.ChartArea.Label.Text = title
-        seriesTest = getIntervalGraphData()
-        chtIntervalGraph.SeriesCollection.Add(seriesTest)
+        seriesNeu = getIntervalGraphData()
+        chtIntervalGraph.SeriesCollection.Add(seriesNeu)
 
         chtIntervalGraph.XAxis.TimeScaleLabels.RangeMode = dotnetCHARTING.WinForms.TimeScaleLabelRangeMode.Auto
         chtIntervalGraph.XAxis.TimeScaleLabels.Mode = dotnetCHARTING.WinForms.TimeScaleLabelMode.FullWithIncrementals
@@ -166,7 +166,7 @@ Partial Public Class frmIntervalGraph
 
         lGraph = DirectCast(sender, dotnetCHARTING.WinForms.Chart)
 
-        Dim seriesTest As dotnetCHARTING.WinForms.SeriesCollection = getIntervalGraphData()
+        Dim seriesNeu As dotnetCHARTING.WinForms.SeriesCollection = getIntervalGraphData()
 
         lPoint = lGraph.PointToClient(Cursor.Position)
         Dim lXY As String = lPoint.X.ToString & "," & lPoint.Y.ToString
@@ -198,7 +198,7 @@ Partial Public Class frmIntervalGraph
         chtIntervalGraph.YAxis.Markers.Clear()
 
         chtIntervalGraph.SeriesCollection.Clear()
-        chtIntervalGraph.SeriesCollection.Add(seriesTest)
+        chtIntervalGraph.SeriesCollection.Add(seriesNeu)
 
         chtIntervalGraph.RefreshChart()
 
@@ -357,33 +357,33 @@ Partial Public Class frmIntervalGraph
     Private Sub cmdIntervalNextTo_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdIntervalNextTo.Click
 
         ' Index 0 is unused. Indexes 1 to 4 feed lists 2 to 5.
-        Dim lDriverInterval(4) As Integer
+        Dim lPositions(4) As Integer
 
         Dim i As Integer = cmbIntervalGraph1.SelectedIndex
         If i < 0 Then Exit Sub
         ' Column 2 at the current lap holds the driver's position, and 0 means out of race. Driver
         ' index is list index plus 1.
-        Dim lGridPos As Integer = Data(i + 1, LapNo, 2)
+        Dim lPosition As Integer = Data(i + 1, LapNo, 2)
 
-        If lGridPos = 0 Then
+        If lPosition = 0 Then
             MsgBox("driver is out of race!", MsgBoxStyle.Information)
             Exit Sub
-        ElseIf lGridPos = 1 Then
+        ElseIf lPosition = 1 Then
             ' The leader gets positions 2 to 5 and second place gets 1, 3, 4 and 5. Anyone else
             ' gets two ahead and two behind, so position 7 gives 5, 6, 8 and 9.
             For k As Long = 1 To 4
-                lDriverInterval(k) = k + 1
+                lPositions(k) = k + 1
             Next
-        ElseIf lGridPos = 2 Then
-            lDriverInterval(1) = 1
-            lDriverInterval(2) = 3
-            lDriverInterval(3) = 4
-            lDriverInterval(4) = 5
+        ElseIf lPosition = 2 Then
+            lPositions(1) = 1
+            lPositions(2) = 3
+            lPositions(3) = 4
+            lPositions(4) = 5
         Else
-            lDriverInterval(1) = lGridPos - 2
-            lDriverInterval(2) = lGridPos - 1
-            lDriverInterval(3) = lGridPos + 1
-            lDriverInterval(4) = lGridPos + 2
+            lPositions(1) = lPosition - 2
+            lPositions(2) = lPosition - 1
+            lPositions(3) = lPosition + 1
+            lPositions(4) = lPosition + 2
         End If
         Dim j As Long
         For lComboNo As Long = 2 To 5
@@ -392,7 +392,7 @@ Partial Public Class frmIntervalGraph
 
             For j = 1 To MaxNoDriver
                 ' The loop does not stop at a match, so the last matching driver wins.
-                If CInt(Data(j, LapNo, 2)) = lDriverInterval(lComboNo - 1) Then
+                If CInt(Data(j, LapNo, 2)) = lPositions(lComboNo - 1) Then
                     CType(Me.Controls("cmbIntervalGraph" & lComboNo.ToString), ComboBox).SelectedIndex = j - 1
                 End If
             Next

@@ -33,26 +33,26 @@ Public Class frmLapTimeGraph
     Public Function getLapTimeData() As SeriesCollection
         Const maxSubValues As Integer = 100
         Dim d As SeriesCollection = New SeriesCollection
-        Dim lngCount, lngCount2, lngGraph As Integer
+        Dim lngCount, lngCount2, lngDriver As Integer
         Dim vallaptime, val1, val2 As Double
         Dim dblLapTime(maxSubValues) As Double
 
 
         For lngCount = 1 To 5
-            lngGraph = CType(Me.Controls("cmbLapTime" & lngCount.ToString), ComboBox).SelectedIndex + 1
+            lngDriver = CType(Me.Controls("cmbLapTime" & lngCount.ToString), ComboBox).SelectedIndex + 1
             Dim mySeries As Series = New Series
 
-            mySeries.Name = DriverNames(2, lngGraph)
-            mySeries.DefaultElement.Color = Color.FromArgb(DriverColors(2, lngGraph))
-            mySeries.DefaultElement.Marker.Color = Color.FromArgb(DriverColors(1, lngGraph))
-            If DriverDrawSize(lngGraph) = "small" Then
+            mySeries.Name = DriverNames(2, lngDriver)
+            mySeries.DefaultElement.Color = Color.FromArgb(DriverColors(2, lngDriver))
+            mySeries.DefaultElement.Marker.Color = Color.FromArgb(DriverColors(1, lngDriver))
+            If DriverDrawSize(lngDriver) = "small" Then
                 mySeries.DefaultElement.Marker.Type = CType(4, ElementMarkerType)
                 mySeries.DefaultElement.Marker.Size = 6
             Else
                 mySeries.DefaultElement.Marker.Type = CType(6, ElementMarkerType)
                 mySeries.DefaultElement.Marker.Size = 10
             End If
-            mySeries.DefaultElement.LabelTemplate = DriverNames(2, lngGraph)
+            mySeries.DefaultElement.LabelTemplate = DriverNames(2, lngDriver)
             For lngCount2 = 1 To LapNo
                 Dim myElement As Element = New Element
                 Dim i As Double
@@ -60,10 +60,10 @@ Public Class frmLapTimeGraph
 
                 ' Turns "m:ss.xxx" text into seconds, e.g. "1:23.456" gives 1 * 60 + 23.456 =
                 ' 83.456. Text without a colon plots as 0.
-                i = InStr(1, Data(lngGraph, lngCount2, 3), ":")
+                i = InStr(1, Data(lngDriver, lngCount2, 3), ":")
                 If i > 0 Then
-                    val1 = Val(Microsoft.VisualBasic.Left(Data(lngGraph, lngCount2, 3), i - 1))
-                    val2 = Val(Mid(Data(lngGraph, lngCount2, 3), i + 1))
+                    val1 = Val(Microsoft.VisualBasic.Left(Data(lngDriver, lngCount2, 3), i - 1))
+                    val2 = Val(Mid(Data(lngDriver, lngCount2, 3), i + 1))
                     vallaptime = val1 * 60 + val2
                 Else
                     i = 0
