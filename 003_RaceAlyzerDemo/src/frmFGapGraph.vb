@@ -79,7 +79,7 @@ Public Class frmFGapGraph
         Dim myChartTitle As String = ""
 
         chtFGapGraph.Application = "YOUR-DOTNETCHARTING-LICENSE-KEY"
-        chtFGapGraph.Type = CType(0, dotnetCHARTING.WinForms.ChartType)
+        chtFGapGraph.Type = dotnetCHARTING.WinForms.ChartType.Combo
         chtFGapGraph.Width = Width - 150
         chtFGapGraph.Height = Height - 80
         chtFGapGraph.TempDirectory = "temp"
@@ -348,45 +348,45 @@ Public Class frmFGapGraph
 
         Dim counter As Long
         Dim counter2 As Long
-        Dim counter3 As Integer
-        Dim pos As Integer
+        Dim driverPos As Integer
+        Dim selIndex As Integer
 
 
         Dim posofnext(4) As Integer
 
 
-        pos = cmbFGapGraph1.SelectedIndex
+        selIndex = cmbFGapGraph1.SelectedIndex
 
-        If pos < 0 Then
+        If selIndex < 0 Then
             Return
         End If
 
         ' Column 2 is compared with places 1 and 2 below; 0 means the driver is out of the race.
-        counter3 = CInt(Data(pos + 1, LapNo, 2))
+        driverPos = CInt(Data(selIndex + 1, LapNo, 2))
 
-        If counter3 = 0 Then
+        If driverPos = 0 Then
             MsgBox("driver is out of race!", MsgBoxStyle.Information)
             Exit Sub
         End If
 
         ' Picks four neighbouring places, two ahead and two behind where possible. Place 1 gives 2
         ' to 5, place 2 gives 1, 3, 4, 5, and place 7 gives 5, 6, 8, 9. Index 0 is unused.
-        If counter3 = 1 Then
+        If driverPos = 1 Then
             For counter = 1 To 4
                 posofnext(counter) = counter + 1
             Next
 
-        ElseIf counter3 = 2 Then
+        ElseIf driverPos = 2 Then
             posofnext(1) = 1
             posofnext(2) = 3
             posofnext(3) = 4
             posofnext(4) = 5
 
         Else
-            posofnext(1) = counter3 - 2
-            posofnext(2) = counter3 - 1
-            posofnext(3) = counter3 + 1
-            posofnext(4) = counter3 + 2
+            posofnext(1) = driverPos - 2
+            posofnext(2) = driverPos - 1
+            posofnext(3) = driverPos + 1
+            posofnext(4) = driverPos + 2
         End If
 
         For counter = 2 To 5

@@ -348,31 +348,31 @@ Public Class frmFIntervalGraph
     Private Sub cmdFIntervalNextTo_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdFIntervalNextTo.Click
         Dim h, i As Long
         Dim x As Integer
-        Dim SearchTime(4) As Integer
+        Dim positions(4) As Integer
         x = cmbFIntervalGraph1.SelectedIndex
         If x < 0 Then Exit Sub
         ' This is column 2 of Data at the current lap. A value of 0 stops here; any other value is
         ' matched against the same column of the other drivers.
-        SearchTime(0) = CInt(Data(x + 1, CInt(LapNo), 2))
-        If SearchTime(0) = 0 Then
+        positions(0) = CInt(Data(x + 1, CInt(LapNo), 2))
+        If positions(0) = 0 Then
             MsgBox("driver is out of race!", MsgBoxStyle.Information)
             Exit Sub
-        ElseIf SearchTime(0) = 1 Then
+        ElseIf positions(0) = 1 Then
             For h = 1 To 4
-                SearchTime(h) = CInt(h + 1)
+                positions(h) = CInt(h + 1)
             Next
-        ElseIf SearchTime(0) = 2 Then
-            SearchTime(1) = 1
-            SearchTime(2) = 3
-            SearchTime(3) = 4
-            SearchTime(4) = 5
+        ElseIf positions(0) = 2 Then
+            positions(1) = 1
+            positions(2) = 3
+            positions(3) = 4
+            positions(4) = 5
         Else
             ' This picks two values below and two above the reference, so 7 gives 5, 6, 8 and 9.
             ' Values 1 and 2 are handled above because they have fewer values below them.
-            SearchTime(1) = SearchTime(0) - 2
-            SearchTime(2) = SearchTime(0) - 1
-            SearchTime(3) = SearchTime(0) + 1
-            SearchTime(4) = SearchTime(0) + 2
+            positions(1) = positions(0) - 2
+            positions(2) = positions(0) - 1
+            positions(3) = positions(0) + 1
+            positions(4) = positions(0) + 2
         End If
 
         For h = 2 To 5
@@ -380,7 +380,7 @@ Public Class frmFIntervalGraph
             ' as 5 in a field of four. If several drivers match, the last one wins.
             CType(Me.Controls("cmbFIntervalGraph" & h.ToString), ComboBox).SelectedIndex = -1
             For i = 1 To MaxNoDriver
-                If CInt(Data(CInt(i), CInt(LapNo), 2)) = SearchTime(CInt(h - 1)) Then
+                If CInt(Data(CInt(i), CInt(LapNo), 2)) = positions(CInt(h - 1)) Then
                     CType(Me.Controls("cmbFIntervalGraph" & h.ToString), ComboBox).SelectedIndex = CInt(i - 1)
                 End If
             Next

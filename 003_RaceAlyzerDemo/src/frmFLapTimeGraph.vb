@@ -15,14 +15,14 @@ Public Class frmFLapTimeGraph
         Dim driverNo As Integer 'number of current driver  
         Dim i As Integer        'loop variable  
         Dim lapTime As Double 'lap time of current driver
-        Dim lapTimeS As Double
+        Dim lapTimeMin As Double
         Dim lapTimePart As Double
         Dim a As Integer      'a holds the position of the ":"
         Dim dataSC As New dotnetCHARTING.WinForms.SeriesCollection
         Call CalcRemainingLaps()
-        Dim FirstLap As Integer
+        Dim raceLaps As Integer
         ' Every lap of the race is plotted; text that is no number gives no laps.
-        FirstLap = Val(mdiRaceAlyzer.txtRaceLaps.Text)
+        raceLaps = Val(mdiRaceAlyzer.txtRaceLaps.Text)
 
         For n = 1 To 5
             ' Combo index + 1 is the driver number, because the list holds the names in driver
@@ -48,7 +48,7 @@ Public Class frmFLapTimeGraph
             If LapNo >= 5 Then
                 lblNotEnoughLaps.Visible = False
                 Dim Element As dotnetCHARTING.WinForms.Element
-                For i = 1 To FirstLap
+                For i = 1 To raceLaps
                     Element = New dotnetCHARTING.WinForms.Element()
                     Element.Name = "L " & i.ToString
 
@@ -57,9 +57,9 @@ Public Class frmFLapTimeGraph
                         ' "1:23.5" gives 60 + 23.5 = 83.5 s. A non-numeric entry plots as 0.
                         a = InStr(1, Data2(driverNo, i, 3), ":")
                         If a > 0 Then
-                            lapTimeS = CSng(Strings.Left(Data2(driverNo, i, 3), a - 1))
+                            lapTimeMin = CSng(Strings.Left(Data2(driverNo, i, 3), a - 1))
                             lapTimePart = CSng(Mid(Data2(driverNo, i, 3), a + 1))
-                            lapTime = lapTimeS * 60 + lapTimePart
+                            lapTime = lapTimeMin * 60 + lapTimePart
                         Else
                             lapTime = Val(Data2(driverNo, i, 3))
                             a = 0
@@ -205,7 +205,7 @@ Public Class frmFLapTimeGraph
     Private Sub frmTimeGraph_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         Dim Namestr As String = ""
-        Dim lapno As Long
+        Dim comboNo As Long
         Dim drivernr As Integer
 
         Clicked = False
@@ -266,13 +266,13 @@ Public Class frmFLapTimeGraph
         nudMinY.Value = chtFLapTime.YAxis.Minimum
         nudMaxY.Value = chtFLapTime.YAxis.Maximum
 
-        ' lapno here only selects which of the five combo boxes to fill.
-        For lapno = 1 To 5
+        ' comboNo selects which of the five combo boxes to fill.
+        For comboNo = 1 To 5
             For drivernr = 1 To MaxNoDriver
                 ' Filling stops at the first empty name, which keeps list index + 1 equal to the
                 ' driver number.
                 If DriverNames(2, drivernr) = Nothing Then Exit For
-                CType(Me.Controls("cmbLapTime" & lapno.ToString), ComboBox).Items.Add(DriverNames(2, drivernr))
+                CType(Me.Controls("cmbLapTime" & comboNo.ToString), ComboBox).Items.Add(DriverNames(2, drivernr))
             Next
         Next
         ' The flag is cleared last, so the Value assignments and the Move and Resize events raised
@@ -402,8 +402,8 @@ Public Class frmFLapTimeGraph
 
     Private Sub cmdLapTNextTo_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdLapTNextTo.Click
 
+        Dim boxNo As Long
         Dim driverNo As Long
-        Dim tempNo As Long
         Dim selIndex As Integer
         Dim pos As Integer
         Dim tempArr(4) As Integer
@@ -419,8 +419,8 @@ Public Class frmFLapTimeGraph
             Exit Sub
         ElseIf pos = 1 Then
             ' The leader is followed by positions 2 to 5.
-            For driverNo = 1 To 4
-                tempArr(driverNo) = driverNo + 1
+            For boxNo = 1 To 4
+                tempArr(boxNo) = boxNo + 1
             Next
         ElseIf pos = 2 Then
             ' Second place gets the leader plus positions 3 to 5.
@@ -437,13 +437,13 @@ Public Class frmFLapTimeGraph
             tempArr(4) = pos + 2
         End If
 
-        For driverNo = 2 To 5
+        For boxNo = 2 To 5
             ' The box is cleared first, so a position that no driver holds leaves it empty.
-            CType(Me.Controls("cmbLapTime" & driverNo.ToString), ComboBox).SelectedIndex = -1
-            For tempNo = 1 To MaxNoDriver
+            CType(Me.Controls("cmbLapTime" & boxNo.ToString), ComboBox).SelectedIndex = -1
+            For driverNo = 1 To MaxNoDriver
                 ' Boxes 2 to 5 take tempArr(1) to tempArr(4) in turn.
-                If CInt(Data(tempNo, LapNo, 2)) = tempArr(driverNo - 1) Then
-                    CType(Me.Controls("cmbLapTime" & driverNo.ToString), ComboBox).SelectedIndex = tempNo - 1
+                If CInt(Data(driverNo, LapNo, 2)) = tempArr(boxNo - 1) Then
+                    CType(Me.Controls("cmbLapTime" & boxNo.ToString), ComboBox).SelectedIndex = driverNo - 1
                 End If
             Next
         Next
