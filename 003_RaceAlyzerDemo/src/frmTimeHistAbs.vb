@@ -72,7 +72,7 @@ Public Class frmTimeHistAbs
                 dgvTimeHistAbs.Rows(i - 1).Cells("delta fastest").Value = Format((CSng(Data(i, LapNo, 16)) - Fastest), "0.000").Replace(",", ".")
             End If
         Next
-        ' add current lap as "placeholder" column
+        ' add lap 1 as "placeholder" column
         Dim column As New DataGridViewTextBoxColumn
         column.HeaderText = 1
         column.DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight

@@ -1,6 +1,7 @@
 ' Stand-in for the chart library that cannot be had here: the settings objects that the graph forms
-' and their designers fill in. Only ChartArea.Label, ChartArea.Background and LegendBox.Visible are
-' read by the drawing; the rest are kept as they are set.
+' and their designers fill in. Only the chart's and the chart area's Background, ChartArea.Label,
+' LegendBox.Visible and the default series' Line.Width are read by the drawing; the rest are kept as
+' they are set.
 
 Public Class Hotspot
 End Class
