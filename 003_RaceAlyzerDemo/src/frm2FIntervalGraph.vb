@@ -61,8 +61,8 @@ Public Class frm2FIntervalgraph
                     ' The other chart's driver is the reference: 3 - 1 = 2 and 3 - 2 = 1.
                     strGap = Data2(intDriver(intChart), intLap, 4)
                     strRef = Data2(intDriver(3 - intChart), intLap, 4)
-                    PointToComma(strGap)
-                    PointToComma(strRef)
+                    CommaToPoint(strGap)
+                    CommaToPoint(strRef)
                     If IsNumeric(strGap) And IsNumeric(strRef) Then
                         myElement.YValue = Val(strGap) - Val(strRef)
                     Else

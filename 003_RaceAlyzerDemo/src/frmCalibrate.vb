@@ -84,12 +84,12 @@ Public Class frmCalibrate
             dgvRealPitstops.Columns.Insert(c, PitstopColumn)
             For r As Integer = 1 To MaxNoDriver
                 If PitStops(r, c) <> Nothing Then
-                    CommaToPoint(PitStopTimes(r, c))
+                    PointToComma(PitStopTimes(r, c))
                     PitstopEntry = "Lap " & PitStops(r, c) & " Time: " & Format(PitStopTimes(r, c), "0.0") & " s"
                 Else
                     PitstopEntry = ""
                 End If
-                PointToComma(PitstopEntry)
+                CommaToPoint(PitstopEntry)
                 dgvRealPitstops.Rows(r - 1).Cells(c).Value = PitstopEntry
             Next
         Next
@@ -115,7 +115,7 @@ Public Class frmCalibrate
                 If CalcPitStops(r, 1) >= Val(mdiRaceAlyzer.txtRaceLaps.Text) - 8 And c < 2 Then
                     PitstopEntry = "done"
                 End If
-                PointToComma(PitstopEntry)
+                CommaToPoint(PitstopEntry)
                 dgvCalcPitstops.Rows(r - 1).Cells(c).Value = PitstopEntry
             Next
         Next
@@ -209,12 +209,12 @@ Public Class frmCalibrate
             dgvRealPitstops.Columns.Insert(c, PitstopColumn)
             For r As Integer = 1 To MaxNoDriver
                 If PitStops(r, c) <> Nothing Then
-                    CommaToPoint(PitStopTimes(r, c))
+                    PointToComma(PitStopTimes(r, c))
                     PitstopEntry = "Lap " & PitStops(r, c) & " Time: " & Format(PitStopTimes(r, c), "0.0") & " s"
                 Else
                     PitstopEntry = ""
                 End If
-                PointToComma(PitstopEntry)
+                CommaToPoint(PitstopEntry)
                 dgvRealPitstops.Rows(r - 1).Cells(c).Value = PitstopEntry
             Next
         Next
@@ -237,7 +237,7 @@ Public Class frmCalibrate
                     FuelAdded = (PitStopTimes(r, PitStopNo(r)) - DriveThrough) * FuelFlowRate
                     CalibratePitStops(r, c) = PitStops(r, PitStopNo(r)) + (FuelAdded / FuelLap)
                     PitstopEntry = "Lap " & CalibratePitStops(r, c)
-                    PointToComma(PitstopEntry)
+                    CommaToPoint(PitstopEntry)
                     dgvCalcPitstops.Rows(r - 1).Cells(c).Value = PitstopEntry
                 End If
             Next

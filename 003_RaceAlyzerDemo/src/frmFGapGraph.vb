@@ -32,7 +32,7 @@ Public Class frmFGapGraph
                     element.Name = "L " & lap.ToString
                     ' The gap behind the leader plots below 0; a value without a number plots as 0.
                     gapText = Data2(driver, lap, 4)
-                    PointToComma(gapText)
+                    CommaToPoint(gapText)
                     If IsNumeric(gapText) Then
                         element.YValue = -Val(gapText)
                     Else

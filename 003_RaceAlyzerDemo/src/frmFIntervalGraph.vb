@@ -47,8 +47,8 @@ Public Class frmFIntervalGraph
                     ' A lap where either gap has no number plots as 0.
                     gapText = Data2(driver, lap, 4)
                     refText = Data2(reference, lap, 4)
-                    PointToComma(gapText)
-                    PointToComma(refText)
+                    CommaToPoint(gapText)
+                    CommaToPoint(refText)
                     If IsNumeric(gapText) And IsNumeric(refText) Then
                         element.YValue = Val(gapText) - Val(refText)
                     Else

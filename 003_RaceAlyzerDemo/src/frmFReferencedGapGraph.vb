@@ -40,8 +40,8 @@ Public Class frmFReferencedGapGraph
                     ' A lap where either gap has no number plots as 0.
                     gapText = Data2(d, lap, 4)
                     refText = Data2(refDriver, lap, 4)
-                    PointToComma(gapText)
-                    PointToComma(refText)
+                    CommaToPoint(gapText)
+                    CommaToPoint(refText)
                     If IsNumeric(gapText) And IsNumeric(refText) Then
                         el.YValue = Val(refText) - Val(gapText)
                     Else

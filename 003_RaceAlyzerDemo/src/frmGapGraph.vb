@@ -33,7 +33,7 @@ Public Class frmGapGraph
                 ' A gap behind the leader plots below 0. A rebuilt gap may hold a decimal comma.
                 ' Text without a number, such as a lapped "1L" or an empty lap, plots as 0.
                 gapText = Data(driver, lap, 4)
-                PointToComma(gapText)
+                CommaToPoint(gapText)
                 If IsNumeric(gapText) Then
                     myElement.YValue = -Val(gapText)
                 Else

@@ -26,7 +26,7 @@ Partial Public Class frmIntervalGraph
                 lElement.Name = "L " & lLap.ToString
                 ' Text without a number, such as a lapped "1L" or an empty lap, plots as 0.
                 lInterval = Data(lDriver, lLap, 5)
-                PointToComma(lInterval)
+                CommaToPoint(lInterval)
                 If IsNumeric(lInterval) Then
                     lElement.YValue = Val(lInterval)
                 Else

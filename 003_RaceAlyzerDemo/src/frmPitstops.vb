@@ -71,13 +71,13 @@ Public Class frmPitstops
                 Dim value As String
                 ' A lap of zero means no stop at that index, which leaves the cell empty.
                 If PitStops(pitdriver, p) <> 0 Then
-                    CommaToPoint(PitStopTimes(pitdriver, p))
+                    PointToComma(PitStopTimes(pitdriver, p))
                     value = "Lap " & PitStops(pitdriver, p) & " Time: " & Format(PitStopTimes(pitdriver, p), "0.0") & " s"
 
                 Else
                     value = ""
                 End If
-                PointToComma(value)
+                CommaToPoint(value)
                 dgvRealPitstops.Rows(pitdriver - 1).Cells(p).Value = value
 
             Next pitdriver
@@ -114,7 +114,7 @@ Public Class frmPitstops
                 If CalcPitStops(pitdriver, 1) >= Val(mdiRaceAlyzer.txtRaceLaps.Text) - 8 And p < 2 Then value = "done"
                 If CalcPitStops(pitdriver, 1) = 0 And p < 2 Then value = "retired"
 
-                PointToComma(value)
+                CommaToPoint(value)
                 dgvCalcPitstops.Rows(pitdriver - 1).Cells(p).Value = value
 
             Next pitdriver
@@ -198,13 +198,13 @@ Public Class frmPitstops
             For pitdriver As Integer = 1 To MaxNoDriver
                 Dim value As String
                 If PitStops(pitdriver, p) <> 0 Then
-                    CommaToPoint(PitStopTimes(pitdriver, p))
+                    PointToComma(PitStopTimes(pitdriver, p))
                     value = "Lap " & PitStops(pitdriver, p) & " Time: " & Format(PitStopTimes(pitdriver, p), "0.0") & " s"
 
                 Else
                     value = ""
                 End If
-                PointToComma(value)
+                CommaToPoint(value)
                 dgvRealPitstops.Rows(pitdriver - 1).Cells(p).Value = value
 
             Next pitdriver
@@ -236,7 +236,7 @@ Public Class frmPitstops
                 If CalcPitStops(pitdriver, 1) >= Val(mdiRaceAlyzer.txtRaceLaps.Text) - 8 And p < 2 Then value = "done"
                 If CalcPitStops(pitdriver, 1) = 0 And p < 2 Then value = "retired"
 
-                PointToComma(value)
+                CommaToPoint(value)
 
                 dgvCalcPitstops.Rows(pitdriver - 1).Cells(p).Value = value
 

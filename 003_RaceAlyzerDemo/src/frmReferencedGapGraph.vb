@@ -36,8 +36,8 @@ Public Class frmReferencedGapGraph
                 ' lap, the lap plots as 0.
                 gapText = Data(d, lap, 4)
                 refText = Data(refDriver, lap, 4)
-                PointToComma(gapText)
-                PointToComma(refText)
+                CommaToPoint(gapText)
+                CommaToPoint(refText)
                 If IsNumeric(gapText) And IsNumeric(refText) Then
                     el.YValue = Val(refText) - Val(gapText)
                 Else

@@ -1051,14 +1051,14 @@ ViewSetHandler:
         If IsThisFirstEventLoad Then Exit Sub
 
         Temp = Format(Val(txtFuelPerLap.Text) * OldUnitLiter / multiplicateUnitLiter, "0.0###")
-        PointToComma(Temp)
+        CommaToPoint(Temp)
         txtFuelPerLap.Text = Temp
         Temp = Format(Val(txtFlowRate.Text) * OldUnitLiter / multiplicateUnitLiter, "0.0###")
-        PointToComma(Temp)
+        CommaToPoint(Temp)
         txtFlowRate.Text = Temp
         ' Seconds per weight unit: a heavier unit costs more time.
         Temp = Format(Val(txtWeightEffect.Text) * multiplicateUnitKilogramm / OldUnitKilogramm, "0.0###")
-        PointToComma(Temp)
+        CommaToPoint(Temp)
         txtWeightEffect.Text = Temp
     End Sub
 #End Region

@@ -253,7 +253,7 @@ Module modFuture
 			' picked again.
 			FinalResultClock(3, e) = "-5"
 			
-			PointToComma(TextResult)
+			CommaToPoint(TextResult)
 		Next i
 		
 		' Drops the leading two-character vbNewLine.
@@ -296,7 +296,7 @@ Module modFuture
 			For d As Integer = 1 To MaxNoDriver
 				Dim value As String = ""
 				If Not IsNothing(Data2(d, lap, Column)) Then value = VB.Format(Data2(d, lap, Column), "0.000")
-				PointToComma(value)
+				CommaToPoint(value)
 				Grid.Rows(d - 1).Cells(lap).Value = value
 			Next d
 		Next lap

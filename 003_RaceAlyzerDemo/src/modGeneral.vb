@@ -790,13 +790,13 @@ Module modGeneral
 				End If
 
 				'change comma to point
-				Call PointToComma(Gap)
-				Call PointToComma(Interval)
-				Call PointToComma(Sign)
-				Call PointToComma(Sec1)
-				Call PointToComma(Sec2)
-				Call PointToComma(Sec3)
-				Call PointToComma(Sec4)
+				Call CommaToPoint(Gap)
+				Call CommaToPoint(Interval)
+				Call CommaToPoint(Sign)
+				Call CommaToPoint(Sec1)
+				Call CommaToPoint(Sec2)
+				Call CommaToPoint(Sec3)
+				Call CommaToPoint(Sec4)
 
 				If (Position <> 0) Then
 
@@ -846,7 +846,7 @@ Module modGeneral
 							' The pit time is the five characters starting six before the last
 							' "L".
 							HelpString = Trim(Mid(Pitstop, HelpStart - 6, 5))
-							Call CommaToPoint(HelpString)
+							Call PointToComma(HelpString)
 							HelpPos2 = InStr(HelpStart, Pitstop, " ")
 							' The pit count is overwritten by the two characters after the space
 							' that follows the last "L". It must stay within MaxNoPitstops.
@@ -1059,9 +1059,9 @@ err_TexReader:
 
 	#End Region
 
-	#Region "Point To Comma"
+	#Region "Comma To Point"
 
-	Public Sub PointToComma(ByRef TextSearch)
+	Public Sub CommaToPoint(ByRef TextSearch)
 
 		'Change Comma to Point of Textstring
 
@@ -1080,12 +1080,12 @@ err_TexReader:
 
 	#End Region
 
-	#Region "Comma To Point"
+	#Region "Point To Comma"
 
 	''' <summary>
 	''' Only the first "." is replaced with ",".
 	''' </summary>
-	Public Sub CommaToPoint(ByRef TextSearch)
+	Public Sub PointToComma(ByRef TextSearch)
 
 		'Change Point to Comma of Textstring
 
